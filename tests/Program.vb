@@ -1,0 +1,113 @@
+' Test runner: each Sub whose name starts with "Prueba" in the test modules runs once; the last line is
+' "N passed, N failed". The SQL Server stand-in must be listening on the port of RENVAREN_SQL_PORT (14330).
+Imports System.Globalization
+Imports System.IO
+Imports System.Reflection
+Imports System.Security.Cryptography
+Imports System.Text
+Imports System.Threading
+
+Module Program
+    Public ReadOnly Puerto As String = If(Environment.GetEnvironmentVariable("RENVAREN_SQL_PORT"), "14330")
+    Public ReadOnly Conexion As String = "Data Source=127.0.0.1," & Puerto & ";Initial Catalog=RENVAREN;User ID=sa;Password=Renvaren2026;"
+    Public Const ClaveMaestra As String = "Renvaren2026"
+
+    ''' <summary>Writes the user settings of an exe where Mono's settings provider reads them.</summary>
+    Public Sub EscribeSettings(exe As String)
+        Dim url = "file://" & Path.GetFullPath(exe)
+        Dim hash = BitConverter.ToString(SHA1.Create().ComputeHash(Encoding.UTF8.GetBytes(url.Replace(" ", "%20")))).Replace("-", "").ToLowerInvariant()
+        Dim company = Assembly.LoadFile(Path.GetFullPath(exe)).GetCustomAttribute(Of AssemblyCompanyAttribute)().Company
+        Dim baseDir = If(Environment.GetEnvironmentVariable("XDG_DATA_HOME"), Path.Combine(Environment.GetEnvironmentVariable("HOME"), ".local", "share"))
+        Dim dir = Path.Combine(baseDir, company, Path.GetFileName(exe) & "_Url_" & hash)
+        Directory.CreateDirectory(dir)
+        Dim valores As New Dictionary(Of String, String) From {{"ConnString", Conexion}, {"ConnStringLoc", Conexion}, {"MasterPass", ClaveMaestra},
+            {"Empresa", "RENVAREN"}, {"LogoEmp", ""}}
+        Dim sb As New StringBuilder("<?xml version=""1.0"" encoding=""utf-8""?>" & vbLf & "<configuration><configSections><sectionGroup name=""userSettings"" type=""System.Configuration.UserSettingsGroup, System"">" &
+            "<section name=""RENVAREN.My.MySettings"" type=""System.Configuration.ClientSettingsSection, System"" allowExeDefinition=""MachineToLocalUser"" /></sectionGroup></configSections>" & vbLf &
+            "<userSettings><RENVAREN.My.MySettings>" & vbLf)
+        For Each v In valores
+            sb.Append("  <setting name=""" & v.Key & """ serializeAs=""String""><value>" & Encriptar(v.Value) & "</value></setting>" & vbLf)
+        Next
+        File.WriteAllText(Path.Combine(dir, "user.config"), sb.Append("</RENVAREN.My.MySettings></userSettings></configuration>" & vbLf).ToString())
+    End Sub
+
+    Public Passed, Failed As Integer
+
+    <STAThread>
+    Sub Main(args As String())
+        If args.Length = 2 AndAlso args(0) = "--settings" Then EscribeSettings(args(1)) : Return
+        Thread.CurrentThread.CurrentCulture = New CultureInfo("es-MX")
+        EscribeSettings(Assembly.GetEntryAssembly().Location)
+        Dim filtro = If(args.Length > 0, args(0), "")
+        For Each t In GetType(Program).Assembly.GetTypes()
+            For Each m In t.GetMethods(BindingFlags.Public Or BindingFlags.Static).Where(Function(x) x.Name.StartsWith("Prueba") AndAlso x.Name.Contains(filtro))
+                Try
+                    Dialogos.Reiniciar()
+                    m.Invoke(Nothing, Nothing)
+                    Passed += 1
+                    Console.WriteLine("ok   " & m.Name)
+                Catch ex As TargetInvocationException
+                    Failed += 1
+                    Dim causa = ex.InnerException
+                    While causa.InnerException IsNot Nothing : causa = causa.InnerException : End While
+                    Console.WriteLine("FAIL " & m.Name & ": " & ex.InnerException.Message & If(causa Is ex.InnerException, "", " / " & causa.Message))
+                    Console.WriteLine(ex.InnerException.StackTrace)
+                End Try
+            Next
+        Next
+        Console.WriteLine(Passed & " passed, " & Failed & " failed")
+        Environment.Exit(If(Failed = 0, 0, 1))
+    End Sub
+
+    Public Sub Igual(esperado As Object, real As Object, Optional que As String = "")
+        If Not Object.Equals(esperado, real) AndAlso Not (TypeOf esperado Is String AndAlso CStr(esperado) = CStr(real)) Then
+            Throw New Exception(que & " esperado <" & Convert.ToString(esperado) & "> obtenido <" & Convert.ToString(real) & ">")
+        End If
+    End Sub
+
+    Public Sub Cierto(cond As Boolean, que As String)
+        If Not cond Then Throw New Exception(que)
+    End Sub
+
+    ''' <summary>Runs SQL straight on the stand-in (test set-up and checks).</summary>
+    Public Function Sql(q As String, ParamArray p As Object()) As DataTable
+        Dim t As New DataTable
+        Using cn As New SqlClient.SqlConnection(Conexion), cmd As New SqlClient.SqlCommand(q, cn)
+            For i = 0 To p.Length - 1
+                cmd.Parameters.AddWithValue("@p" & i, p(i))
+            Next
+            cn.Open()
+            Using da As New SqlClient.SqlDataAdapter(cmd)
+                da.Fill(t)
+            End Using
+        End Using
+        Return t
+    End Function
+End Module
+
+''' <summary>Answers the message boxes and access prompts that a job raises, as a user would.</summary>
+Public Module Dialogos
+    Public Mensajes As New List(Of String)
+    Public Respuesta As DialogResult = DialogResult.OK
+    Public Claves As New Queue(Of String)
+    Private WithEvents Reloj As Windows.Forms.Timer
+
+    Public Sub Reiniciar()
+        Mensajes.Clear() : Claves.Clear() : Respuesta = DialogResult.OK
+        If Reloj Is Nothing Then Reloj = New Windows.Forms.Timer With {.Interval = 30} : Reloj.Start()
+    End Sub
+
+    Private Sub Reloj_Tick(sender As Object, e As EventArgs) Handles Reloj.Tick
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then
+                Dim campo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                Mensajes.Add(If(campo IsNot Nothing, CStr(campo.GetValue(f)), f.Text))
+                f.DialogResult = Respuesta
+            ElseIf TypeOf f Is frmAcceso AndAlso f.Visible Then
+                Dim a = CType(f, frmAcceso)
+                a.txtPassword.Text = If(Claves.Count > 0, Claves.Dequeue(), "")
+                a.btnLogin.PerformClick()
+            End If
+        Next
+    End Sub
+End Module

@@ -482,7 +482,7 @@ Public Class FrmArticulos
             Dim cmd2 As New SqlCommand(sql4, cnn2)
             cnn2.Open()
 
-            cmd2.Parameters.AddWithValue("@Capturo", VarUsuario)
+            cmd2.Parameters.AddWithValue("@Capturo", varUsuarioAcceso)
             cmd2.Parameters.AddWithValue("@Fecha", Fecha.Value)
             cmd2.Parameters.AddWithValue("@Tipo", Tipo.Text)
             cmd2.Parameters.AddWithValue("@Codigo", Codigo.Text)

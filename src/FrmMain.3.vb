@@ -231,7 +231,7 @@ Partial Public Class FrmMain
             ' The log entry is written before the screen is opened or brought forward, with empty
             ' Observaciones, so it is recorded on every granted access, including when the window
             ' was already open.
-            CreaBitacora(GlobalVariables.VarUsuario, "Usuarios", "Acceso", Observaciones)
+            CreaBitacora(GlobalVariables.varUsuarioAcceso, "Usuarios", "Acceso", Observaciones)
             If CheckForm(frmUsuarios) Then 'OK! form is already open
 
                 frmUsuarios.BringToFront()
@@ -258,7 +258,7 @@ Partial Public Class FrmMain
         frmAcceso.ShowDialog()
 
         If GlobalVariables.VarClaveOK Then
-            CreaBitacora(GlobalVariables.VarUsuario, "Control de Accesos", "Acceso", Observaciones)
+            CreaBitacora(GlobalVariables.varUsuarioAcceso, "Control de Accesos", "Acceso", Observaciones)
             If CheckForm(frmControlACC) Then 'OK! form is already open
                 frmControlACC.BringToFront()
                 frmControlACC.WindowState = FormWindowState.Normal

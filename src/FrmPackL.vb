@@ -1000,7 +1000,7 @@ Public Class FrmPackL
                         End Using
                     End Using
 
-                    CreaBitacora(VarNombreUsuario, "Packing List", "Eliminar Packing", Mensaje)
+                    CreaBitacora(varUsuarioAcceso, "Packing List", "Eliminar Packing", Mensaje)
 
                     Capturo.Text = ""
                     Call LimpiarCampos(Me)

@@ -175,8 +175,6 @@ Public Class FrmPersonalOP
             Dim cnn As New SqlConnection(cstring)
             Dim cmd As New SqlCommand(query, cnn)
             cnn.Open()
-            ' The stored Capturo comes from varUsuarioAcceso, while the box on screen shows
-            ' VarNombreUsuario.
             cmd.Parameters.AddWithValue("@Capturo", varUsuarioAcceso)
             cmd.Parameters.AddWithValue("@Fecha", Fecha.Value)
             cmd.Parameters.AddWithValue("@Nombre", Nombre.Text)
@@ -223,7 +221,7 @@ Public Class FrmPersonalOP
             PassReg = True
             LimpiarCampos(Me)
             Foto.Image = My.Resources.sin_fotos
-            Capturo.Text = VarNombreUsuario
+            Capturo.Text = varUsuarioAcceso
             btnGrabar.Enabled = True
             btnEliminar.Enabled = True
             save = True
@@ -327,7 +325,7 @@ Public Class FrmPersonalOP
                         cnn.Close()
                         ' The log entry is written only after the DELETE has run without an
                         ' exception.
-                        CreaBitacora(VarNombreUsuario, "Personal Operativo", "Eliminar Regisro", conten)
+                        CreaBitacora(varUsuarioAcceso, "Personal Operativo", "Eliminar Regisro", conten)
                         Capturo.Text = ""
                         LimpiarCampos(Me)
                         btnEliminar.Enabled = True

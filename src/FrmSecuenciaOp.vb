@@ -104,7 +104,7 @@ Public Class FrmSecuenciaOp
                     btnEliminar.Enabled = True
                     NoParte.Enabled = True
                     btnImprimir.Enabled = False
-                    Capturo.Text = VarNombreUsuario
+                    Capturo.Text = varUsuarioAcceso
 
                 Catch ex As Exception
                     MsgBox(ex.ToString)
@@ -185,7 +185,7 @@ Public Class FrmSecuenciaOp
                         conn.Close()
                         cmd = Nothing
 
-                        CreaBitacora(VarNombreUsuario, "Secuencia de Operaciones", "Eliminar Secuencia Opers.", msgRe)
+                        CreaBitacora(varUsuarioAcceso, "Secuencia de Operaciones", "Eliminar Secuencia Opers.", msgRe)
 
                         LimpiarCampos(Me)
                         DGV.DataSource = Nothing
@@ -230,7 +230,7 @@ Public Class FrmSecuenciaOp
                 cmd.Parameters.AddWithValue("@FechaMod", FechaMod.Text)
                 cmd.Parameters.AddWithValue("@Descripcion", Descripcion.Text)
                 cmd.Parameters.AddWithValue("@Cliente", Cliente.Text)
-                cmd.Parameters.AddWithValue("@Capturo", VarNombreUsuario)
+                cmd.Parameters.AddWithValue("@Capturo", varUsuarioAcceso)
                 cmd.Parameters.AddWithValue("@NoOpers", Op)
                 cmd.ExecuteNonQuery()
                 conn.Close()

@@ -68,7 +68,7 @@ Public Class Frmcombos
             Dim SqlCon As SqlConnection = New SqlConnection(cstring)
             Dim SqlCmd As SqlCommand = New SqlCommand(SqlStr, SqlCon)
             SqlCon.Open()
-            SqlCmd.Parameters.AddWithValue("@Capturo", VarUsuario)
+            SqlCmd.Parameters.AddWithValue("@Capturo", varUsuarioAcceso)
             SqlCmd.Parameters.AddWithValue("@Combo", Combo.Text)
             SqlCmd.Parameters.AddWithValue("@Codigo", Codigo.Text)
             SqlCmd.Parameters.AddWithValue("@Descripcion", Descripcion.Text)

@@ -37,7 +37,7 @@ Public Class frmAccesoConfig
                 ' When False, this prompt closes before frmConfig opens modally; when True, it
                 ' stays open behind the dialog and closes only after frmConfig returns.
                 If varConfig = False Then
-                    My.Forms.FrmMain.BtnRecepOC.BackColor = Drawing.Color.FromArgb(245, 97, 27)
+                    My.Forms.FrmMain.BtnITConfig.BackColor = Drawing.Color.FromArgb(245, 97, 27)
                     Me.Close()
                     My.Forms.frmConfig.ShowDialog()
                 ElseIf varConfig = True Then

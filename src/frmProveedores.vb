@@ -440,7 +440,7 @@ Public Class frmProveedores
             '-----------------------------------------------------------------------
             ' Parámetros de la Consulta
             '-----------------------------------------------------------------------
-            comm.Parameters.AddWithValue("@Capturo", VarUsuario)
+            comm.Parameters.AddWithValue("@Capturo", varUsuarioAcceso)
             comm.Parameters.AddWithValue("@Fecha", Me.Fecha.Value)
             comm.Parameters.AddWithValue("@Tipo", Tipo.Text)
             comm.Parameters.AddWithValue("@RazonSoc", RazonSoc.Text)

@@ -13,12 +13,13 @@ Module Program
     Public Const ClaveMaestra As String = "Renvaren2026"
 
     ''' <summary>Writes the user settings of an exe where Mono's settings provider reads them.</summary>
-    Public Sub EscribeSettings(exe As String)
+    Public Sub EscribeSettings(exe As String, Optional soloSiFalta As Boolean = False)
         Dim url = "file://" & Path.GetFullPath(exe)
         Dim hash = BitConverter.ToString(SHA1.Create().ComputeHash(Encoding.UTF8.GetBytes(url.Replace(" ", "%20")))).Replace("-", "").ToLowerInvariant()
         Dim company = Assembly.LoadFile(Path.GetFullPath(exe)).GetCustomAttribute(Of AssemblyCompanyAttribute)().Company
         Dim baseDir = If(Environment.GetEnvironmentVariable("XDG_DATA_HOME"), Path.Combine(Environment.GetEnvironmentVariable("HOME"), ".local", "share"))
         Dim dir = Path.Combine(baseDir, company, Path.GetFileName(exe) & "_Url_" & hash)
+        If soloSiFalta AndAlso File.Exists(Path.Combine(dir, "user.config")) Then Return
         Directory.CreateDirectory(dir)
         Dim valores As New Dictionary(Of String, String) From {{"ConnString", Conexion}, {"ConnStringLoc", Conexion}, {"MasterPass", ClaveMaestra},
             {"Empresa", "RENVAREN"}, {"LogoEmp", ""}}
@@ -35,7 +36,7 @@ Module Program
 
     <STAThread>
     Sub Main(args As String())
-        If args.Length = 2 AndAlso args(0) = "--settings" Then EscribeSettings(args(1)) : Return
+        If args.Length = 2 AndAlso args(0) = "--settings" Then EscribeSettings(args(1), True) : Return
         Thread.CurrentThread.CurrentCulture = New CultureInfo("es-MX")
         EscribeSettings(Assembly.GetEntryAssembly().Location)
         Dim filtro = If(args.Length > 0, args(0), "")
@@ -93,20 +94,38 @@ Public Module Dialogos
     Private WithEvents Reloj As Windows.Forms.Timer
 
     Public Sub Reiniciar()
-        Mensajes.Clear() : Claves.Clear() : Respuesta = DialogResult.OK
+        Mensajes.Clear() : Claves.Clear() : Respuesta = DialogResult.OK : Vistos.Clear()
+        If AlAbrirEvent IsNot Nothing Then
+            For Each d In AlAbrirEvent.GetInvocationList()
+                RemoveHandler AlAbrir, CType(d, AlAbrirEventHandler)
+            Next
+        End If
         If Reloj Is Nothing Then Reloj = New Windows.Forms.Timer With {.Interval = 30} : Reloj.Start()
     End Sub
 
+    ' Raised once for each form of the program that a job shows, so a test can act in it.
+    Public Event AlAbrir(f As Form)
+    Private ReadOnly Vistos As New HashSet(Of Form)
+
     Private Sub Reloj_Tick(sender As Object, e As EventArgs) Handles Reloj.Tick
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            If f.Visible AndAlso f.GetType().Assembly Is GetType(FrmMain).Assembly AndAlso Not TypeOf f Is frmAcceso AndAlso Not TypeOf f Is FrmMain AndAlso Vistos.Add(f) Then
+                ' Run outside the tick: Mono does not tick a timer again while its handler runs.
+                f.BeginInvoke(New Action(Sub() RaiseEvent AlAbrir(f)))
+            End If
             If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then
                 Dim campo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
                 Mensajes.Add(If(campo IsNot Nothing, CStr(campo.GetValue(f)), f.Text))
                 f.DialogResult = Respuesta
             ElseIf TypeOf f Is frmAcceso AndAlso f.Visible Then
                 Dim a = CType(f, frmAcceso)
-                a.txtPassword.Text = If(Claves.Count > 0, Claves.Dequeue(), "")
-                a.btnLogin.PerformClick()
+                If Vistos.Add(a) Then
+                    a.BeginInvoke(New Action(Sub()
+                                                 a.txtPassword.Text = If(Claves.Count > 0, Claves.Dequeue(), "")
+                                                 a.btnLogin.PerformClick()
+                                                 Vistos.Remove(a)
+                                             End Sub))
+                End If
             End If
         Next
     End Sub

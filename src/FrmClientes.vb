@@ -186,7 +186,7 @@ Public Class FrmClientes
 
         r = t.NewRow()
         r("Codigo") = "Contacto"
-        r("Descripcion") = "Contócto"
+        r("Descripcion") = "Contácto"
         t.Rows.Add(r)
 
         Me.bsCriterio.ComboBox.DataSource = t

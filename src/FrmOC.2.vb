@@ -337,7 +337,7 @@ Partial Public Class FrmOC
         CantFinal.Text = DSum("CantFinal", "OT", "NoPO='" & Replace(NoPO.Text, "'", "''") & "'")
         Scrap.Text = DSum("Scrap", "OT", "NoPO='" & Replace(NoPO.Text, "'", "''") & "'")
         Retrabajo.Text = DSum("Retrabajo", "OT", "NoPO='" & Replace(NoPO.Text, "'", "''") & "'")
-        Disponible.Text = DSum("Disonible", "OT", "NoPO='" & Replace(NoPO.Text, "'", "''") & "'")
+        Disponible.Text = DSum("Disponible", "OT", "NoPO='" & Replace(NoPO.Text, "'", "''") & "'")
         Embarcado.Text = DSum("Embarcado", "OT", "NoPO='" & Replace(NoPO.Text, "'", "''") & "'")
     End Sub
 

@@ -269,10 +269,8 @@ Public Class FrmPackL
             Me.NombreC.Text = textsplit(1)
             Me.NoPO.Text = VarNoPo
 
-            ' Both lookups read OC.DatosCliente, so the billing and shipping boxes get the same
-            ' text after the customer name.
             Dim VarRazonSoc As String = DLookup("DatosCliente", "OC", "NoPO='" & VarNoPo.Replace("'", "''") & "'")
-            Dim VarRazSoc As String = DLookup("DatosCliente", "OC", "NoPO='" & VarNoPo.Replace("'", "''") & "'")
+            Dim VarRazSoc As String = DLookup("DatosClienteEnvio", "OC", "NoPO='" & VarNoPo.Replace("'", "''") & "'")
 
             Me.DatosCliente.Text = Me.NombreC.Text & vbNewLine & VarRazonSoc
             Me.DatosClienteEnvio.Text = Me.NombreC.Text & vbNewLine & VarRazSoc

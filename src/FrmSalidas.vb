@@ -60,7 +60,7 @@ Public Class FrmSalidas
         TwoColCombo(Me.CboBusSal, "Salidas", "NoSalida", "CONCAT(NoSalida, '-',CargoA) AS DisplayText")
         '========== Si la pantalla se lanza desde la historia, se dispara la busqueda
         If SalFromHist = True Then
-            ReqFromHist = False
+            SalFromHist = False
             Call LimpiarCampos(Me) 'LIMPIA CAMPOS DEL FORM
             Call ActualizarForm(GlobalVariables.NoSalida)
             Exit Sub
@@ -255,7 +255,7 @@ Public Class FrmSalidas
         If VarClaveOK = True Then
             PassReg = True
 
-            EditRegReq = False 'VARIABLE BOOL TRUE = ACTIVA EL MODO DE EDICION
+            EditRegSal = False 'VARIABLE BOOL TRUE = ACTIVA EL MODO DE EDICION
             'PARA QUE NO ENTRE EN ESTATUS DE EDICION
             Call LimpiarCampos(Me) 'LIMPIA CAMPOS DEL FORM 
 

@@ -142,7 +142,7 @@ Public Class frmPedidos
 
         If VarClaveOK = True Then
             PassReg = True
-            EditRegReq = False
+            EditRegOCP = False
             LimpiarCampos(Me)
 
             DGVArticulos.DataSource = Nothing
@@ -772,9 +772,9 @@ Public Class frmPedidos
             MsgBox(ex.ToString)
         End Try
         If PrecioEncontrado <> CDbl(Precio.Text) Then
-            Dim udmc As String = BuscarCampo("UdmC", "Articulos", "Codigo", Codigo.Text)
-            Dim udmv As String = BuscarCampo("UdmV", "Articulos", "Codigo", Codigo.Text)
-            Dim piezas As Double = BuscarCampo("PiezasUni", "Articulos", "Codigo", Codigo.Text)
+            Dim udmc As String = BuscarCampo("UDM", "Articulos", "Codigo", Codigo.Text)
+            Dim udmv As String = BuscarCampo("UDMVta", "Articulos", "Codigo", Codigo.Text)
+            Dim piezas As Double = BuscarCampo("PiezasXuni", "Articulos", "Codigo", Codigo.Text)
 
             If udmc = udmv Then
                 ActualizaPreciosArticulo(CDbl(Precio.Text), CDbl(Precio.Text), Codigo.Text)
@@ -888,7 +888,7 @@ Public Class frmPedidos
         ElseIf Estatus.Text = "RECEPCIONADA" Then
             Estatus.Text = "RECEPCIONADA PARCIAL"
         ElseIf Estatus.Text = "RECEPCIONADA PARCIAL" Then
-            Estatus.Text = "CANCELADO"
+            Estatus.Text = "CANCELADA"
         ElseIf Estatus.Text = "CANCELADO" Then
             Estatus.Text = "ABIERTA"
         End If

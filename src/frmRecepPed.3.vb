@@ -341,7 +341,7 @@ Partial Public Class frmRecepPed
         Dim Comm As SqlCommand
         Try
             Using Conn = New SqlConnection(cstring)
-                SQLNL = "UPDATE RecepPedDet SET Linea = @Linea " & "WHERE IdPedido = @IdPedido And Id = @Id"
+                SQLNL = "UPDATE RecepPedDet SET Linea = @Linea " & "WHERE IdRecep = @IdPedido And Id = @Id"
                 Comm = New SqlCommand(SQLNL, Conn)
                 Conn.Open()
                 Comm.Parameters.AddWithValue("@Linea", NoLin)

@@ -40,7 +40,7 @@ Public Class SqlSession
                     End Using
                 Else
                     s.Run(chunk, New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase), w)
-                    If w.Buf.ToArray().Contains(CByte(&HAA)) AndAlso s.LastError IsNot Nothing Then Throw New Exception(s.LastError)
+                    If s.LastError IsNot Nothing Then Throw New Exception(s.LastError)
                 End If
             Next
         End If

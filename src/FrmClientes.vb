@@ -76,6 +76,7 @@ Public Class FrmClientes
         PathEncuesta.ForeColor = Color.Blue
         PathEncuesta.Font = New Font(PathEncuesta.Font, FontStyle.Underline)
         PathEncuesta.Cursor = Cursors.Hand
+        varReporteConsulta = 0
         CargarDGV()
         LlenaBusqueda()
         ' The fields are cleared after the grid loads, so no row's data starts in the capture

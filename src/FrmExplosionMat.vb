@@ -900,8 +900,7 @@ Public Class FrmExplosionMat
 
     ''' <summary>
     ''' Copies the row into the entry line and sets Linea, which makes btnAdd update this line and
-    ''' lets btnDel remove it. UdM, Costo and Total are not copied, and btnAdd rejects the line
-    ''' while any of them is empty.
+    ''' lets btnDel remove it.
     ''' </summary>
     Private Sub DGV_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DGV.CellContentDoubleClick
         'Datos partida seleccionada
@@ -911,7 +910,9 @@ Public Class FrmExplosionMat
             NoParteMP.Text = DGV.CurrentRow.Cells("NoParte").Value
             DescripcionMP.Text = DGV.CurrentRow.Cells("Descripcion").Value
             Cantidad.Text = DGV.CurrentRow.Cells("Cantidad").Value
-
+            UdM.Text = DGV.CurrentRow.Cells("UDM").Value
+            Costo.Text = CDbl(DGV.CurrentRow.Cells("Costo").Value).ToString("C2")
+            Total.Text = CDbl(DGV.CurrentRow.Cells("Total").Value).ToString("C2")
 
         Catch ex As Exception
             MsgBox(ex.ToString)

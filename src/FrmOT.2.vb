@@ -300,7 +300,7 @@ Partial Public Class FrmOT
                             ' ==================================================
                             GuardaCBImagen(ULTIDOT, ULTIDOT, "OT", "CBNoOT")
                             GuardaCBImagen(Trim(NoParte.Text), ULTIDOT, "OT", "CBNoParte")
-                            GuardaCBImagen(ULTIDOT, ULTIDOT, "OT", "CBCant")
+                            GuardaCBImagen(DatoLote, ULTIDOT, "OT", "CBCant")
 
                             '==================================================
                             '       GENERAR DETALLE DE LA OT

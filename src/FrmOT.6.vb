@@ -37,6 +37,7 @@ Partial Public Class FrmOT
                 Cliente.Text = DR("Cliente")
                 FechaReq.Value = DR("FechaReq")
                 Cantidad.Text = DR("Cantidad")
+                Cant = Cantidad.Text
                 Dibujo.Text = DR("Dibujo")
                 Revision.Text = DR("Revision")
                 Comentarios.Text = DR("Notas")

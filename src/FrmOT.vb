@@ -127,6 +127,7 @@ Partial Public Class FrmOT
                 Cliente.Text = reader.Item("Cliente")
                 FechaReq.Value = reader.Item("FechaReq")
                 Cantidad.Text = reader.Item("Cantidad")
+                Cant = Cantidad.Text
                 Dibujo.Text = reader.Item("Dibujo")
                 Revision.Text = reader.Item("Revision")
                 Comentarios.Text = reader.Item("Notas")

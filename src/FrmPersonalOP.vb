@@ -392,7 +392,7 @@ Public Class FrmPersonalOP
         BindingSource1.Filter = Busq & " like '%" & bsFiltro.Text.Replace("'", "''") & "%'"
     End Sub
     Private Sub Nombre_Validated(sender As Object, e As EventArgs) Handles Nombre.Validated
-        If save = False Then
+        If save = False And PassReg = False Then
             ' Validated fires when focus leaves the field. Without a capture started by Nuevo, the
             ' typed text is discarded.
             MsgBox("Atención! para empezar a capturar haga click en el boton NUEVO,... Boton Guardar DESHABILITADO")
@@ -400,7 +400,7 @@ Public Class FrmPersonalOP
         End If
     End Sub
     Private Sub NoReloj_Validated(sender As Object, e As EventArgs) Handles NoReloj.Validated
-        If save = False Then
+        If save = False And PassReg = False Then
             MsgBox("Atención! para empezar a capturar haga click en el boton NUEVO,... Boton Guardar DESHABILITADO")
             NoReloj.Text = ""
         End If

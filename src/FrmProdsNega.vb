@@ -135,8 +135,9 @@ Public Class FrmProdsNega
         If VarClaveOK Then
             VarOrigenAjuste = "Articulos"
             PassRegAjuste = True
-            ' Showing then hiding makes the adjustment form load before its fields are filled. Its
-            ' load step then runs before the values below are set, not after.
+            ' Showing then hiding makes the adjustment form load, which reads the article from VarCodigo,
+            ' before the values below are set.
+            VarCodigo = CodArt
             FrmAjustesProd.Show()
             FrmAjustesProd.Hide()
             FrmAjustesProd.TipoAjuste.Text = "AJUSTE POSITIVO"

@@ -678,9 +678,7 @@ TipoProducto=@TipoProducto, Dibujo=@Dibujo, Revision=@Revision, Costo=@Costo, Mo
     End Sub
 
     Private Sub NoParteMP_Validated(sender As Object, e As EventArgs) Handles NoParteMP.Validated
-        ' This checks only save, not PassReg. While a record loaded by Edit is open (save False),
-        ' leaving this box shows the message and clears it.
-        If save = False Then
+        If save = False And PassReg = False Then
             MsgBox("Atención! para empezar a capturar haga click en el boton NUEVO,... Boton Guardar DESHABILITADO")
             NoParteMP.Text = ""
         Else

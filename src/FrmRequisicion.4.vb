@@ -208,10 +208,10 @@ Partial Public Class FrmRequisicion
     Private Sub AdminCompras_KeyDown(sender As Object, e As KeyEventArgs) Handles AdminCompras.KeyDown
         If e.KeyCode = 13 Then
             VarClaveOK = ObtenerClave("Admin. Compras", AdminCompras.Text)
-            varUsuarioAcceso = DLookup("Usuario", "Claves", "Clave='" & Replace(AdminCompras.Text, "'", "''") & "' and Opcion='Admin. Compras'") 'DATO AGREGADO ACCESO POR USUARIO PARA RUTINA CORREO REQUISICION**
-            Capturo.Text = varUsuarioAcceso
-            QryInsUpDel("UPDATE Req SET Capturo ='" & Replace(Capturo.Text, "'", "''") & "' WHERE NoReq=" & NoReq.Text & "")
             If VarClaveOK = True Then
+                varUsuarioAcceso = DLookup("Usuario", "Claves", "Clave='" & Replace(AdminCompras.Text, "'", "''") & "' and Opcion='Admin. Compras'") 'DATO AGREGADO ACCESO POR USUARIO PARA RUTINA CORREO REQUISICION**
+                Capturo.Text = varUsuarioAcceso
+                QryInsUpDel("UPDATE Req SET Capturo ='" & Replace(Capturo.Text, "'", "''") & "' WHERE NoReq=" & NoReq.Text & "")
                 BtnEliminar.Enabled = True
                 BtnGrabar.Enabled = True
                 btnImprimir.Enabled = True
@@ -332,10 +332,10 @@ Partial Public Class FrmRequisicion
             If e.KeyCode = 13 Then
                 'PRE-AUTORIZAR REQUISICION 
                 VarClaveOK = ObtenerClave("Pre-Autorizar Requisiciones", ClavePre.Text)
-                varUsuarioAcceso = DLookup("Usuario", "Claves", "Clave='" & Replace(ClavePre.Text, "'", "''") & "' and Opcion='Pre-Autorizar Requisiciones'") 'DATO AGREGADO ACCESO POR USUARIO PARA RUTINA CORREO REQUISICION**
-                NombrePre.Text = varUsuarioAcceso
-                QryInsUpDel("UPDATE Req SET NombrePre ='" & Replace(NombrePre.Text, "'", "''") & "' WHERE NoReq=" & NoReq.Text & "")
                 If VarClaveOK = True Then
+                    varUsuarioAcceso = DLookup("Usuario", "Claves", "Clave='" & Replace(ClavePre.Text, "'", "''") & "' and Opcion='Pre-Autorizar Requisiciones'") 'DATO AGREGADO ACCESO POR USUARIO PARA RUTINA CORREO REQUISICION**
+                    NombrePre.Text = varUsuarioAcceso
+                    QryInsUpDel("UPDATE Req SET NombrePre ='" & Replace(NombrePre.Text, "'", "''") & "' WHERE NoReq=" & NoReq.Text & "")
                     CboPre.Enabled = True
                     MotivoPre.Enabled = True
                     VarActivoCorreo = True
@@ -356,10 +356,10 @@ Partial Public Class FrmRequisicion
             If e.KeyCode = 13 Then
                 'AUTORIZAR REQUISICION 
                 VarClaveOK = ObtenerClave("Autorizar Requisiciones", ClaveAut.Text)
-                varUsuarioAcceso = DLookup("Usuario", "Claves", "Clave='" & Replace(ClaveAut.Text, "'", "''") & "' and Opcion='Autorizar Requisiciones'") 'DATO AGREGADO ACCESO POR USUARIO PARA RUTINA CORREO REQUISICION**
-                NombreAut.Text = varUsuarioAcceso
-                QryInsUpDel("UPDATE Req SET NombreAut ='" & Replace(NombreAut.Text, "'", "''") & "' WHERE NoReq=" & NoReq.Text & "")
                 If VarClaveOK = True Then
+                    varUsuarioAcceso = DLookup("Usuario", "Claves", "Clave='" & Replace(ClaveAut.Text, "'", "''") & "' and Opcion='Autorizar Requisiciones'") 'DATO AGREGADO ACCESO POR USUARIO PARA RUTINA CORREO REQUISICION**
+                    NombreAut.Text = varUsuarioAcceso
+                    QryInsUpDel("UPDATE Req SET NombreAut ='" & Replace(NombreAut.Text, "'", "''") & "' WHERE NoReq=" & NoReq.Text & "")
                     CboAut.Enabled = True
                     MotivoAut.Enabled = True
                     VarActivoCorreo = True

@@ -70,6 +70,7 @@ Partial Public Class FrmRequisicion
         If MsgBox("Requisicion RECHAZADA, Desea enviar notificación al solicitante?", MsgBoxStyle.YesNo, "Mensaje del Sistema") = vbYes Then
             Dim split As String() = Solicitante.Text.Split(New Char() {"-"c})
             BuzonCompleto = DLookup("email", "Departamentos", "Nombre = '" & split(0).Replace("'", "''") & "'")
+            VarNombreForm = "Requisición"
             FrmMailAviso.Show()
             FrmMailAviso.Hide()
             FrmMailAviso.Para.Text = ""

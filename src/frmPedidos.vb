@@ -873,6 +873,7 @@ Public Class frmPedidos
         frmMail.Adjunto1.Text = "C:\GARVETOR-SFT\PDFs\OrdenC-" & NoPedido.Text & SeparaProv(0) & ".pdf"
         Dim Mensaje As String = "Buen dia estimado proveedor, adjunto al presente Orden de Compra. " + vbNewLine + vbNewLine + vbNewLine + "Depto. de Compras" + vbNewLine + "EMPRESA EJEMPLO S.A." & vbNewLine & "Tel oficina: 555 000 0000" & (vbNewLine + vbNewLine) & "PD. Por favor responda este correo a la cuenta de: compras@empresa.example, si no puede ver este documento adjunto favor de bajar el Acrobat Reader"
         frmMail.Mensaje.Text = Mensaje
+        VarEmailEstatus = False
         frmMail.ShowDialog()
         If VarEmailEstatus = True Then
             QryInsUpDel("UPDATE Pedidos SET Estatus ='ENVIADO MAIL' WHERE NoPedido=" & CInt(NoPedido.Text) & "")
@@ -1036,7 +1037,7 @@ Public Class frmPedidos
 
         BuzonCompleto = correosSinRepetidos
         '----------------FIN REQUISITORES PARA ENVIO DE MAIL-------------------------------
-
+        VarNombreForm = "Orden de Compra"
         FrmMailAviso.Show()
         FrmMailAviso.Hide()
 

@@ -77,6 +77,7 @@ Partial Public Class frmRecepPed
 
                 NoRecep.Text = dr("NoRecep")
                 NoPedido.Text = dr("NoPedido")
+                VarNoOC = dr("NoPedido")
                 NoReq.Text = dr("NoReq")
                 Fecha.Value = CDate(dr("Fecha"))
                 Proveedor.Text = dr("Proveedor")
@@ -97,9 +98,9 @@ Partial Public Class frmRecepPed
                 TotalB.Text = dr("TotalB")
                 PDFArchivo.Text = dr("PDFArchivo")
                 XMLArchivo.Text = dr("XMLArchivo")
-                ' PrcIVA is stored as a fraction, so "P0" shows 0.16 as "16 %". The currency
+                ' PrcIVA is stored and shown as a fraction (0.16), as CargaDatosOC shows it. The currency
                 ' fields use "C2", which follows the current culture.
-                PrcIVA.Text = Convert.ToDouble(dr("PrcIVA")).ToString("P0")
+                PrcIVA.Text = Convert.ToDouble(dr("PrcIVA"))
                 Moneda.Text = dr("Moneda")
                 SubTotal.Text = Convert.ToDouble(dr("Subtotal")).ToString("C2")
                 Iva.Text = Convert.ToDouble(dr("Iva")).ToString("C2")

@@ -322,6 +322,7 @@ Partial Public Class frmRecepPed
 
                     NoRecep.Text = dr("NoRecep")
                     NoPedido.Text = dr("NoPedido")
+                    VarNoOC = dr("NoPedido")
                     NoReq.Text = dr("NoReq")
                     Fecha.Value = dr("Fecha")
                     Proveedor.Text = dr("Proveedor")
@@ -344,7 +345,7 @@ Partial Public Class frmRecepPed
                     PDFArchivo.Text = dr("PDFArchivo")
                     XMLArchivo.Text = dr("XMLArchivo")
                     Dim VarPrcIVA As Double = Convert.ToDouble(dr("PrcIVA")) 'SE RECIBE COMO UN DECIMAL EN EL SISTEMA, EN EL MER UN ENTERO
-                    PrcIVA.Text = VarPrcIVA.ToString("P0")
+                    PrcIVA.Text = VarPrcIVA
                     Moneda.Text = dr("Moneda")
                     Dim VarSubtotal As Double = Convert.ToDouble(dr("Subtotal")) 'SE RECIBE COMO UN DECIMAL EN EL SISTEMA
                     SubTotal.Text = VarSubtotal.ToString("C2")

@@ -52,7 +52,7 @@ Module Program
                     Dim causa = ex.InnerException
                     While causa.InnerException IsNot Nothing : causa = causa.InnerException : End While
                     Console.WriteLine("FAIL " & m.Name & ": " & ex.InnerException.Message & If(causa Is ex.InnerException, "", " / " & causa.Message))
-                    Console.WriteLine(ex.InnerException.StackTrace)
+                    Console.WriteLine(causa.StackTrace)
                 End Try
             Next
         Next
@@ -129,4 +129,38 @@ Public Module Dialogos
             End If
         Next
     End Sub
+End Module
+
+''' <summary>What a user does besides clicking: keys, the forms a job opens, the report it shows.</summary>
+Public Module Ayudas
+    Public Sub Tecla(control As Object, k As Keys)
+        control.GetType().GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {New KeyEventArgs(k)})
+    End Sub
+
+    ''' <summary>A click on a control that has no PerformClick (PictureBox, Label).</summary>
+    Public Sub Clic(control As Control)
+        control.GetType().GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {EventArgs.Empty})
+    End Sub
+
+    Public Sub Valida(control As Control)
+        control.GetType().GetMethod("OnValidated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>Runs accion in the first form of type T that the job shows, modal or not.</summary>
+    Public Sub Cuando(Of T As Form)(accion As Action(Of T))
+        Dim hecho = False
+        AddHandler Dialogos.AlAbrir, Sub(f As Form)
+                                         If TypeOf f Is T AndAlso Not hecho Then hecho = True : accion(CType(f, T))
+                                     End Sub
+    End Sub
+
+    Public Function Abierta(Of T As Form)() As T
+        Application.DoEvents()
+        Return Application.OpenForms.OfType(Of T)().LastOrDefault()
+    End Function
+
+    ''' <summary>The rows the report viewer of a form was handed.</summary>
+    Public Function Datos(visor As Microsoft.Reporting.WinForms.ReportViewer, Optional i As Integer = 0) As DataTable
+        Return CType(visor.LocalReport.DataSources(i).Value, DataTable)
+    End Function
 End Module

@@ -62,3 +62,18 @@ Public Module PruebasAdmin
         Cierto(ObtenerClave("Catálogo de Clientes", "Cli-7"), "la nueva clave abre su opción")
     End Sub
 End Module
+
+Public Module PruebasFormas
+    Public Sub PruebaCadaFormaSeConstruye()
+        Dim fallas As New List(Of String)
+        For Each t In GetType(FrmMain).Assembly.GetTypes().Where(Function(x) GetType(Form).IsAssignableFrom(x) AndAlso Not x.IsAbstract)
+            Try
+                Using f = CType(Activator.CreateInstance(t), Form)
+                End Using
+            Catch ex As Exception
+                fallas.Add(t.Name & ": " & If(ex.InnerException, ex).Message)
+            End Try
+        Next
+        Cierto(fallas.Count = 0, String.Join("; ", fallas))
+    End Sub
+End Module

@@ -12,6 +12,27 @@ Public Module PruebasModulo
         Igual("2", CStr(DCount("Id", "CatCategoria", "Id>0")), "DCount")
         Dim maxId = CInt(Sql("SELECT MAX(Id) FROM CatCategoria").Rows(0)(0))
         Igual(maxId, CInt(DMax("Id", "CatCategoria")), "DMax")
+        Sql("DELETE FROM ExplosionMatD WHERE IdReg IN (7, 8)")
+        Sql("INSERT INTO ExplosionMatD (IdReg, Linea, Total) VALUES (7, 1, 15.25), (7, 2, 4.5), (8, 5, 1)")
+        Igual(19.75, DSum("Total", "ExplosionMatD", "IdReg=7"), "DSum")
+        Igual(2.0, DMaxCriterio("Linea", "ExplosionMatD", "IdReg=7"), "DMaxCriterio")
+        Igual(0.0, DMaxCriterio("Linea", "ExplosionMatD", "IdReg=9"), "DMaxCriterio sin filas")
+    End Sub
+
+    Public Sub PruebaCatalogoConSqlCommandBuilder()
+        Sql("DELETE FROM CatUdM")
+        Sql("INSERT INTO CatUdM (Concepto) VALUES ('PIEZA'), ('LITRO')")
+        Using cn As New SqlConnection(GlobalVariables.cstring), da As New SqlDataAdapter("SELECT * FROM CatUdM ORDER BY id", cn)
+            Dim ds As New DataSet
+            da.Fill(ds)
+            Dim t = ds.Tables(0)
+            t.Rows(0)("Concepto") = "PZA"
+            t.Rows(1).Delete()
+            t.Rows.Add(Nothing, "KG")
+            Dim cb As New SqlCommandBuilder(da)
+            da.Update(ds.GetChanges())
+        End Using
+        Igual("KG,PZA", String.Join(",", Sql("SELECT Concepto FROM CatUdM ORDER BY Concepto").Rows.Cast(Of DataRow).Select(Function(r) r(0))), "alta, cambio y baja guardados")
     End Sub
 
     Public Sub PruebaScopeIdentityYTransaccion()

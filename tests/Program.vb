@@ -142,6 +142,13 @@ Public Module Ayudas
         control.GetType().GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {EventArgs.Empty})
     End Sub
 
+    ''' <summary>A double click on a grid row, as the user picks a record.</summary>
+    Public Sub DobleClic(dgv As DataGridView, fila As Integer, Optional evento As String = "OnCellContentDoubleClick")
+        Dim col = dgv.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.Visible).Index
+        dgv.CurrentCell = dgv.Rows(fila).Cells(col)
+        dgv.GetType().GetMethod(evento, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(dgv, {New DataGridViewCellEventArgs(col, fila)})
+    End Sub
+
     Public Sub Valida(control As Control)
         control.GetType().GetMethod("OnValidated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {EventArgs.Empty})
     End Sub

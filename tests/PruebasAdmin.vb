@@ -61,6 +61,61 @@ Public Module PruebasAdmin
         Igual("Ana López", Sql("SELECT Usuario FROM BitacoraRegs WHERE Pantalla='Control de Accesos' AND Accion='Acceso'").Rows(0)(0), "bitácora del acceso")
         Cierto(ObtenerClave("Catálogo de Clientes", "Cli-7"), "la nueva clave abre su opción")
     End Sub
+
+    Public Sub PruebaUsuariosAltaConfirmacionYBaja()
+        Clave("Acceso a Usuarios", "Usr-1")
+        Sql("DELETE FROM Usuarios") : Sql("DELETE FROM BitacoraRegs")
+        Sql("INSERT INTO claves (Usuario, Clave, Opcion, Vencimiento) VALUES ('Luis Mora', 'x1', 'Catálogo de Clientes', '2099-12-31')")
+        Dim m = Principal()
+        Cuando(Of frmUsuarios)(Sub(u)
+                                   u.btnNuevo.PerformClick()
+                                   u.Nombre.Text = "Luis Mora" : u.Usuario.Text = "lmora" : u.Nivel.Text = "2"
+                                   u.Departamento.Text = "Compras" : u.Email.Text = "lmora@empresa.example"
+                                   u.Password.Text = "Abc-1" : u.RePassword.Text = "abc-1"
+                                   u.btnGrabar.PerformClick()
+                                   u.RePassword.Text = "Abc-1"
+                                   u.btnGrabar.PerformClick()
+                                   u.Nivel.Text = "3"
+                                   u.btnGrabar.PerformClick()
+                                   Igual("3", Sql("SELECT Nivel FROM Usuarios WHERE Usuario='lmora'").Rows(0)(0), "usuario editado")
+                                   Dialogos.Respuesta = DialogResult.Yes
+                                   u.btnNuevo.PerformClick()
+                                   DobleClic(u.DGVProve, 0)
+                                   u.btnEliminar.PerformClick()
+                                   u.Close()
+                               End Sub)
+        Dialogos.Claves.Enqueue("Usr-1")
+        m.BtnIT.PerformClick()
+        m.BtnITUsuarios.PerformClick()
+        Cierto(Dialogos.Mensajes.Any(Function(x) x.Contains("PASSWORDS NO COINCIDEN")), "confirmación distinta rechazada")
+        Igual(0, Sql("SELECT * FROM Usuarios").Rows.Count, "usuario eliminado")
+        Igual(0, Sql("SELECT * FROM claves WHERE Usuario='Luis Mora'").Rows.Count, "sus claves se van con él")
+        Igual(1, Sql("SELECT * FROM BitacoraRegs WHERE Pantalla='Usuarios'").Rows.Count, "acceso en la bitácora")
+    End Sub
+
+    Public Sub PruebaConfiguracionConClaveMaestra()
+        Dim m = Principal()
+        Dim mostrada = ""
+        Cuando(Of frmAccesoConfig)(Sub(a)
+                                       a.txtPassword.Text = "otra"
+                                       a.btnLogin.PerformClick()
+                                       a.txtPassword.Text = ClaveMaestra
+                                       a.btnLogin.PerformClick()
+                                   End Sub)
+        Cuando(Of frmConfig)(Sub(c)
+                                 mostrada = c.ConnString.Text
+                                 c.Empresa.Text = "Renvaren Norte"
+                                 c.btnGuardar.PerformClick()
+                             End Sub)
+        m.BtnIT.PerformClick()
+        m.BtnITConfig.PerformClick()
+        Cierto(Dialogos.Mensajes.Any(Function(x) x.Contains("Contraseña Inválidos")), "clave maestra errónea rechazada")
+        Igual(Conexion, mostrada, "frmConfig muestra la conexión")
+        Global.RENVAREN.My.MySettings.Default.Reload()
+        Igual("Renvaren Norte", Desencriptar(Global.RENVAREN.My.MySettings.Default.Empresa), "guardada cifrada en user.config")
+        EscribeSettings(Reflection.Assembly.GetEntryAssembly().Location)
+        Global.RENVAREN.My.MySettings.Default.Reload()
+    End Sub
 End Module
 
 Public Module PruebasFormas

@@ -107,3 +107,108 @@ Public Module PruebasProductos
         p.Dispose()
     End Sub
 End Module
+
+Public Module PruebasSecuencias
+    Public Sub ProductoBase(noParte As String, Optional costoMP As Double = 120, Optional rendimiento As Integer = 8, Optional costo As Double = 25)
+        Sql("DELETE FROM Productos WHERE NoParte=@p0", noParte)
+        Sql("INSERT INTO Productos (NoParte, Descripcion, Cliente, Revision, UDM, Costo, NoParteMP, DescripcionMP, TipoMaterial, Meds, UDMMP, Rendimiento, CostoMP, Dibujo) " &
+            "VALUES (@p0, CONCAT('Pieza ', @p0), 'Aceros del Norte SA', 'B', 'PZA', @p3, 'AC-1018', 'Barra acero 1018', 'Acero', '1 in', 'KG', @p2, @p1, '')", noParte, costoMP, rendimiento, costo)
+    End Sub
+
+    Public Sub PruebaSecuenciaPasosRenumeraInspeccionEImpresion()
+        Sql("DELETE FROM SecuenciaOpMaster") : Sql("DELETE FROM SecuenciaOpDet") : Sql("DELETE FROM InspeccionProc") : Sql("DELETE FROM InspeccionProcDet") : Sql("DELETE FROM CatOperaciones")
+        Sql("INSERT INTO CatOperaciones (Clave, Operacion) VALUES (10, 'Torneado'), (20, 'Fresado'), (30, 'Rectificado')")
+        ProductoBase("BR-100")
+        Clave("Edición Secuencia de Operaciones", "Seq-1")
+        Clave("Inspección de Procesos", "Insp-1")
+        Dim m = Principal()
+        m.BtnManufactura.PerformClick()
+        m.btnSecuenciaOp.PerformClick()
+        Dim s = Abierta(Of FrmSecuenciaOp)()
+        Dialogos.Claves.Enqueue("Seq-1")
+        s.btnNuevo.PerformClick()
+        s.NoParte.Text = "BR-100"
+        Tecla(s.NoParte, Keys.Enter)
+        Igual("Pieza BR-100", s.Descripcion.Text, "datos de la parte")
+        For Each op In {"10", "20", "30"}
+            s.Operacion.Text = op : s.Especificaciones.Text = "Spec " & op : s.Maquina.Text = "M-" & op : s.STD.Text = "5"
+            s.Costeo.Text = If(op = "30", "", "12.5")
+            s.btnAdd.PerformClick()
+        Next
+        Cierto(Dialogos.Mensajes.Any(Function(x) x.Contains("es obligatorio")), "paso sin costeo rechazado")
+        s.Costeo.Text = "12.5" : s.btnAdd.PerformClick()
+        DobleClic(s.DGV, 1)
+        s.btnDel.PerformClick()
+        Igual("1:10:Torneado,2:30:Rectificado", String.Join(",", Sql("SELECT Secuencia, Operacion, DescOperacion FROM SecuenciaOpDet ORDER BY Secuencia").Rows.Cast(Of DataRow).Select(Function(r) r(0) & ":" & r(1) & ":" & r(2))), "pasos renumerados")
+        s.btnGrabar.PerformClick()
+        Igual("BR-100|2", String.Join("|", Sql("SELECT NoParte, NoOpers FROM SecuenciaOpMaster").Rows(0).ItemArray), "secuencia guardada")
+
+        DobleClic(s.DGV, 1)
+        s.btnCrearInsp.PerformClick()
+        Dim i = Abierta(Of FrmInspeccionProcesos)()
+        Igual("30*Rectificado*Spec 30", i.Operacion.Text, "plan creado para el paso")
+        i.Inspeccion.Text = "Diámetro" : i.Minima.Text = "9.98" : i.Nominal.Text = "10" : i.Maxima.Text = "10.02"
+        i.btnAdd.PerformClick()
+        i.btnGrabar.PerformClick()
+        Dim idInsp = Sql("SELECT Id FROM InspeccionProc").Rows(0)(0)
+        Igual(idInsp, Sql("SELECT NoInspeccion FROM SecuenciaOpDet WHERE Secuencia=2").Rows(0)(0), "el paso enlaza su inspección")
+        Igual("30-Rectificado|Diámetro", String.Join("|", Sql("SELECT Operacion, Inspeccion FROM InspeccionProcDet").Rows(0).ItemArray), "línea de inspección")
+        Dim lineas = -1
+        Cuando(Of frmRepUniHMan)(Sub(r)
+                                     lineas = Datos(r.RPVDatos, 1).Rows.Count
+                                     r.Close()
+                                 End Sub)
+        i.btnImprimir.PerformClick()
+        Igual(1, lineas, "impresión de la inspección")
+        i.Dispose()
+
+        Dim pasos = -1
+        Cuando(Of frmRepUniVMan)(Sub(r)
+                                     pasos = Datos(r.RPVDatos, 1).Rows.Count
+                                     r.Close()
+                                 End Sub)
+        s.btnImprimir.PerformClick()
+        Igual(2, pasos, "impresión de la secuencia")
+        s.Dispose()
+    End Sub
+End Module
+
+Public Module PruebasExplosion
+    Public Sub PruebaExplosionMaterialesCostoPorPiezaYEdicion()
+        Sql("DELETE FROM ExplosionMat") : Sql("DELETE FROM ExplosionMatD")
+        ProductoBase("BR-100")
+        ProductoBase("TP-5", costo:=4.5)
+        Clave("Explosión de Materiales", "Bom-1")
+        Dim m = Principal()
+        m.BtnManufactura.PerformClick()
+        m.BtnBoms.PerformClick()
+        Dim x = Abierta(Of FrmExplosionMat)()
+        Dialogos.Claves.Enqueue("Bom-1")
+        x.btnNuevo.PerformClick()
+        x.NoParte.Text = "BR-100"
+        Tecla(x.NoParte, Keys.Enter)
+        Igual("AC-1018", x.NoParteMP.Text, "materia prima primaria precargada")
+        x.Cantidad.Text = "1" : Tecla(x.Cantidad, Keys.Enter)
+        x.btnAdd.PerformClick()
+        x.NoParteMP.Text = "TP-5" : Tecla(x.NoParteMP, Keys.Enter)
+        x.btnAdd.PerformClick()
+        Cierto(Dialogos.Mensajes.Any(Function(t) t.Contains("es obligatorio")), "línea sin cantidad rechazada")
+        x.Cantidad.Text = "1" : Tecla(x.Cantidad, Keys.Enter)
+        x.btnAdd.PerformClick()
+        Igual(19.5, CDbl(x.CostoPP.Text), "costo por pieza 120/8 + 4.50")
+        DobleClic(x.DGV, 1)
+        x.Cantidad.Text = "2" : Tecla(x.Cantidad, Keys.Enter)
+        x.btnAdd.PerformClick()
+        Igual("1:AC-1018:15,2:TP-5:9", String.Join(",", Sql("SELECT Linea, NoParte, Total FROM ExplosionMatD ORDER BY Linea").Rows.Cast(Of DataRow).Select(Function(r) r(0) & ":" & r(1) & ":" & CDbl(r(2)))), "línea editada")
+        x.btnGrabar.PerformClick()
+        Igual(24.0, CDbl(Sql("SELECT CostoPP FROM ExplosionMat").Rows(0)(0)), "costo por pieza guardado")
+        Dim lineas = -1
+        Cuando(Of frmRepUniVMan)(Sub(r)
+                                     lineas = Datos(r.RPVDatos, 1).Rows.Count
+                                     r.Close()
+                                 End Sub)
+        x.btnImprimir.PerformClick()
+        Igual(2, lineas, "impresión del BOM")
+        x.Dispose()
+    End Sub
+End Module

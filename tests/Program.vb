@@ -42,6 +42,13 @@ Module Program
         Dim filtro = If(args.Length > 0, args(0), "")
         For Each t In GetType(Program).Assembly.GetTypes()
             For Each m In t.GetMethods(BindingFlags.Public Or BindingFlags.Static).Where(Function(x) x.Name.StartsWith("Prueba") AndAlso x.Name.Contains(filtro))
+                ' A job left waiting in a dialog nobody answers ends the run instead of hanging it.
+                Dim nombre = m.Name
+                Dim vigia As New Timer(Sub()
+                                           Console.WriteLine("FAIL " & nombre & ": sin respuesta; ventanas abiertas: " & String.Join(", ", Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Visible).Select(Function(f) f.GetType().Name & " """ & f.Text & """")))
+                                           Console.WriteLine(Passed & " passed, " & (Failed + 1) & " failed")
+                                           Environment.Exit(1)
+                                       End Sub, Nothing, 90000, Timeout.Infinite)
                 Try
                     Dialogos.Reiniciar()
                     m.Invoke(Nothing, Nothing)
@@ -54,6 +61,7 @@ Module Program
                     Console.WriteLine("FAIL " & m.Name & ": " & ex.InnerException.Message & If(causa Is ex.InnerException, "", " / " & causa.Message))
                     Console.WriteLine(causa.StackTrace)
                 End Try
+                vigia.Dispose()
             Next
         Next
         Console.WriteLine(Passed & " passed, " & Failed & " failed")
@@ -111,7 +119,9 @@ Public Module Dialogos
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
             If f.Visible AndAlso f.GetType().Assembly Is GetType(FrmMain).Assembly AndAlso Not TypeOf f Is frmAcceso AndAlso Not TypeOf f Is FrmMain AndAlso Vistos.Add(f) Then
                 ' Run outside the tick: Mono does not tick a timer again while its handler runs.
-                f.BeginInvoke(New Action(Sub() RaiseEvent AlAbrir(f)))
+                f.BeginInvoke(New Action(Sub()
+                                             If f.Visible Then RaiseEvent AlAbrir(f) Else Vistos.Remove(f)
+                                         End Sub))
             End If
             If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then
                 Dim campo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)

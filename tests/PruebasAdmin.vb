@@ -13,6 +13,12 @@ Public Module PruebasAdmin
         Return f
     End Function
 
+    ''' <summary>Opens a menu entry as a user does: its group first when the entry is hidden.</summary>
+    Public Sub Menu(grupo As Button, entrada As Button)
+        If Not entrada.Visible Then grupo.PerformClick()
+        entrada.PerformClick()
+    End Sub
+
     Public Sub PruebaInicioMuestraMenu()
         Dim f = Principal()
         Cierto(f.BtnManufactura.Visible AndAlso f.BtnCompras.Visible AndAlso f.BtnIT.Visible, "menú lateral visible")
@@ -53,8 +59,7 @@ Public Module PruebasAdmin
                                          End If
                                      End Sub
         Dialogos.Claves.Enqueue("Admin#1")
-        f.BtnIT.PerformClick()
-        f.BtnITControlAcc.PerformClick()
+        Menu(f.BtnIT, f.BtnITControlAcc)
         Cierto(abierto IsNot Nothing, "frmControlACC abierto")
         Igual(1, Sql("SELECT * FROM claves WHERE Opcion='Catálogo de Clientes' AND Clave='Cli-7'").Rows.Count, "clave guardada")
         Cierto(Dialogos.Mensajes.Any(Function(m) m.Contains("Falta uno de los campos")), "campo vacío rechazado")
@@ -85,8 +90,7 @@ Public Module PruebasAdmin
                                    u.Close()
                                End Sub)
         Dialogos.Claves.Enqueue("Usr-1")
-        m.BtnIT.PerformClick()
-        m.BtnITUsuarios.PerformClick()
+        Menu(m.BtnIT, m.BtnITUsuarios)
         Cierto(Dialogos.Mensajes.Any(Function(x) x.Contains("PASSWORDS NO COINCIDEN")), "confirmación distinta rechazada")
         Igual(0, Sql("SELECT * FROM Usuarios").Rows.Count, "usuario eliminado")
         Igual(0, Sql("SELECT * FROM claves WHERE Usuario='Luis Mora'").Rows.Count, "sus claves se van con él")
@@ -107,8 +111,7 @@ Public Module PruebasAdmin
                                  c.Empresa.Text = "Renvaren Norte"
                                  c.btnGuardar.PerformClick()
                              End Sub)
-        m.BtnIT.PerformClick()
-        m.BtnITConfig.PerformClick()
+        Menu(m.BtnIT, m.BtnITConfig)
         Cierto(Dialogos.Mensajes.Any(Function(x) x.Contains("Contraseña Inválidos")), "clave maestra errónea rechazada")
         Igual(Conexion, mostrada, "frmConfig muestra la conexión")
         Global.RENVAREN.My.MySettings.Default.Reload()

@@ -14,8 +14,7 @@ Public Module PruebasManufactura
         Clave("Catálogo de Clientes", "Cli-7")
         GlobalVariables.varReporteConsulta = 2
         Dim m = Principal()
-        m.BtnManufactura.PerformClick()
-        m.btnClientes.PerformClick()
+        Menu(m.BtnManufactura, m.btnClientes)
         Dim c = Abierta(Of FrmClientes)()
         Dialogos.Claves.Enqueue("Cli-7")
         Cliente(c, "Aceros del Norte SA", "Juan Pérez", "")
@@ -65,8 +64,7 @@ Public Module PruebasProductos
 
     Public Function AbreProductos() As FrmProductos
         Dim m = Principal()
-        m.BtnManufactura.PerformClick()
-        m.BtnProductos.PerformClick()
+        Menu(m.BtnManufactura, m.BtnProductos)
         Return Abierta(Of FrmProductos)()
     End Function
 
@@ -122,8 +120,7 @@ Public Module PruebasSecuencias
         Clave("Edición Secuencia de Operaciones", "Seq-1")
         Clave("Inspección de Procesos", "Insp-1")
         Dim m = Principal()
-        m.BtnManufactura.PerformClick()
-        m.btnSecuenciaOp.PerformClick()
+        Menu(m.BtnManufactura, m.btnSecuenciaOp)
         Dim s = Abierta(Of FrmSecuenciaOp)()
         Dialogos.Claves.Enqueue("Seq-1")
         s.btnNuevo.PerformClick()
@@ -180,8 +177,7 @@ Public Module PruebasExplosion
         ProductoBase("TP-5", costo:=4.5)
         Clave("Explosión de Materiales", "Bom-1")
         Dim m = Principal()
-        m.BtnManufactura.PerformClick()
-        m.BtnBoms.PerformClick()
+        Menu(m.BtnManufactura, m.BtnBoms)
         Dim x = Abierta(Of FrmExplosionMat)()
         Dialogos.Claves.Enqueue("Bom-1")
         x.btnNuevo.PerformClick()
@@ -210,5 +206,113 @@ Public Module PruebasExplosion
         x.btnImprimir.PerformClick()
         Igual(2, lineas, "impresión del BOM")
         x.Dispose()
+    End Sub
+End Module
+
+Public Module PruebasOC
+    Public Sub ClienteBase()
+        Sql("DELETE FROM Clientes WHERE RazonSoc='Aceros del Norte SA'")
+        Sql("INSERT INTO Clientes (Sucursal, RazonSoc, NombreComp, Calle, Numero, Colonia, CodPos, Ciudad, Estado, Pais, Telefono1, Contacto1, Email1) VALUES " &
+            "('Matriz', 'Aceros del Norte SA', 'Aceros', 'Av. Juárez', '12', 'Centro', '64000', 'Monterrey', 'NL', 'México', '8181', 'Juan', 'j@c.example'), " &
+            "('Apodaca', 'Aceros del Norte SA', 'Aceros', 'Calle 5', '300', 'Parque Ind.', '66600', 'Apodaca', 'NL', 'México', '8182', 'Rosa', 'r@c.example')")
+    End Sub
+
+    Public Function AbreOC() As FrmOC
+        Dim m = Principal()
+        Menu(m.BtnManufactura, m.BtnOCCliente)
+        Return Abierta(Of FrmOC)()
+    End Function
+
+    Public Sub PruebaOCAltaTotalesDuplicadoEImpresion()
+        Sql("DELETE FROM OC") : Sql("DELETE FROM OCDet") : Sql("DELETE FROM OT")
+        Sql("INSERT INTO OC (NoPO, NombreC) VALUES ('PO-1', 'Otro')")
+        ClienteBase() : ProductoBase("BR-100") : ProductoBase("TP-5", costo:=4.5)
+        Clave("Operación en OC", "OC-1")
+        Dim o = AbreOC()
+        Dialogos.Claves.Enqueue("OC-1")
+        o.BtnNuevo.PerformClick()
+        o.NoPO.Text = "PO-1" : Valida(o.NoPO)
+        Cierto(Dialogos.Mensajes.Any(Function(x) x.Contains("ya existe")), "NoPO duplicado rechazado")
+        o.NoPO.Text = "PO-7781" : Valida(o.NoPO)
+        o.NombreC.Text = "Aceros del Norte SA" : Tecla(o.NombreC, Keys.Enter)
+        o.SucursalCte.Text = "Matriz" : Tecla(o.SucursalCte, Keys.Enter)
+        o.SucursalCteEnvio.Text = "Apodaca" : Tecla(o.SucursalCteEnvio, Keys.Enter)
+        Cierto(o.DatosClienteEnvio.Text.StartsWith("Calle 5 300"), "dirección de envío de la sucursal")
+        o.Moneda.Text = "MXN"
+        For Each l In {Tuple.Create("BR-100", "10"), Tuple.Create("TP-5", "20")}
+            o.NoParte.Text = l.Item1 : Tecla(o.NoParte, Keys.Enter)
+            o.Cantidad.Text = l.Item2 : Tecla(o.Cantidad, Keys.Enter)
+            o.FechaReq.Value = Today.AddDays(30)
+            o.btnAdd.PerformClick()
+        Next
+        o.PrcIva.Text = "16" : Tecla(o.PrcIva, Keys.Enter)
+        o.BtnGrabar.PerformClick()
+        Dim oc = Sql("SELECT NoPO, NombreC, SubTotal, IVA, Total, PiezasOrd, Estatus FROM OC WHERE NoReg=@p0", CInt(o.NoReg.Text)).Rows(0)
+        Igual("PO-7781|Aceros del Norte SA|340|54.4|394.4|30|EN ESPERA", String.Join("|", oc(0), oc(1), CDbl(oc(2)), CDbl(oc(3)), CDbl(oc(4)), oc(5), oc(6)), "OC guardada con IVA")
+        Igual(2, Sql("SELECT * FROM OCDet WHERE NoPO='PO-7781'").Rows.Count, "partidas")
+
+        Sql("INSERT INTO OT (NoPO, CantFinal, Disponible, Embarcado) VALUES ('PO-7781', 8, 6, 2), ('PO-7781', 4, 3, 1)")
+        o.ActTotal.PerformClick()
+        Igual("12|9|3", o.CantFinal.Text & "|" & o.Disponible.Text & "|" & o.Embarcado.Text, "totales de producción desde las OT")
+        Dim lineas = -1
+        Cuando(Of frmRepUniVMan)(Sub(r)
+                                     lineas = Datos(r.RPVDatos, 1).Rows.Count
+                                     r.Close()
+                                 End Sub)
+        o.btnImprimir.PerformClick()
+        Igual(2, lineas, "impresión de la OC")
+        o.Dispose()
+    End Sub
+
+    Public Sub PruebaOCNumeroInternoHistorialYProduccion()
+        Sql("DELETE FROM OC") : Sql("DELETE FROM OCDet") : Sql("DELETE FROM OT") : Sql("DELETE FROM consecutivoPO")
+        Clave("Operación en OC", "OC-1")
+        Dim o = AbreOC()
+        Dialogos.Claves.Enqueue("OC-1")
+        o.BtnNuevo.PerformClick()
+        o.BtnPOInt.PerformClick()
+        Igual("INT-00001", o.NoPO.Text, "número interno")
+        Dim noReg = CInt(o.NoReg.Text)
+        Sql("UPDATE OC SET NombreC='Aceros del Norte SA', FechaOC=@p1, Total=100 WHERE NoReg=@p0", noReg, Today)
+        Sql("INSERT INTO OCDet (NoRegPO, NoPO, Linea, NoParte, Cantidad, FechaReq) VALUES (@p0, 'INT-00001', 1, 'BR-100', 10, @p1)", noReg, Today)
+        Sql("INSERT INTO OT (NoPO, Cantidad) VALUES ('INT-00001', 10)")
+        Sql("INSERT INTO OC (NoPO, NombreC, FechaOC) VALUES ('PO-OLD', 'Aceros del Norte SA', @p0), ('PO-2', 'Tornillos SA', @p1)", Today.AddDays(-60), Today)
+        Dialogos.Respuesta = DialogResult.Yes
+        Cuando(Of FrmAsigNoPO)(Sub(a)
+                                   a.NuevoNoPO.Text = "PO-9001"
+                                   Clic(a.btnRenum)
+                                   ' Mono leaves the dialog disabled after its message box, so its own Close is ignored.
+                                   If a.Visible Then a.Enabled = True : a.Close()
+                               End Sub)
+        Clic(o.BtnPOCamb)
+        Igual("PO-9001|PO-9001|PO-9001|False", Sql("SELECT NoPO FROM OC WHERE NoReg=@p0", noReg).Rows(0)(0) & "|" & Sql("SELECT NoPO FROM OCDet").Rows(0)(0) & "|" &
+              Sql("SELECT NoPO FROM OT").Rows(0)(0) & "|" & CBool(Sql("SELECT Int FROM OC WHERE NoReg=@p0", noReg).Rows(0)(0)), "número cambiado en OC, partidas y OT")
+        o.save = False
+        o.Dispose()
+
+        Dim m = Principal()
+        Menu(m.BtnManufactura, m.BtnHistOC)
+        Dim h = Abierta(Of FrmOCHist)()
+        h.dtpDesde.Value = Today.AddDays(-7)
+        Igual(2, h.DGVDatos.Rows.Count, "OC del rango de fechas")
+        h.bsCriterio.ComboBox.Text = "Cliente" : h.bsFiltro.Text = "Aceros" : Tecla(h.bsFiltro, Keys.Enter)
+        Igual("PO-9001", h.DGVDatos.Rows.Cast(Of DataGridViewRow).Single().Cells("NoPO").Value, "búsqueda por cliente en el rango")
+        Dim impresas = -1
+        Cuando(Of frmRepUniHMan)(Sub(r)
+                                     impresas = Datos(r.RPVDatos).Rows.Count
+                                     r.Close()
+                                 End Sub)
+        h.btnPrint.PerformClick()
+        Igual(1, impresas, "impresión del historial")
+        Dialogos.Claves.Enqueue("OC-1")
+        DobleClic(h.DGVDatos, 0)
+        o = Abierta(Of FrmOC)()
+        Igual("PO-9001", o.NoPO.Text, "OC abierta desde el historial")
+        o.Dispose() : h.Dispose()
+
+        Menu(m.BtnManufactura, m.BtnHistDetOC)
+        Dim d = Abierta(Of FrmOCDet)()
+        Igual("PO-9001", d.DGV.Rows.Cast(Of DataGridViewRow).Single().Cells("NoPO").Value, "partida en registros para producción")
+        d.Dispose()
     End Sub
 End Module

@@ -316,3 +316,90 @@ Public Module PruebasOC
         d.Dispose()
     End Sub
 End Module
+
+Public Module PruebasPacking
+    Public ReadOnly CarpetaCorreo As String = Environment.GetEnvironmentVariable("RENVAREN_MAIL_DIR")
+
+    ''' <summary>The messages the SMTP stand-in received since the given moment.</summary>
+    Public Function Correos(desde As Date) As List(Of String)
+        Return IO.Directory.GetFiles(CarpetaCorreo, "*.eml").Where(Function(f) IO.File.GetLastWriteTime(f) >= desde).Select(Function(f) IO.File.ReadAllText(f)).ToList()
+    End Function
+
+    Public Sub PruebaPackingEmbarqueEtiquetasHistorialYCorreo()
+        For Each t In {"PackL", "PackLDet", "OC", "OCDet", "OT", "EtiEmbTempo"}
+            Sql("DELETE FROM " & t)
+        Next
+        ClienteBase()
+        Sql("UPDATE Buzones SET Buzones='embarques@cliente.example' WHERE Depto='Packing'")
+        Sql("INSERT INTO OC (NoPO, NombreC, Estatus, Disponible, CantFinal, Embarcado, Moneda, PrcIva, DatosCliente, DatosClienteEnvio, FechaOC) VALUES " &
+            "('PO-500', 'Aceros del Norte SA', 'DISP. P/PACKING', 10, 10, 0, 'MXN', 16, 'Av. Juárez 12', 'Calle 5 300 Apodaca', @p0)", Today)
+        Sql("INSERT INTO OCDet (NoRegPO, NoPO, Linea, NoParte, Descripcion, UDM, Cantidad, Balance, Precio, Total) SELECT NoReg, 'PO-500', 1, 'BR-100', 'Buje', 'PZA', 10, 10, 25, 250 FROM OC")
+        Sql("INSERT INTO OT (NoPO, Partida, NoParte, Descripcion, Estatus, CantFinal, Disponible, Embarcado) VALUES " &
+            "('PO-500', 1, 'BR-100', 'Buje', 'TERMINADA TOTAL', 6, 6, 0), ('PO-500', 1, 'BR-100', 'Buje', 'TERMINADA PARCIAL', 4, 4, 0)")
+        Clave("Operación en Packing", "Pk-1")
+        Dim m = Principal()
+        Menu(m.BtnManufactura, m.BtnPackingL)
+        Dim p = Abierta(Of FrmPackL)()
+        Dialogos.Claves.Enqueue("Pk-1")
+        p.BtnNuevo.PerformClick()
+        p.NoPO.SelectedIndex = 0
+        Tecla(p.NoPO, Keys.Enter)
+        Igual("Aceros del Norte SA" & vbNewLine & "Calle 5 300 Apodaca", p.DatosClienteEnvio.Text, "dirección de envío de la OC")
+        Igual(2, p.DGVOTS.Rows.Count, "OT terminadas de la OC")
+        p.BtnProcOTS.PerformClick()
+        Cierto(Dialogos.Mensajes.Any(Function(x) x.Contains("PIEZAS EMBARCADAS=0")), "procesar sin OT marcada rechazado")
+        p.DGVOTS.Rows(0).Cells("Marcado").Value = True
+        Dialogos.Respuesta = DialogResult.Yes
+        p.BtnProcOTS.PerformClick()
+        Dialogos.Respuesta = DialogResult.OK
+        p.BtnGrabar.PerformClick()
+        Dim ot = Sql("SELECT Disponible, Embarcado, Estatus, NoPacking FROM OT ORDER BY NoOT").Rows(0)
+        Igual("0|6|EMBARCADA|" & p.NoPack.Text, String.Join("|", ot.ItemArray), "OT embarcada")
+        Dim oc = Sql("SELECT Disponible, Embarcado, Estatus FROM OC").Rows(0)
+        Igual("4|6|EMB. PARCIAL|4", String.Join("|", oc.ItemArray) & "|" & Sql("SELECT Balance FROM OCDet").Rows(0)(0), "OC con lo embarcado y lo pendiente")
+        Igual("6|150|6", String.Join("|", Sql("SELECT PzasEmb, SubTotal FROM PackL").Rows(0).ItemArray.Select(Function(v) CDbl(v))) & "|" & Sql("SELECT CantEnv FROM PackLDet").Rows(0)(0), "packing guardado")
+
+        Dim etiquetas = -1
+        Cuando(Of FrmEtiquetasPack)(Sub(f)
+                                        f.DGVData.Rows(0).Cells("Etiquetas").Value = 3
+                                        f.DGVData.Rows(0).Cells("Piezas").Value = 2
+                                        Cuando(Of frmRepUniHMan)(Sub(r)
+                                                                     etiquetas = Datos(r.RPVDatos).Rows.Count
+                                                                     r.Close()
+                                                                 End Sub)
+                                        f.BtnImprimirET.PerformClick()
+                                        f.Close()
+                                    End Sub)
+        p.BtnImprimirET.PerformClick()
+        Igual(3, etiquetas, "una etiqueta por caja")
+
+        Dim inicio = Date.Now.AddSeconds(-1)
+        Cuando(Of frmMail)(Sub(f)
+                               Igual("embarques@cliente.example", f.Para.Text, "buzón de Packing")
+                               Cuando(Of FrmBuzones)(Sub(b)
+                                                         b.Buzones.Text = "embarques@cliente.example, calidad@cliente.example"
+                                                         b.btnGuardar.PerformClick()
+                                                     End Sub)
+                               Clic(f.btnSetup)
+                               Clic(f.btnLimpiar)
+                               Clic(f.btnCargar)
+                               Dim para = f.Para.Text
+                               Igual("embarques@cliente.example, calidad@cliente.example", para, "buzones editados y recargados")
+                               f.Para.Text = ""
+                               Clic(f.btnEnviar)
+                               f.Para.Text = para
+                               Clic(f.btnEnviar)
+                               f.Close()
+                           End Sub)
+        p.btnMail.PerformClick()
+        Cierto(Dialogos.Mensajes.Any(Function(x) x.Contains("Falta uno de los campos: Para")), "correo sin destinatario rechazado")
+        Dim correo = Correos(inicio).Single()
+        Cierto(correo.Contains("DEPTO. EMPAQUE") AndAlso correo.Contains("calidad@cliente.example") AndAlso correo.Contains("filename=Packing-" & p.NoPack.Text & ".pdf"), "correo con el PDF del packing: " & correo.Substring(0, Math.Min(400, correo.Length)))
+
+        m.BtnHistoPackL.PerformClick()
+        Dim h = Abierta(Of FrmPackLHisto)()
+        Igual(1, h.DGVDatos.Rows.Count, "historial de packings")
+        h.Dispose()
+        p.Dispose()
+    End Sub
+End Module

@@ -95,7 +95,9 @@ Namespace Microsoft.Reporting.WinForms
                     page = builder.AddPage(PageSize.A4)
                     y = 800
                 End If
-                Dim text As New String(Array.ConvertAll(line.ToCharArray(), Function(ch) If(AscW(ch) < 32 OrElse AscW(ch) > 255, "?"c, ch)))
+                ' Helvetica here draws plain ASCII only: accents are dropped (ó -> o), anything else becomes "?".
+                Dim text As New String(line.Normalize(System.Text.NormalizationForm.FormD).Where(Function(ch) Globalization.CharUnicodeInfo.GetUnicodeCategory(ch) <> Globalization.UnicodeCategory.NonSpacingMark).
+                                       Select(Function(ch) If(AscW(ch) < 32 OrElse AscW(ch) > 126, "?"c, ch)).ToArray())
                 If text.Length > 110 Then text = text.Substring(0, 110)
                 page.AddText(text, 8, New PdfPoint(30, y), font)
                 y -= 11

@@ -59,7 +59,7 @@ Module Program
                     Dim causa = ex.InnerException
                     While causa.InnerException IsNot Nothing : causa = causa.InnerException : End While
                     Console.WriteLine("FAIL " & m.Name & ": " & ex.InnerException.Message & If(causa Is ex.InnerException, "", " / " & causa.Message))
-                    Console.WriteLine(causa.StackTrace)
+                    Console.WriteLine(String.Join(vbLf, ex.InnerException.ToString().Split(CChar(vbLf)).Where(Function(l) l.Contains(" at RENVAREN") OrElse l.Contains(" at RenvarenTests"))))
                 End Try
                 vigia.Dispose()
             Next
@@ -116,6 +116,7 @@ Public Module Dialogos
     Private ReadOnly Vistos As New HashSet(Of Form)
 
     Private Sub Reloj_Tick(sender As Object, e As EventArgs) Handles Reloj.Tick
+        Vistos.RemoveWhere(Function(x) Not x.Visible AndAlso Not TypeOf x Is frmAcceso)
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
             If f.Visible AndAlso f.GetType().Assembly Is GetType(FrmMain).Assembly AndAlso Not TypeOf f Is frmAcceso AndAlso Not TypeOf f Is FrmMain AndAlso Vistos.Add(f) Then
                 ' Run outside the tick: Mono does not tick a timer again while its handler runs.
@@ -153,8 +154,8 @@ Public Module Ayudas
     End Sub
 
     ''' <summary>A double click on a grid row, as the user picks a record.</summary>
-    Public Sub DobleClic(dgv As DataGridView, fila As Integer, Optional evento As String = "OnCellContentDoubleClick")
-        Dim col = dgv.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.Visible).Index
+    Public Sub DobleClic(dgv As DataGridView, fila As Integer, Optional evento As String = "OnCellContentDoubleClick", Optional col As Integer = -1)
+        If col < 0 Then col = dgv.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.Visible).Index
         dgv.CurrentCell = dgv.Rows(fila).Cells(col)
         dgv.GetType().GetMethod(evento, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(dgv, {New DataGridViewCellEventArgs(col, fila)})
     End Sub

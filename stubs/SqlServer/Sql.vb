@@ -470,6 +470,8 @@ Public Module TSql
                 Case "int", "bigint"
                     If TypeOf v Is String Then
                         Dim n As Double
+                        ' SQL Server stores '' written to an int column as 0.
+                        If String.IsNullOrWhiteSpace(v) Then Return If(c.Kind = "int", CObj(0), CObj(0L))
                         If Not Double.TryParse(v, NumberStyles.Float, CultureInfo.InvariantCulture, n) Then Return DBNull.Value
                         v = n
                     End If

@@ -1,0 +1,101 @@
+' Work orders and the shop floor: operators, lots with barcodes, operations started and finished, QC release.
+Imports ZXing
+
+Public Module PruebasOT
+    Public Sub PruebaPersonalOperativoAltaEdicionYBaja()
+        Sql("DELETE FROM PersonalOP")
+        Clave("Personal Operativo", "Per-1")
+        Dim m = Principal()
+        Menu(m.BtnManufactura, m.BtnRecepMP)
+        Dim p = Abierta(Of FrmPersonalOP)()
+        Dialogos.Claves.Enqueue("Per-1")
+        p.btnNuevo.PerformClick()
+        p.Nombre.Text = "Pedro Ruiz" : p.NoReloj.Text = "4711" : p.Turno.Text = "1" : p.Puesto.Text = "Tornero" : p.Area.Text = "Maquinado"
+        p.btnGrabar.PerformClick()
+        Cierto(Dialogos.Mensajes.Any(Function(x) x.Contains("campo Supervisor es obligatorio")), "supervisor vacío rechazado")
+        p.Supervisor.Text = "Luis Mora" : p.btnGrabar.PerformClick()
+        Igual("4711", Sql("SELECT NoReloj FROM PersonalOP WHERE Nombre='Pedro Ruiz'").Rows(0)(0), "operador guardado")
+        DobleClic(p.DGVPersonal, 0)
+        p.Turno.Text = "2"
+        Valida(p.Nombre) : Valida(p.NoReloj)
+        p.btnGrabar.PerformClick()
+        Igual("Pedro Ruiz|4711|2", String.Join("|", Sql("SELECT Nombre, NoReloj, Turno FROM PersonalOP").Rows(0).ItemArray), "operador editado")
+        Cierto(ObtenerClaveOP("4711") AndAlso Not ObtenerClaveOP("4712"), "el número de reloj es su clave")
+        p.Dispose()
+    End Sub
+
+    Public Sub PruebaOTLotesOperacionLiberacionYOC()
+        For Each t In {"OT", "OTDet", "OC", "OCDet", "SecuenciaOpDet", "PersonalOP"}
+            Sql("DELETE FROM " & t)
+        Next
+        ProductoBase("BR-100")
+        Sql("UPDATE Productos SET Dibujo='planos/BR-100.pdf' WHERE NoParte='BR-100'")
+        Sql("INSERT INTO SecuenciaOpDet (IdOp, NoReg, Secuencia, Operacion, Especificaciones, Maquina, STD, NoParte) VALUES (1, 1, 1, 10, 'Tornear', 'T-1', '20', 'BR-100'), (1, 1, 2, 9999, 'Liberación', 'QC', '0', 'BR-100')")
+        Sql("INSERT INTO OC (NoPO, NombreC, NoWO, Planta, Estatus, CantFinal) VALUES ('PO-600', 'Aceros del Norte SA', 'WO-1', 'MATRIZ', 'EN ESPERA', 0)")
+        Sql("INSERT INTO OCDet (NoRegPO, NoPO, Linea, NoParte, Descripcion, Cantidad, Balance, FechaReq) SELECT NoReg, 'PO-600', 1, 'BR-100', 'Buje', 10, 10, @p0 FROM OC", Today.AddDays(20))
+        Sql("INSERT INTO PersonalOP (Nombre, NoReloj) VALUES ('Pedro Ruiz', '4711')")
+        Clave("Operación en OT", "Ot-1")
+        Clave("Liberar Detalle OT", "Qc-1")
+        Dim m = Principal()
+        Menu(m.BtnManufactura, m.BtnOT)
+        Dim o = Abierta(Of FrmOT)()
+        Dialogos.Claves.Enqueue("Ot-1")
+        o.BtnNuevo.PerformClick()
+        o.RegsDisp.DroppedDown = False
+        o.RegsDisp.SelectedIndex = 1
+        Igual("PO-600|Aceros del Norte SA|2", o.NoPO.Text & "|" & o.Cliente.Text & "|" & o.DGV.Rows.Count, "línea de la OC y su ruta")
+        o.Medidas.Text = "1 in"
+        o.Lotes.Text = "2" : Tecla(o.Lotes, Keys.Enter)
+        Igual("5", o.Cantidad.Text, "cantidad por lote")
+        o.BtnGrabar.PerformClick()
+        Dim lotes = Sql("SELECT NoOT, Cantidad, NoLote, CBCant FROM OT ORDER BY NoOT")
+        Igual("5:1/2,5:2/2", String.Join(",", lotes.Rows.Cast(Of DataRow).Select(Function(r) r(1) & ":" & r(2))), "dos lotes")
+        Igual("5", Lee(lotes.Rows(1)(3)), "código de barras de la cantidad del lote 2")
+        Igual("PROGRAMADA|True", Sql("SELECT Estatus, Iniciada FROM OCDet").Rows(0)(0) & "|" & CBool(Sql("SELECT Iniciada FROM OCDet").Rows(0)(0)), "línea de la OC programada")
+
+        Dim relojes As New Queue(Of String)({"9999", "4711", "4711"})
+        AddHandler Dialogos.AlAbrir, Sub(f As Form)
+                                         If TypeOf f Is FrmAccesoOper Then
+                                             Dim a = CType(f, FrmAccesoOper)
+                                             a.txtPassword.Text = relojes.Dequeue()
+                                             Clic(a.btnLogin)
+                                         End If
+                                     End Sub
+        Cuando(Of FrmOTOperLib)(Sub(l)
+                                    l.Final.Text = "5" : l.Scrap.Text = "0" : l.Retrabajo.Text = "0"
+                                    l.BtnGrabar.PerformClick()
+                                End Sub)
+        Cuando(Of FrmOTQTYLib)(Sub(l)
+                                   l.Final.Text = "4" : l.Scrap.Text = "1" : l.Retrabajo.Text = "0"
+                                   l.BtnGrabar.PerformClick()
+                               End Sub)
+        Dialogos.Respuesta = DialogResult.Yes
+        Dim noOT = CInt(lotes.Rows(0)(0))
+        o.CargaForm(noOT)
+        DobleClic(o.DGV, 0, "OnCellDoubleClick", 11)
+        Cierto(Dialogos.Mensajes.Any(Function(x) x.Contains("no autorizado")) OrElse IsDBNull(Sql("SELECT HInicio FROM OTDet WHERE NoOT=@p0 AND Sec=1", noOT).Rows(0)(0)), "reloj equivocado rechazado")
+        DobleClic(o.DGV, 0, "OnCellDoubleClick", 11)
+        Igual("Pedro Ruiz|INICIADA", Sql("SELECT Autorizacion FROM OTDet WHERE NoOT=@p0 AND Sec=1", noOT).Rows(0)(0) & "|" & Sql("SELECT Estatus FROM OT WHERE NoOT=@p0", noOT).Rows(0)(0), "operación iniciada")
+        DobleClic(o.DGV, 0, "OnCellDoubleClick", 11)
+        Igual("5|True", Sql("SELECT Qty, Terminado FROM OTDet WHERE NoOT=@p0 AND Sec=1", noOT).Rows(0)(0) & "|" & CBool(Sql("SELECT Terminado FROM OTDet WHERE NoOT=@p0 AND Sec=1", noOT).Rows(0)(0)), "operación terminada")
+        Dialogos.Claves.Enqueue("Qc-1")
+        DobleClic(o.DGV, 1, "OnCellDoubleClick", 11)
+        Igual("4|1|4", String.Join("|", Sql("SELECT CantFinal, Scrap, Disponible FROM OT WHERE NoOT=@p0", noOT).Rows(0).ItemArray), "piezas liberadas por calidad")
+        Igual("4", CStr(Sql("SELECT CantFinal FROM OC").Rows(0)(0)), "la OC sigue a sus OT")
+        o.CargaForm(CInt(lotes.Rows(1)(0)))
+        o.Lotes.Text = "1" : Tecla(o.Lotes, Keys.Enter)
+        Igual("5", o.Cantidad.Text, "un lote cargado se reparte con su propia cantidad")
+        o.Dispose()
+    End Sub
+
+    Public Function Lee(imagen As Object) As String
+        Using bmp As New Bitmap(New IO.MemoryStream(CType(imagen, Byte())))
+            Dim plano As New Bitmap(bmp.Width, bmp.Height)
+            Using g = Graphics.FromImage(plano)
+                g.Clear(Color.White)
+                g.DrawImage(bmp, 0, 0)
+            End Using
+            Return New BarcodeReader().Decode(plano)?.Text
+        End Using
+    End Function
+End Module

@@ -398,6 +398,7 @@ Public Class FrmArticulos
 
 
             LimpiarCampos(PanelCampos)
+            Id.Text = ""
             Foto.Image = My.Resources.sin_fotos
             Foto.SizeMode = PictureBoxSizeMode.Zoom
             Fecha.Text = CDate(Today)

@@ -278,8 +278,9 @@ Public Class frmProveedores
         For Each ctrl As Control In c1.Controls
             If TypeOf ctrl Is TextBox Then ctrl.Text = "" Else LimpiarCampos(ctrl)
             If TypeOf ctrl Is ComboBox Then ctrl.Text = "" Else LimpiarCampos(ctrl)
-            ' Text set to today's date resets the picker's value.
-            If TypeOf ctrl Is DateTimePicker Then ctrl.Text = Date.Today Else LimpiarCampos(ctrl)
+            ' The picker's value is reset to today, as Module1.LimpiarCampos does (Mono cannot parse Text
+            ' back through the blank custom format that btnNuevo gives FechaEval).
+            If TypeOf ctrl Is DateTimePicker Then CType(ctrl, DateTimePicker).Value = Date.Today Else LimpiarCampos(ctrl)
             If TypeOf ctrl Is CheckBox Then DirectCast(ctrl, CheckBox).Checked = False Else LimpiarCampos(ctrl)
             If TypeOf ctrl Is RadioButton Then DirectCast(ctrl, RadioButton).Checked = False Else LimpiarCampos(ctrl)
             Foto.Image = My.Resources.sin_fotos

@@ -46,6 +46,7 @@ Module Program
                 Dim nombre = m.Name
                 Dim vigia As New Timer(Sub()
                                            Console.WriteLine("FAIL " & nombre & ": sin respuesta; ventanas abiertas: " & String.Join(", ", Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Visible).Select(Function(f) f.GetType().Name & " """ & f.Text & """")))
+                                           Console.WriteLine("  mensajes: " & String.Join(" | ", Dialogos.Mensajes.Select(Function(x) Left(x, 160))))
                                            Console.WriteLine(Passed & " passed, " & (Failed + 1) & " failed")
                                            Environment.Exit(1)
                                        End Sub, Nothing, 90000, Timeout.Infinite)
@@ -59,6 +60,7 @@ Module Program
                     Dim causa = ex.InnerException
                     While causa.InnerException IsNot Nothing : causa = causa.InnerException : End While
                     Console.WriteLine("FAIL " & m.Name & ": " & ex.InnerException.Message & If(causa Is ex.InnerException, "", " / " & causa.Message))
+                    Console.WriteLine("  mensajes: " & String.Join(" | ", Dialogos.Mensajes.Select(Function(x) Left(x, If(x.StartsWith("System."), 1500, 120)))))
                     Console.WriteLine(String.Join(vbLf, ex.InnerException.ToString().Split(CChar(vbLf)).Where(Function(l) l.Contains(" at RENVAREN") OrElse l.Contains(" at RenvarenTests"))))
                 End Try
                 vigia.Dispose()
@@ -113,11 +115,12 @@ Public Module Dialogos
 
     ' Raised once for each form of the program that a job shows, so a test can act in it.
     Public Event AlAbrir(f As Form)
-    Private ReadOnly Vistos As New HashSet(Of Form)
+    Private ReadOnly Vistos As New HashSet(Of Form), Vigilados As New HashSet(Of Form)
 
     Private Sub Reloj_Tick(sender As Object, e As EventArgs) Handles Reloj.Tick
-        Vistos.RemoveWhere(Function(x) Not x.Visible AndAlso Not TypeOf x Is frmAcceso)
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            ' A form shown again (a default instance reopened) counts as newly shown once it has been hidden.
+            If Not TypeOf f Is frmAcceso AndAlso Vigilados.Add(f) Then AddHandler f.VisibleChanged, Sub() If Not f.Visible Then Vistos.Remove(f)
             If f.Visible AndAlso f.GetType().Assembly Is GetType(FrmMain).Assembly AndAlso Not TypeOf f Is frmAcceso AndAlso Not TypeOf f Is FrmMain AndAlso Vistos.Add(f) Then
                 ' Run outside the tick: Mono does not tick a timer again while its handler runs.
                 f.BeginInvoke(New Action(Sub()

@@ -1,0 +1,160 @@
+' Purchasing and inventory screens, opened from FrmMain's Compras menu and driven as a user drives them.
+Public Module PruebasArticulos
+    Public Function AbreArticulos() As FrmArticulos
+        Dim m = Principal()
+        Menu(m.BtnCompras, m.BtnCatArt)
+        Return Abierta(Of FrmArticulos)()
+    End Function
+
+    Public Sub Articulo(a As FrmArticulos, tipo As String, descripcion As String, precio As String, Optional minimo As String = "5")
+        a.btnNuevo.PerformClick()
+        a.Tipo.Text = tipo : Valida(a.Tipo)
+        a.CodigoBar.Text = a.Codigo.Text
+        a.Descripcion.Text = descripcion : a.Categoria.Text = "Ferretería" : a.UDM.Text = "PZA" : a.UDMVta.Text = "PZA"
+        a.PrecioC.Text = precio : a.PrecioV.Text = CStr(CDbl(precio) * 1.5) : a.PiezasXuni.Text = "1"
+        a.Maximo.Text = "100" : a.Minimo.Text = minimo : a.Proveedor1.Text = "Ferretería Norte SA"
+        a.btnGrabar.PerformClick()
+    End Sub
+
+    Public Sub ArticulosBase()
+        For Each t In {"Articulos", "Combos", "AjustesInv", "ListaVenta"}
+            Sql("DELETE FROM " & t)
+        Next
+        Sql("DELETE FROM Proveedores WHERE RazonSoc='Ferretería Norte SA'")
+        Sql("INSERT INTO Proveedores (RazonSoc, NombreCom, Tipo, email1) VALUES ('Ferretería Norte SA', 'Ferrenorte', 'MATERIAL', 'ventas@ferrenorte.example')")
+        Clave("Catálogo de Articulos", "Art-1")
+        Clave("Ajustes de Inventario", "Aj-1")
+    End Sub
+
+    Public Sub PruebaArticulosCodigoComboAjustesYBaja()
+        ArticulosBase()
+        Dim a = AbreArticulos()
+        Dialogos.Claves.Enqueue("Art-1")
+        a.btnNuevo.PerformClick()
+        a.btnGrabar.PerformClick()
+        Cierto(Dialogos.Mensajes.Any(Function(x) x.Contains("es obligatorio")), "artículo vacío rechazado")
+        a.btnEliminar.PerformClick()
+        Articulo(a, "MATERIAL", "Tornillo 1/4", "2")
+        Articulo(a, "MATERIAL", "Tuerca 1/4", "1")
+        Cuando(Of Frmcombos)(Sub(c)
+                                 For Each cod In {"MAT-0001", "MAT-0002"}
+                                     c.Codigo.Text = cod : Valida(c.Codigo)
+                                     c.btnGrabar.PerformClick()
+                                     c.Id.Text = ""
+                                 Next
+                                 c.Close()
+                             End Sub)
+        Articulo(a, "COMBO", "Juego tornillo y tuerca", "3")
+        Igual("MAT-0001,MAT-0002,COM-0001", String.Join(",", Sql("SELECT Codigo FROM Articulos ORDER BY Id").Rows.Cast(Of DataRow).Select(Function(r) r(0))), "códigos automáticos por tipo")
+        Igual("COM-0001:MAT-0001:Tornillo 1/4,COM-0001:MAT-0002:Tuerca 1/4", String.Join(",", Sql("SELECT Combo, Codigo, Descripcion FROM Combos ORDER BY Id").Rows.Cast(Of DataRow).Select(Function(r) r(0) & ":" & r(1) & ":" & r(2))), "componentes del combo")
+        Igual("COM-0001", PruebasOT.Lee(Sql("SELECT CB FROM Articulos WHERE Codigo='COM-0001'").Rows(0)(0)), "código de barras guardado")
+
+        DobleClic(a.DGVProds, a.DGVProds.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("Codigo").Value = "MAT-0001").Index)
+        Dialogos.Respuesta = DialogResult.Yes
+        For Each ajuste In {Tuple.Create(a.BtnAjustePos, "10"), Tuple.Create(a.BtnAjusteNeg, "4")}
+            Cuando(Of FrmAjustesProd)(Sub(f)
+                                          f.ExDeseada.Text = ajuste.Item2 : Tecla(f.ExDeseada, Keys.Enter)
+                                          f.Motivo.Text = "Conteo físico"
+                                          f.btnGrabar.PerformClick()
+                                      End Sub)
+            Dialogos.Claves.Enqueue("Aj-1")
+            ajuste.Item1.PerformClick()
+        Next
+        Igual("4|4", String.Join("|", Sql("SELECT Existencia, ExistenciaVTA FROM Articulos WHERE Codigo='MAT-0001'").Rows(0).ItemArray.Select(Function(v) CDbl(v))), "existencia tras +10 y -6")
+        Igual("AJUSTE POSITIVO:10,AJUSTE NEGATIVO:6", String.Join(",", Sql("SELECT TipoReg, Cantidad FROM AjustesInv ORDER BY Id").Rows.Cast(Of DataRow).Select(Function(r) r(0) & ":" & CDbl(r(1)))), "ajustes registrados")
+        Igual("4", a.Existencia.Text, "la pantalla muestra la existencia")
+        a.btnEliminar.PerformClick()
+        Cierto(Dialogos.Mensajes.Any(Function(x) x.Contains("cuenta con EXISTENCIA")), "baja con existencia rechazada")
+        Igual(1, Sql("SELECT * FROM Articulos WHERE Codigo='MAT-0001'").Rows.Count, "artículo con existencia conservado")
+        Dim filas = -1
+        Cuando(Of FrmReportesCat)(Sub(r)
+                                      filas = Datos(r.RPVDatos).Rows.Count
+                                      r.Close()
+                                  End Sub)
+        a.btnImprimir.PerformClick()
+        Igual(3, filas, "impresión del catálogo")
+        a.Dispose()
+    End Sub
+
+    Public Sub PruebaListaDeVentaConCodigosYFaltantes()
+        ArticulosBase()
+        Clave("Lista de Venta/Salida", "Lv-1")
+        Dim a = AbreArticulos()
+        Dialogos.Claves.Enqueue("Art-1")
+        Articulo(a, "MATERIAL", "Tornillo 1/4", "2")
+        Articulo(a, "MATERIAL", "Tuerca 1/4", "1")
+        Dim leidos As New List(Of String)
+        Cuando(Of FrmListaVenta)(Sub(l)
+                                     For Each cod In {"MAT-0001", "MAT-0002"}
+                                         l.Codigo.Text = cod : Tecla(l.Codigo, Keys.Enter)
+                                         l.Tiempo.Text = "UNO"
+                                         l.btnGrabar.PerformClick()
+                                     Next
+                                     Cuando(Of FrmRptListaV)(Sub(r)
+                                                                 leidos.AddRange(Datos(r.RPVDatos).Rows.Cast(Of DataRow).Select(Function(x) PruebasOT.Lee(x("CB"))))
+                                                                 r.Close()
+                                                             End Sub)
+                                     l.Button1.PerformClick()
+                                     l.Close()
+                                 End Sub)
+        Dialogos.Claves.Enqueue("Lv-1")
+        a.BtnCreaLista.PerformClick()
+        Igual("MAT-0001,MAT-0002", String.Join(",", leidos), "lista de venta del almacén 1 con códigos legibles")
+
+        Dim ajuste As FrmAjustesProd = Nothing
+        Cuando(Of FrmProdsNega)(Sub(n)
+                                    Igual(2, n.DGVLista.Rows.Count, "artículos sin existencia")
+                                    Dialogos.Claves.Enqueue("Aj-1")
+                                    n.btnNuevo.PerformClick()
+                                    ajuste = Abierta(Of FrmAjustesProd)()
+                                    n.Close()
+                                End Sub)
+        a.BtnOutStock.PerformClick()
+        Cierto(Not Dialogos.Mensajes.Any(Function(x) x.Contains("INEXISTENTE")), "el ajuste recibe el artículo antes de cargarse")
+        Igual("Tornillo 1/4", ajuste.Descripcion.Text, "artículo a ajustar")
+        ajuste.Close() : a.Dispose()
+    End Sub
+End Module
+
+Public Module PruebasProveedores
+    Public Sub Proveedor(p As frmProveedores, razon As String, credito As String)
+        p.btnNuevo.PerformClick()
+        p.RazonSoc.Text = razon : p.NombreCom.Text = razon.Split(" "c)(0) : p.Calle.Text = "Av. Colón" : p.Numero.Text = "5" : p.Colonia.Text = "Centro"
+        p.CodPos.Text = "64000" : p.Estado.Text = "NL" : p.Pais.Text = "México" : p.Tipo.Text = "MATERIAL" : p.TelUno.Text = "8180"
+        p.Contacto1.Text = "Ana" : p.Email1.Text = "ventas@prov.example"
+        p.Credito.Text = credito : Valida(p.Credito)
+        If credito = "SI" Then p.LimiteCred.Text = "50000" : p.Plazo.Text = "30"
+        p.btnGrabar.PerformClick()
+    End Sub
+
+    Public Sub PruebaProveedoresCreditoBusquedaYEvaluacion()
+        Sql("DELETE FROM Proveedores") : Sql("DELETE FROM EvalProveedor")
+        Clave("Catálogo de Proveedores", "Prv-1")
+        Dim m = Principal()
+        Menu(m.BtnCompras, m.BtnCatProve)
+        Dim p = Abierta(Of frmProveedores)()
+        Dialogos.Claves.Enqueue("Prv-1")
+        Proveedor(p, "Aceros Monterrey SA", "NO")
+        Proveedor(p, "Pinturas del Valle SA", "SI")
+        Igual("Aceros Monterrey SA:NO:0:0,Pinturas del Valle SA:SI:50000:30", String.Join(",", Sql("SELECT RazonSoc, Credito, LimiteCred, Plazo FROM Proveedores ORDER BY Id").Rows.Cast(Of DataRow).Select(Function(r) r(0) & ":" & r(1) & ":" & CDbl(r(2)) & ":" & CDbl(r(3)))), "proveedores y regla de crédito")
+        p.bsCriterio.ComboBox.Text = "Razón Social" : p.bsFiltro.Text = "Aceros" : Tecla(p.bsFiltro, Keys.Enter)
+        Igual(1, p.DGVProve.Rows.Count, "búsqueda por razón social")
+        DobleClic(p.DGVProve, 0)
+        p.btnEval.PerformClick()
+        Dim ev = Abierta(Of FrmEvalProveedor)()
+        ev.Periodo.Text = "2026"
+        For Each c In {ev.Calif1, ev.Calif2, ev.Calif3, ev.Calif4, ev.Calif5, ev.Calif6, ev.Calif7, ev.Calif8, ev.Calif9, ev.Calif10, ev.Calif11}
+            c.Text = "9" : Valida(c)
+        Next
+        ev.btnGrabar.PerformClick()
+        Igual(0.9, Math.Round(CDbl(Sql("SELECT Calificacion FROM Proveedores WHERE RazonSoc='Aceros Monterrey SA'").Rows(0)(0)), 4), "calificación del proveedor")
+        Dim evaluaciones = -1
+        Cuando(Of FrmRepUniVCom)(Sub(r)
+                                     evaluaciones = Datos(r.RPVDatos).Rows.Count
+                                     r.Close()
+                                 End Sub)
+        ev.btnImprimir.PerformClick()
+        Igual(1, evaluaciones, "impresión de la evaluación")
+        ev.Close() : p.Dispose()
+    End Sub
+End Module

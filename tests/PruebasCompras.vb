@@ -158,3 +158,91 @@ Public Module PruebasProveedores
         ev.Close() : p.Dispose()
     End Sub
 End Module
+
+Public Module PruebasRequisiciones
+    Public Sub Elige(combo As ComboBox, texto As String)
+        combo.Text = texto
+        combo.GetType().GetMethod("OnSelectionChangeCommitted", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(combo, {EventArgs.Empty})
+    End Sub
+
+    Public Function RequisicionBase() As FrmRequisicion
+        For Each t In {"Req", "ReqDet", "Departamentos", "Articulos"}
+            Sql("DELETE FROM " & t)
+        Next
+        Sql("DELETE FROM Proveedores")
+        Sql("INSERT INTO Proveedores (RazonSoc, NombreCom, Tipo, email1, Calle, Colonia) VALUES ('Ferretería Norte SA', 'Ferrenorte', 'MATERIAL', 'ventas@ferrenorte.example', 'Av. Colón', 'Centro')")
+        Sql("INSERT INTO Articulos (Tipo, Codigo, Descripcion, UDM, UDMVta, PrecioC, PrecioV, PiezasXuni, Minimo, Maximo, Proveedor1) VALUES " &
+            "('MATERIAL', 'MAT-0001', 'Tornillo 1/4', 'PZA', 'PZA', 2, 3, 1, 5, 100, 'Ferretería Norte SA'), ('MATERIAL', 'MAT-0002', 'Tuerca 1/4', 'PZA', 'PZA', 1, 2, 1, 5, 100, 'Ferretería Norte SA')")
+        Sql("INSERT INTO Departamentos (Nombre, Departamento, email) VALUES ('Luis Mora', 'Compras', 'lmora@empresa.example')")
+        Sql("UPDATE Buzones SET Buzones='direccion@empresa.example' WHERE Depto='AutRequisicion'")
+        Clave("Requisiciones", "Req-1")
+        Dim m = Principal()
+        Menu(m.BtnCompras, m.BtnReqElec)
+        Dim r = Abierta(Of FrmRequisicion)()
+        Dialogos.Claves.Enqueue("Req-1")
+        r.BtnNuevo.PerformClick()
+        r.Proveedor.Text = "Ferretería Norte SA" : Tecla(r.Proveedor, Keys.Enter)
+        r.Solicitante.Text = "Luis Mora-Compras" : Tecla(r.Solicitante, Keys.Enter)
+        r.CargoA.Text = "GASTOS GENERALES" : Tecla(r.CargoA, Keys.Enter)
+        For Each l In {Tuple.Create("MAT-0001", "10"), Tuple.Create("MAT-0002", "20")}
+            r.Codigo.Text = l.Item1 : Tecla(r.Codigo, Keys.Enter)
+            r.Cantidad.Text = l.Item2 : Tecla(r.Cantidad, Keys.Enter)
+            r.TipoMov.Text = "ORDENAR"
+            r.btnAdd.Focus() : r.btnAdd.PerformClick()
+        Next
+        r.BtnGrabar.PerformClick()
+        Return r
+    End Function
+
+    Public Sub PruebaRequisicionAutorizacionesCorreoDuplicadoYLista()
+        Dim r = RequisicionBase()
+        Dim req = Sql("SELECT NoReq, Estatus, Depto, POCliente, Total FROM Req").Rows(0)
+        Igual("PENDIENTE|Compras|NA|40", req(1) & "|" & req(2) & "|" & req(3) & "|" & CDbl(req(4)), "requisición guardada")
+        Dim noReq = CInt(req(0))
+        Clave("Admin. Compras", "Adm-1") : Clave("Pre-Autorizar Requisiciones", "Pre-1") : Clave("Autorizar Requisiciones", "Aut-1")
+
+        r.AdminCompras.Text = "Adm-1" : Tecla(r.AdminCompras, Keys.Enter)
+        r.Estatus.Text = "LIBERADA"
+        Dim inicio = Date.Now
+        Cuando(Of frmMail)(Sub(f)
+                               Clic(f.btnEnviar)
+                               If f.Visible Then f.Enabled = True : f.Close()
+                           End Sub)
+        r.btnProcesar.PerformClick()
+        Dim correo = PruebasPacking.Correos(inicio).Single()
+        Cierto(correo.Contains("direccion@empresa.example") AndAlso correo.Contains("DEPTO COMPRAS") AndAlso correo.Contains("application/pdf"), "solicitud de autorización con su PDF")
+
+        Dialogos.Respuesta = DialogResult.Yes
+        r.ClavePre.Text = "Pre-1" : Tecla(r.ClavePre, Keys.Enter)
+        inicio = Date.Now
+        Cuando(Of FrmMailAviso)(Sub(f)
+                                    Clic(f.btnEnviar)
+                                    If f.Visible Then f.Enabled = True : f.Close()
+                                End Sub)
+        Elige(r.CboPre, "SI")
+        Dim aviso = PruebasPacking.Correos(inicio).Single()
+        Cierto(aviso.Contains("lmora@empresa.example") AndAlso aviso.Contains("PRE-AUTORIZADA") AndAlso aviso.Contains("DEPTO COMPRAS"), "aviso al solicitante con remitente")
+
+        r.ClaveAut.Text = "equivocada" : Tecla(r.ClaveAut, Keys.Enter)
+        Igual("Ana López|", String.Join("|", Sql("SELECT NombrePre, ISNULL(NombreAut, '') FROM Req WHERE NoReq=@p0", noReq).Rows(0).ItemArray), "clave errónea no toca los nombres")
+        Dialogos.Respuesta = DialogResult.No
+        r.ClaveAut.Text = "Aut-1" : Tecla(r.ClaveAut, Keys.Enter)
+        Elige(r.CboAut, "SI")
+        Igual("AUTORIZADA|Ana López", String.Join("|", Sql("SELECT Estatus, NombreAut FROM Req WHERE NoReq=@p0", noReq).Rows(0).ItemArray), "requisición autorizada")
+
+        Dialogos.Respuesta = DialogResult.Yes
+        r.BtnDuplicar.PerformClick()
+        Igual(2, Sql("SELECT * FROM ReqDet WHERE NoReq=@p0", noReq + 1).Rows.Count, "duplicado con sus partidas")
+        Dim impresas = -1
+        Cuando(Of FrmRepUniVCom)(Sub(x)
+                                     impresas = Datos(x.RPVDatos, 1).Rows.Count
+                                     x.Close()
+                                 End Sub)
+        r.btnImprimir.PerformClick()
+        Igual(2, impresas, "impresión de la requisición")
+        r.BtnHistorial.PerformClick()
+        Dim l = Abierta(Of FrmRequisicionList)()
+        Igual(2, l.DGVDatos.Rows.Count, "lista de requisiciones")
+        l.Dispose() : r.Dispose()
+    End Sub
+End Module

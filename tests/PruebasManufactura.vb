@@ -373,7 +373,7 @@ Public Module PruebasPacking
         p.BtnImprimirET.PerformClick()
         Igual(3, etiquetas, "una etiqueta por caja")
 
-        Dim inicio = Date.Now.AddSeconds(-1)
+        Dim inicio = Date.Now
         Cuando(Of frmMail)(Sub(f)
                                Igual("embarques@cliente.example", f.Para.Text, "buzón de Packing")
                                Cuando(Of FrmBuzones)(Sub(b)

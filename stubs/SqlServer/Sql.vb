@@ -23,7 +23,6 @@ Public Class SqlSession
         Db.CreateCollation("CI", Function(a As String, b As String) String.Compare(a.TrimEnd(), b.TrimEnd(), StringComparison.OrdinalIgnoreCase))
         Db.CreateCollation("CS", Function(a As String, b As String) String.CompareOrdinal(a.TrimEnd(), b.TrimEnd()))
         Db.CreateFunction("GETDATE", Function() TSql.Canonical(DateTime.Now))
-        Db.CreateFunction("ISNULL", Function(a As Object, b As Object) If(a Is Nothing OrElse TypeOf a Is DBNull, b, a))
         Db.CreateFunction("LEN", Function(a As Object) If(a Is Nothing OrElse TypeOf a Is DBNull, CObj(DBNull.Value), CObj(CLng(a.ToString().TrimEnd().Length))))
         Db.CreateFunction("CONCAT", Function(args As Object()) String.Concat(args.Select(Function(x) If(x Is Nothing OrElse TypeOf x Is DBNull, "", TSql.Text(x)))), True)
         Db.CreateFunction("TSQL_DATE", Function(a As Object) TSql.ToDate(a, True))
@@ -386,6 +385,9 @@ Public Module TSql
             ElseIf u = "SCOPE_IDENTITY" OrElse u = "@@IDENTITY" Then
                 o.Add(identity.ToString())
                 i += If(nextTok = "(", 3, 1) : Continue While
+            ElseIf u = "ISNULL" AndAlso nextTok = "(" Then
+                ' ISNULL(a, b) is SQLite's IFNULL; SQLite reads a bare ISNULL as the postfix IS NULL.
+                o.Add("IFNULL") : i += 1 : Continue While
             ElseIf u = "COLLATE" Then
                 o.Add("COLLATE") : o.Add(If(nextTok.ToUpperInvariant().Contains("_CS_"), "CS", "CI"))
                 i += 2 : Continue While

@@ -77,7 +77,7 @@ Partial Public Class frmRecepPed
 
                 NoRecep.Text = dr("NoRecep")
                 NoPedido.Text = dr("NoPedido")
-                VarNoOC = dr("NoPedido")
+                VarNoOC = CInt(DLookupNum("NoPedido", "RecepPedDet", "IdRecep=" & CInt(IdReg.Text)))
                 NoReq.Text = dr("NoReq")
                 Fecha.Value = CDate(dr("Fecha"))
                 Proveedor.Text = dr("Proveedor")

@@ -246,3 +246,149 @@ Public Module PruebasRequisiciones
         l.Dispose() : r.Dispose()
     End Sub
 End Module
+
+Public Module PruebasPedidos
+    Public Sub PedidoBase()
+        For Each t In {"Pedidos", "PedidosDet", "Req", "ReqDet", "Articulos", "Proveedores", "Compradores", "Departamentos", "RecepPed", "RecepPedDet"}
+            Sql("DELETE FROM " & t)
+        Next
+        Sql("INSERT INTO Proveedores (RazonSoc, NombreCom, Tipo, Calle, Numero, Colonia, Ciudad, CodPos, Estado, TelUno, email1) VALUES " &
+            "('Ferretería Norte SA', 'Ferrenorte', 'MATERIAL', 'Av. Colón', '5', 'Centro', 'Monterrey', '64000', 'NL', '8180', 'ventas@ferrenorte.example')")
+        Sql("INSERT INTO Compradores (Comprador, Empresa, Direccion, Ciudad, Cp, Telefono) VALUES ('Planta Norte', 'Renvaren', 'Km 5', 'Apodaca', '66600', '8100')")
+        Sql("INSERT INTO Articulos (Tipo, Codigo, Descripcion, UDM, UDMVta, PrecioC, PrecioV, PiezasXuni, Minimo, Maximo, Proveedor1) VALUES " &
+            "('MATERIAL', 'MAT-0001', 'Tornillo 1/4', 'PZA', 'PZA', 2, 3, 1, 5, 100, 'Ferretería Norte SA'), ('MATERIAL', 'MAT-0002', 'Tuerca 1/4', 'CAJA', 'PZA', 50, 5, 10, 5, 100, 'Ferretería Norte SA')")
+        Sql("INSERT INTO Departamentos (Nombre, Departamento, email) VALUES ('Luis Mora', 'Compras', 'lmora@empresa.example')")
+        Sql("INSERT INTO Req (NoReq, Estatus, Proveedor, Solicitante, Depto, CboAut, Total, Fecha) VALUES (7, 'AUTORIZADA', 'Ferretería Norte SA', 'Luis Mora-Compras', 'Compras', 'SI', 20, @p0)", Today)
+        Sql("INSERT INTO ReqDet (IdReq, NoReq, Linea, Codigo, Descripcion, UDM, Cantidad, Precio, Importe, TipoMov) SELECT Id, 7, 1, 'MAT-0001', 'Tornillo 1/4', 'PZA', 10, 2, 20, 'ORDENAR' FROM Req")
+        Clave("Orden de Compra", "Oc-1")
+    End Sub
+
+    Public Function AbrePedido() As frmPedidos
+        Dim m = Principal()
+        Menu(m.BtnCompras, m.BtnOCProv)
+        Return Abierta(Of frmPedidos)()
+    End Function
+
+    Public Sub PruebaPedidoRequisicionesPrecioIvaCorreoYAviso()
+        PedidoBase()
+        Dim p = AbrePedido()
+        Dialogos.Claves.Enqueue("Oc-1")
+        p.btnNuevo.PerformClick()
+        p.Proveedor.Text = "Ferretería Norte SA" : Tecla(p.Proveedor, Keys.Enter)
+        p.EnviarA.Text = "Planta Norte" : Tecla(p.EnviarA, Keys.Enter)
+        p.MetodoEnv.Text = "Paquetería" : p.Moneda.Text = "PESOS MX"
+        Dialogos.Respuesta = DialogResult.Yes
+        Cuando(Of FrmReqsAutorizadas)(Sub(f)
+                                          f.DGVLista.Rows(0).Cells("Marcada").Value = True
+                                          f.btnCargarReqs.PerformClick()
+                                          If f.Visible Then f.Close()
+                                      End Sub)
+        p.btnReqs.PerformClick()
+        p.Codigo.Text = "MAT-0002" : Tecla(p.Codigo, Keys.Enter)
+        p.Cantidad.Text = "3" : Tecla(p.Cantidad, Keys.Enter)
+        p.Precio.Text = "60" : Tecla(p.Precio, Keys.Enter)
+        p.btnAddReg.Focus() : p.btnAddReg.PerformClick()
+        Igual("60|6", String.Join("|", Sql("SELECT PrecioC, PrecioV FROM Articulos WHERE Codigo='MAT-0002'").Rows(0).ItemArray.Select(Function(v) CDbl(v))), "nuevo costo por caja y precio por pieza")
+        DobleClic(p.DGVArticulos, 0)
+        p.Cantidad.Text = "12" : Tecla(p.Cantidad, Keys.Enter)
+        p.btnAddReg.Focus() : p.btnAddReg.PerformClick()
+        Igual("1:MAT-0001:12:7,2:MAT-0002:3:", String.Join(",", Sql("SELECT Linea, Codigo, Cantidad, NoReq FROM PedidosDet ORDER BY Linea").Rows.Cast(Of DataRow).Select(Function(r) r(0) & ":" & r(1) & ":" & CDbl(r(2)) & ":" & r(3).ToString())), "partida de la requisición editada, no duplicada")
+        p.btnIva16.PerformClick()
+        p.btnGrabar.PerformClick()
+        Dim ped = Sql("SELECT NoPedido, Total, Estatus FROM Pedidos").Rows(0)
+        Igual("236.64|ABIERTA", CDbl(ped(1)) & "|" & ped(2), "orden guardada con IVA 16%")
+        Igual("True|" & ped(0), CBool(Sql("SELECT Ordenada FROM Req").Rows(0)(0)) & "|" & Sql("SELECT NoOC FROM Req").Rows(0)(0), "requisición marcada como ordenada")
+        Dim lineas = -1
+        Cuando(Of FrmRepUniVCom)(Sub(x)
+                                     lineas = Datos(x.RPVDatos, 1).Rows.Count
+                                     x.Close()
+                                 End Sub)
+        p.btnImprimir.PerformClick()
+        Igual(2, lineas, "impresión de la orden")
+
+        Dim inicio = Date.Now
+        Cuando(Of frmMail)(Sub(f)
+                               Clic(f.btnEnviar)
+                               If f.Visible Then f.Enabled = True : f.Close()
+                           End Sub)
+        p.btnMail.PerformClick()
+        Igual("ENVIADO MAIL", Sql("SELECT Estatus FROM Pedidos").Rows(0)(0), "orden enviada al proveedor")
+        Cierto(PruebasPacking.Correos(inicio).Single().Contains("ventas@ferrenorte.example"), "correo al proveedor")
+        inicio = Date.Now
+        Cuando(Of FrmMailAviso)(Sub(f)
+                                    Clic(f.btnEnviar)
+                                    If f.Visible Then f.Enabled = True : f.Close()
+                                End Sub)
+        p.btnMailReq.PerformClick()
+        Dim aviso = PruebasPacking.Correos(inicio).Single()
+        Cierto(aviso.Contains("lmora@empresa.example") AndAlso aviso.Contains("DEPTO COMPRAS"), "aviso a los solicitantes con remitente")
+        p.Dispose()
+    End Sub
+End Module
+
+Public Module PruebasRecepciones
+    Public Function AbreRecepcion() As frmRecepPed
+        Dim m = Principal()
+        Menu(m.BtnCompras, m.BtnRecepOC)
+        Return Abierta(Of frmRecepPed)()
+    End Function
+
+    Public Sub Recibe(r As frmRecepPed, fila As Integer, cantidad As String)
+        DobleClic(r.DGVArticulos, fila)
+        r.Entrada.Text = cantidad : Tecla(r.Entrada, Keys.Enter)
+        r.btnAddReg.Focus() : r.btnAddReg.PerformClick()
+    End Sub
+
+    Public Sub Factura(r As frmRecepPed, tipo As String)
+        r.BtnSubTotal.PerformClick()
+        r.TotalFactura.Text = r.Total.Text : r.TipoR.Text = tipo : r.NoFactura.Text = "F-" & r.NoRecep.Text
+        r.FechaFac.Format = DateTimePickerFormat.Short
+        r.PDFArchivo.Text = "factura.pdf" : r.XMLArchivo.Text = "factura.xml"
+        r.btnRecalc.PerformClick()
+        r.btnGrabar.PerformClick()
+    End Sub
+
+    Public Sub PruebaRecepcionesParcialesExistenciaYReapertura()
+        PedidoBase()
+        Sql("INSERT INTO Pedidos (NoPedido, NoReq, Estatus, Proveedor, Moneda, PrcIva, Fecha) VALUES (1, '7', 'ABIERTA', 'Ferretería Norte SA', 'PESOS MX', 0.16, @p0)", Today)
+        Sql("INSERT INTO PedidosDet (IdPedido, NoPedido, Linea, Codigo, Descripcion, Udm, Cantidad, Precio, Importe, PorRecibir) SELECT IdReg, 1, 1, 'MAT-0001', 'Tornillo 1/4', 'PZA', 10, 2, 20, 10 FROM Pedidos")
+        Sql("INSERT INTO PedidosDet (IdPedido, NoPedido, Linea, Codigo, Descripcion, Udm, Cantidad, Precio, Importe, PorRecibir) SELECT IdReg, 1, 2, 'MAT-0002', 'Tuerca 1/4', 'CAJA', 3, 60, 180, 3 FROM Pedidos")
+        Clave("Recepciones OC", "Rc-1")
+        Dim r = AbreRecepcion()
+        Dialogos.Claves.Enqueue("Rc-1")
+        r.btnNuevo.PerformClick()
+        r.NoPedido.SelectedIndex = 0 : Elige(r.NoPedido, r.NoPedido.Text)
+        Igual(2, r.DGVArticulos.Rows.Count, "partidas pendientes de la orden")
+        Recibe(r, 0, "6")
+        Recibe(r, 1, "3")
+        Factura(r, "PARCIAL")
+        Igual("222.72", CStr(CDbl(Sql("SELECT Total FROM RecepPed").Rows(0)(0))), "total con IVA")
+        Dim existencias = Function() String.Join(",", Sql("SELECT Codigo, Existencia, ExistenciaVTA FROM Articulos ORDER BY Codigo").Rows.Cast(Of DataRow).Select(Function(x) x(0) & ":" & CDbl(x(1)) & ":" & CDbl(x(2))))
+        Igual("MAT-0001:6:6,MAT-0002:3:30", existencias(), "existencia tras la primera recepción")
+        Igual("RECEPCIONADA PARCIAL|4,0", Sql("SELECT Estatus FROM Pedidos").Rows(0)(0) & "|" & String.Join(",", Sql("SELECT PorRecibir FROM PedidosDet ORDER BY Linea").Rows.Cast(Of DataRow).Select(Function(x) CDbl(x(0)))), "orden parcialmente recibida")
+        Cierto(Not r.btnGrabar.Enabled, "una recepción terminada no se graba de nuevo")
+        r.btnGrabar.PerformClick()
+        Igual("MAT-0001:6:6,MAT-0002:3:30", existencias(), "sin doble entrada al volver a grabar")
+
+        r.btnNuevo.PerformClick()
+        r.NoPedido.SelectedIndex = 0 : Elige(r.NoPedido, r.NoPedido.Text)
+        Recibe(r, 0, "4")
+        Dim segunda = CInt(r.NoRecep.Text)
+        r.save = False : r.Dispose()
+        r = AbreRecepcion()
+        Dialogos.Claves.Enqueue("Rc-1")
+        r.CargaForm(segunda)
+        r.Moneda.Text = "PESOS MX"
+        Factura(r, "COMPLETA")
+        Igual("1|RECEPCIONADA", Sql("SELECT NoPedido FROM RecepPed WHERE NoRecep=@p0", segunda).Rows(0)(0) & "|" & Sql("SELECT Estatus FROM Pedidos").Rows(0)(0), "la recepción reabierta se graba con su orden")
+        Igual("MAT-0001:10:10,MAT-0002:3:30", existencias(), "existencia tras la segunda recepción")
+        Dim filas = -1
+        Cuando(Of FrmRepUniHCom)(Sub(x)
+                                     filas = Datos(x.RPVDatos, 1).Rows.Count
+                                     x.Close()
+                                 End Sub)
+        r.btnImprimir.PerformClick()
+        Igual(1, filas, "impresión de la recepción")
+        r.Dispose()
+    End Sub
+End Module

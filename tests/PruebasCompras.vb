@@ -392,3 +392,72 @@ Public Module PruebasRecepciones
         r.Dispose()
     End Sub
 End Module
+
+Public Module PruebasSalidas
+    Public Sub PruebaSalidaComboEscaneoExistenciaYMovimientos()
+        For Each t In {"Salidas", "SalidasDet", "Articulos", "Combos", "AjustesInv", "RecepPedDet"}
+            Sql("DELETE FROM " & t)
+        Next
+        Sql("INSERT INTO Articulos (Tipo, Codigo, CodigoBar, Descripcion, UDM, UDMVta, PrecioC, PrecioV, PiezasXuni, Minimo, Maximo, Existencia, ExistenciaVTA) VALUES " &
+            "('MATERIAL', 'MAT-0001', '750100', 'Tornillo 1/4', 'PZA', 'PZA', 2, 3, 1, 5, 100, 10, 10), ('MATERIAL', 'MAT-0002', '750200', 'Tuerca 1/4', 'CAJA', 'PZA', 50, 5, 10, 5, 100, 3, 30), " &
+            "('COMBO', 'COM-0001', '750300', 'Juego', 'PZA', 'PZA', 3, 8, 1, 0, 0, 0, 0)")
+        Sql("INSERT INTO Combos (Combo, Codigo, Descripcion) VALUES ('COM-0001', 'MAT-0001', 'Tornillo 1/4'), ('COM-0001', 'MAT-0002', 'Tuerca 1/4')")
+        Sql("INSERT INTO RecepPedDet (IdRecep, NoRecep, Linea, Codigo, Descripcion, UdmV, ExistenciaVTA, Precio, Importe, Fecha, TipoRecep, Entrada) VALUES (1, 1, 1, 'MAT-0001', 'Tornillo 1/4', 'PZA', 10, 2, 20, @p0, 'Recepción', 10)", Today)
+        Clave("Salidas de Articulos", "Sal-1")
+        Dim m = Principal()
+        Menu(m.BtnCompras, m.BtnSalidasArt)
+        Dim s = Abierta(Of FrmSalidas)()
+        Dialogos.Claves.Enqueue("Sal-1")
+        s.btnNuevo.PerformClick()
+        s.Solicitante.Text = "Luis Mora" : s.Autorizo.Text = "Ana López"
+        s.CargoA.Text = "GASTOS GENERALES" : Tecla(s.CargoA, Keys.Enter)
+        s.btnGrabar.PerformClick()
+        Cierto(Dialogos.Mensajes.Any(Function(x) x.Contains("Capture Partidas")), "salida sin partidas rechazada")
+        For Each l In {Tuple.Create("MAT-0002", "5"), Tuple.Create("COM-0001", "1")}
+            s.Codigo.Text = l.Item1 : Valida(s.Codigo)
+            s.CantSalida.Text = l.Item2 : Tecla(s.CantSalida, Keys.Enter)
+            s.btnAddReg.PerformClick()
+        Next
+        s.CodigoScan.Text = "750100" : Tecla(s.CodigoScan, Keys.Enter)
+        Igual("MAT-0002:5,MAT-0001:1,MAT-0002:1,MAT-0001:1", String.Join(",", Sql("SELECT Codigo, CantSalida FROM SalidasDet ORDER BY Linea").Rows.Cast(Of DataRow).Select(Function(r) r(0) & ":" & CDbl(r(1)))), "partidas: código, combo en sus componentes y escaneo")
+        s.btnGrabar.PerformClick()
+        Igual("MAT-0001:8:8,MAT-0002:2.4:24", String.Join(",", Sql("SELECT Codigo, Existencia, ExistenciaVTA FROM Articulos WHERE Tipo<>'COMBO' ORDER BY Codigo").Rows.Cast(Of DataRow).Select(Function(r) r(0) & ":" & CDbl(r(1)) & ":" & CDbl(r(2)))), "existencia tras la salida")
+        Dim impresas = -1
+        Cuando(Of FrmRepUniVCom)(Sub(x)
+                                     impresas = Datos(x.RPVDatos, 1).Rows.Count
+                                     x.Close()
+                                 End Sub)
+        s.btnImprimir.PerformClick()
+        Igual(4, impresas, "impresión de la salida")
+        s.save = False : s.Dispose()
+
+        Clave("Ajustes de Inventario", "Aj-1")
+        Menu(m.BtnCompras, m.BtnInventario)
+        Dim inv = Abierta(Of FrmInventarioAJS)()
+        inv.DGVLista.CurrentCell = inv.DGVLista.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("Codigo").Value = "MAT-0001").Cells("Codigo")
+        Dialogos.Respuesta = DialogResult.Yes
+        Cuando(Of FrmAjustesProd)(Sub(f)
+                                      f.ExDeseada.Text = "9" : Tecla(f.ExDeseada, Keys.Enter)
+                                      f.Motivo.Text = "Conteo físico"
+                                      f.btnGrabar.PerformClick()
+                                  End Sub)
+        Dialogos.Claves.Enqueue("Aj-1")
+        inv.BtnAjustePos.PerformClick()
+        Igual(9.0, CDbl(Sql("SELECT ExistenciaVTA FROM Articulos WHERE Codigo='MAT-0001'").Rows(0)(0)), "ajuste desde el inventario")
+        inv.Dispose()
+
+        Menu(m.BtnCompras, m.BtnDetalleEntSal)
+        Dim mov = Abierta(Of FrmEntSalArt)()
+        mov.dtpDesde.Value = Today.AddDays(-7) : mov.dtpHasta.Value = Today
+        mov.Codigo.Text = "MAT-0001" : Tecla(mov.Codigo, Keys.Enter)
+        Igual("2|2", mov.DGVEntradas.Rows.Count & "|" & mov.DGVSalidas.Rows.Count, "recepción y ajuste entran, dos salidas salen")
+        Igual("11|2|23|6", CDbl(mov.ArtRecep.Text) & "|" & CDbl(mov.ArtSalida.Text) & "|" & CDbl(mov.TotalRecep.Text) & "|" & CDbl(mov.TotalSalida.Text), "piezas e importes de los movimientos")
+        mov.Dispose()
+
+        Sql("UPDATE Articulos SET Existencia=1, ExistenciaVTA=1 WHERE Codigo='MAT-0002'")
+        Menu(m.BtnCompras, m.BtnSugCompras)
+        Dim sug = Abierta(Of FrmSugeridoComp)()
+        Igual("COM-0001,MAT-0002", String.Join(",", sug.DGVLista.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("Codigo").Value)), "sugerido: lo que está en o bajo su mínimo")
+        sug.Dispose()
+    End Sub
+End Module

@@ -240,6 +240,17 @@ Public Module PruebasRequisiciones
                                  End Sub)
         r.btnImprimir.PerformClick()
         Igual(2, impresas, "impresión de la requisición")
+        Dim existencias = -1
+        Cuando(Of FrmExistArt)(Sub(x)
+                                   Cuando(Of FrmRptListaV)(Sub(v)
+                                                               existencias = Datos(v.RPVDatos).Rows.Count
+                                                               v.Close()
+                                                           End Sub)
+                                   x.BtnImprimir.PerformClick()
+                                   x.Close()
+                               End Sub)
+        Tecla(r, Keys.F8)
+        Igual(2, existencias, "F8: existencias impresas desde VWExistArt")
         r.BtnHistorial.PerformClick()
         Dim l = Abierta(Of FrmRequisicionList)()
         Igual(2, l.DGVDatos.Rows.Count, "lista de requisiciones")

@@ -72,6 +72,19 @@ Public Module PruebasModulo
         End Using
     End Sub
 
+    Public Sub PruebaTiempoAgotadoConAtencion()
+        Using cn As New SqlConnection(GlobalVariables.cstring)
+            cn.Open()
+            Dim largo As New SqlCommand("WITH c(x) AS (SELECT 1 UNION ALL SELECT x + 1 FROM c WHERE x < 20000000) SELECT COUNT(*) FROM c", cn) With {.CommandTimeout = 1}
+            Try
+                largo.ExecuteScalar()
+                Throw New Exception("se esperaba tiempo agotado")
+            Catch ex As SqlException
+            End Try
+            Igual(1, CInt(New SqlCommand("SELECT 1", cn).ExecuteScalar()), "conexión usable tras la atención")
+        End Using
+    End Sub
+
     Public Sub PruebaCargarImagen()
         Sql("DELETE FROM Articulos WHERE Codigo='IMG-1'")
         Dim bmp As New Bitmap(4, 3)

@@ -121,7 +121,7 @@ Public Module Dialogos
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
             ' A form shown again (a default instance reopened) counts as newly shown once it has been hidden.
             If Not TypeOf f Is frmAcceso AndAlso Vigilados.Add(f) Then AddHandler f.VisibleChanged, Sub() If Not f.Visible Then Vistos.Remove(f)
-            If f.Visible AndAlso f.GetType().Assembly Is GetType(FrmMain).Assembly AndAlso Not TypeOf f Is frmAcceso AndAlso Not TypeOf f Is FrmMain AndAlso Vistos.Add(f) Then
+            If f.Visible AndAlso f.IsHandleCreated AndAlso f.GetType().Assembly Is GetType(FrmMain).Assembly AndAlso Not TypeOf f Is frmAcceso AndAlso Not TypeOf f Is FrmMain AndAlso Vistos.Add(f) Then
                 ' Run outside the tick: Mono does not tick a timer again while its handler runs.
                 f.BeginInvoke(New Action(Sub()
                                              If f.Visible Then RaiseEvent AlAbrir(f) Else Vistos.Remove(f)
@@ -131,7 +131,7 @@ Public Module Dialogos
                 Dim campo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
                 Mensajes.Add(If(campo IsNot Nothing, CStr(campo.GetValue(f)), f.Text))
                 f.DialogResult = Respuesta
-            ElseIf TypeOf f Is frmAcceso AndAlso f.Visible Then
+            ElseIf TypeOf f Is frmAcceso AndAlso f.Visible AndAlso f.IsHandleCreated Then
                 Dim a = CType(f, frmAcceso)
                 If Vistos.Add(a) Then
                     a.BeginInvoke(New Action(Sub()

@@ -396,10 +396,38 @@ Public Module PruebasPacking
         Dim correo = Correos(inicio).Single()
         Cierto(correo.Contains("DEPTO. EMPAQUE") AndAlso correo.Contains("calidad@cliente.example") AndAlso correo.Contains("filename=Packing-" & p.NoPack.Text & ".pdf"), "correo con el PDF del packing: " & correo.Substring(0, Math.Min(400, correo.Length)))
 
-        m.BtnHistoPackL.PerformClick()
+        Dim embarcadas = -1
+        Cuando(Of frmRepUniVMan)(Sub(r)
+                                     embarcadas = Datos(r.RPVDatos, 1).Rows.Count
+                                     r.Close()
+                                 End Sub)
+        p.BtnImprimir.PerformClick()
+        Igual(1, embarcadas, "impresión del packing con sus líneas embarcadas")
+        Dim noPack = p.NoPack.Text
+        p.BtnEliminar.PerformClick()
+        Cierto(Dialogos.Mensajes.Any(Function(x) x.Contains("no puede ser eliminado")), "packing procesado no se elimina")
+        Dialogos.Respuesta = DialogResult.Yes
+        p.BtnNuevo.PerformClick()
+        p.BtnEliminar.PerformClick()
+        Igual(noPack, String.Join(",", Sql("SELECT NoPack FROM PackL").Rows.Cast(Of DataRow).Select(Function(r) r(0))), "packing en proceso eliminado")
+        Dialogos.Claves.Enqueue("Pk-1")
+        p.CboBusPKL.SelectedIndex = 0 : PruebasRequisiciones.Elige(p.CboBusPKL, p.CboBusPKL.Text)
+        Igual(noPack & "|Aceros del Norte SA|6", p.NoPack.Text & "|" & p.NombreC.Text & "|" & p.PzasEmb.Text, "packing hallado y cargado")
+
+        Menu(m.BtnManufactura, m.BtnHistoPackL)
         Dim h = Abierta(Of FrmPackLHisto)()
         Igual(1, h.DGVDatos.Rows.Count, "historial de packings")
-        h.Dispose()
-        p.Dispose()
+        h.bsCriterio.ComboBox.Text = "Cliente" : h.bsFiltro.Text = "Aceros" : Tecla(h.bsFiltro, Keys.Enter)
+        Igual(1, h.DGVDatos.Rows.Count, "búsqueda por cliente")
+        Dim lista = -1
+        Cuando(Of frmRepUniHMan)(Sub(r)
+                                     lista = Datos(r.RPVDatos).Rows.Count
+                                     r.Close()
+                                 End Sub)
+        h.btnPrint.PerformClick()
+        Igual(1, lista, "impresión del historial")
+        DobleClic(h.DGVDatos, 0)
+        Igual(noPack, Abierta(Of FrmPackL)().NoPack.Text, "packing abierto desde el historial")
+        h.Dispose() : Abierta(Of FrmPackL)().Dispose()
     End Sub
 End Module

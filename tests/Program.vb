@@ -60,7 +60,7 @@ Module Program
                     Dim causa = ex.InnerException
                     While causa.InnerException IsNot Nothing : causa = causa.InnerException : End While
                     Console.WriteLine("FAIL " & m.Name & ": " & ex.InnerException.Message & If(causa Is ex.InnerException, "", " / " & causa.Message))
-                    Console.WriteLine("  mensajes: " & String.Join(" | ", Dialogos.Mensajes.Select(Function(x) Left(x, If(x.StartsWith("System."), 1500, 120)))))
+                    Console.WriteLine("  mensajes: " & String.Join(" | ", Dialogos.Mensajes.Select(Function(x) If(x.StartsWith("System."), x.Split(CChar(vbLf)).First().Trim() & " @ " & x.Split(CChar(vbLf)).FirstOrDefault(Function(l) l.Contains("RENVAREN")), Left(x, 120)))))
                     Console.WriteLine(String.Join(vbLf, ex.InnerException.ToString().Split(CChar(vbLf)).Where(Function(l) l.Contains(" at RENVAREN") OrElse l.Contains(" at RenvarenTests"))))
                 End Try
                 vigia.Dispose()
@@ -159,6 +159,7 @@ Public Module Ayudas
     ''' <summary>A double click on a grid row, as the user picks a record.</summary>
     Public Sub DobleClic(dgv As DataGridView, fila As Integer, Optional evento As String = "OnCellContentDoubleClick", Optional col As Integer = -1)
         If col < 0 Then col = dgv.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.Visible).Index
+        dgv.Focus()
         dgv.CurrentCell = dgv.Rows(fila).Cells(col)
         dgv.GetType().GetMethod(evento, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(dgv, {New DataGridViewCellEventArgs(col, fila)})
     End Sub

@@ -455,6 +455,23 @@ Public Module PruebasSalidas
         Dialogos.Claves.Enqueue("Aj-1")
         inv.BtnAjustePos.PerformClick()
         Igual(9.0, CDbl(Sql("SELECT ExistenciaVTA FROM Articulos WHERE Codigo='MAT-0001'").Rows(0)(0)), "ajuste desde el inventario")
+        inv.DGVLista.CurrentCell = inv.DGVLista.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("Codigo").Value = "MAT-0002").Cells("Codigo")
+        Cuando(Of FrmAjustesProd)(Sub(f)
+                                      f.ExDeseada.Text = "20" : Tecla(f.ExDeseada, Keys.Enter)
+                                      f.Motivo.Text = "Merma"
+                                      f.btnGrabar.PerformClick()
+                                  End Sub)
+        inv.BtnAjusteNeg.PerformClick()
+        Igual(20.0, CDbl(Sql("SELECT ExistenciaVTA FROM Articulos WHERE Codigo='MAT-0002'").Rows(0)(0)), "ajuste negativo desde el inventario")
+        inv.bsCriterio.ComboBox.Text = "Código" : inv.bsFiltro.Text = "MAT-0002" : Tecla(inv.bsFiltro, Keys.Enter)
+        Igual(1, inv.DGVLista.Rows.Count, "búsqueda en el inventario")
+        Dim hojas As New List(Of Integer)
+        AddHandler Dialogos.AlAbrir, Sub(f As Form)
+                                         If TypeOf f Is FrmRepUniVCom Then hojas.Add(Datos(CType(f, FrmRepUniVCom).RPVDatos).Rows.Count) : f.Close()
+                                     End Sub
+        inv.btnImprimir.PerformClick()
+        inv.btnHojaInv.PerformClick()
+        Igual("1,1", String.Join(",", hojas), "existencias y hoja de conteo de lo buscado")
         inv.Dispose()
 
         Menu(m.BtnCompras, m.BtnDetalleEntSal)
@@ -463,12 +480,91 @@ Public Module PruebasSalidas
         mov.Codigo.Text = "MAT-0001" : Tecla(mov.Codigo, Keys.Enter)
         Igual("2|2", mov.DGVEntradas.Rows.Count & "|" & mov.DGVSalidas.Rows.Count, "recepción y ajuste entran, dos salidas salen")
         Igual("11|2|23|6", CDbl(mov.ArtRecep.Text) & "|" & CDbl(mov.ArtSalida.Text) & "|" & CDbl(mov.TotalRecep.Text) & "|" & CDbl(mov.TotalSalida.Text), "piezas e importes de los movimientos")
+        Dim movimientos = ""
+        Cuando(Of FrmRepUniHCom)(Sub(r)
+                                     movimientos = Datos(r.RPVDatos).Rows.Count & "|" & Datos(r.RPVDatos, 1).Rows.Count
+                                     r.Close()
+                                 End Sub)
+        mov.btnImprimir.PerformClick()
+        Igual("2|2", movimientos, "impresión de los movimientos")
         mov.Dispose()
 
         Sql("UPDATE Articulos SET Existencia=1, ExistenciaVTA=1 WHERE Codigo='MAT-0002'")
         Menu(m.BtnCompras, m.BtnSugCompras)
         Dim sug = Abierta(Of FrmSugeridoComp)()
         Igual("COM-0001,MAT-0002", String.Join(",", sug.DGVLista.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("Codigo").Value)), "sugerido: lo que está en o bajo su mínimo")
+        Dim sugeridos = -1
+        Cuando(Of FrmRepUniHCom)(Sub(r)
+                                     sugeridos = Datos(r.RPVDatos).Rows.Count
+                                     r.Close()
+                                 End Sub)
+        sug.btnImprimir.PerformClick()
+        Igual(2, sugeridos, "impresión del sugerido")
         sug.Dispose()
+    End Sub
+
+    Public Sub PruebaSalidaCargoOCEdicionBajaEHistorial()
+        For Each t In {"Salidas", "SalidasDet", "Articulos", "OC"}
+            Sql("DELETE FROM " & t)
+        Next
+        Sql("INSERT INTO Articulos (Tipo, Codigo, CodigoBar, Descripcion, UDM, UDMVta, PrecioC, PrecioV, PiezasXuni, Minimo, Maximo, Existencia, ExistenciaVTA) VALUES " &
+            "('MATERIAL', 'MAT-0001', '750100', 'Tornillo 1/4', 'PZA', 'PZA', 2, 3, 1, 5, 100, 10, 10)")
+        Sql("INSERT INTO OC (NoPO, NombreC, Estatus) VALUES ('PO-800', 'Aceros del Norte SA', 'EN PROCESO')")
+        Clave("Salidas de Articulos", "Sal-1")
+        Dim m = Principal()
+        Menu(m.BtnCompras, m.BtnSalidasArt)
+        Dim s = Abierta(Of FrmSalidas)()
+        Dialogos.Claves.Enqueue("Sal-1")
+        s.btnNuevo.PerformClick()
+        s.Solicitante.Text = "Luis Mora" : s.Autorizo.Text = "Ana López"
+        s.CargoA.Text = "CLIENTE" : Tecla(s.CargoA, Keys.Enter)
+        s.POCliente.SelectedIndex = 0
+        s.Descripcion.Text = "Tornillo 1/4" : Valida(s.Descripcion)
+        s.CantSalida.Text = "2" : Tecla(s.CantSalida, Keys.Enter) : s.btnAddReg.PerformClick()
+        s.Codigo.Text = "MAT-0001" : Valida(s.Codigo)
+        s.CantSalida.Text = "1" : Tecla(s.CantSalida, Keys.Enter) : s.btnAddReg.PerformClick()
+        DobleClic(s.DGVArticulos, 0)
+        s.CantSalida.Text = "3" : Tecla(s.CantSalida, Keys.Enter) : s.btnAddReg.PerformClick()
+        Igual("1:3,2:1", String.Join(",", Sql("SELECT Linea, CantSalida FROM SalidasDet ORDER BY Linea").Rows.Cast(Of DataRow).Select(Function(r) r(0) & ":" & CDbl(r(1)))), "partida editada")
+        Dialogos.Respuesta = DialogResult.Yes
+        DobleClic(s.DGVArticulos, 0)
+        s.btnDelReg.PerformClick()
+        Igual("1:1", String.Join(",", Sql("SELECT Linea, CantSalida FROM SalidasDet ORDER BY Linea").Rows.Cast(Of DataRow).Select(Function(r) r(0) & ":" & CDbl(r(1)))), "partida eliminada y renumerada")
+        DobleClic(s.DGVArticulos, 0)
+        s.btnGrabar.PerformClick()
+        Cierto(Sql("SELECT POCliente FROM Salidas").Rows(0)(0).ToString().StartsWith("PO-800"), "salida con cargo a la OC")
+        Igual(9.0, CDbl(Sql("SELECT ExistenciaVTA FROM Articulos").Rows(0)(0)), "existencia tras la salida")
+        Dim primera = s.NoSalida.Text
+        Cierto(Not s.btnEliminar.Enabled, "salida terminada no se elimina")
+        s.btnNuevo.PerformClick()
+        s.Codigo.Text = "MAT-0001" : Valida(s.Codigo)
+        s.CantSalida.Text = "1" : Tecla(s.CantSalida, Keys.Enter) : s.btnAddReg.PerformClick()
+        Igual(1, Sql("SELECT * FROM SalidasDet WHERE NoSalida=@p0", CInt(s.NoSalida.Text)).Rows.Count, "la nueva salida agrega su primera partida")
+        s.btnEliminar.PerformClick()
+        Igual(primera, String.Join(",", Sql("SELECT NoSalida FROM Salidas").Rows.Cast(Of DataRow).Select(Function(r) r(0))), "salida en proceso eliminada")
+        Dialogos.Claves.Enqueue("Sal-1")
+        s.CboBusSal.SelectedIndex = 0 : PruebasRequisiciones.Elige(s.CboBusSal, s.CboBusSal.Text)
+        Igual(primera, s.NoSalida.Text, "salida abierta por número")
+
+        s.btnHistorial.PerformClick()
+        Dim h = Abierta(Of FrmSalidasHisto)()
+        h.bsCriterio.ComboBox.Text = "Solicitante" : h.bsFiltro.Text = "Mora" : Tecla(h.bsFiltro, Keys.Enter)
+        Igual(1, h.DGVDatos.Rows.Count, "búsqueda en el historial")
+        Dim lista = -1
+        Cuando(Of FrmRepUniHCom)(Sub(r)
+                                     lista = Datos(r.RPVDatos).Rows.Count
+                                     r.Close()
+                                 End Sub)
+        h.btnPrint.PerformClick()
+        Igual(1, lista, "impresión del historial de salidas")
+        s.Dispose()
+        Dialogos.Claves.Enqueue("Sal-1")
+        DobleClic(h.DGVDatos, 0)
+        s = Abierta(Of FrmSalidas)()
+        Igual(primera, s.NoSalida.Text, "salida abierta desde el historial")
+        s.Dispose() : h.Dispose()
+        Menu(m.BtnCompras, m.BtnSalidasArt)
+        Igual("", Abierta(Of FrmSalidas)().NoSalida.Text, "la siguiente apertura empieza vacía")
+        Abierta(Of FrmSalidas)().Dispose()
     End Sub
 End Module

@@ -19,7 +19,8 @@ Public Class FrmExistArt
         Me.Close()
     End Sub
     Private Sub FrmExistArt_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        ' The grid is loaded before the search list is filled.
+        ' The grid is loaded before the search list is filled; its print starts from the same list.
+        varReporteConsulta = 0
         CargarDGV()
         LlenaBusqueda()
         LimpiarCampos(Me)

@@ -46,6 +46,7 @@ Module Program
                 Dim nombre = m.Name
                 Dim vigia As New Timer(Sub()
                                            Console.WriteLine("FAIL " & nombre & ": sin respuesta; ventanas abiertas: " & String.Join(", ", Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Visible).Select(Function(f) f.GetType().Name & " """ & f.Text & """")))
+                                           Console.WriteLine("  vistos: " & String.Join(", ", Dialogos.Vistos.Select(Function(f) f.GetType().Name & ":" & f.Visible & ":" & f.IsHandleCreated)))
                                            Console.WriteLine("  mensajes: " & String.Join(" | ", Dialogos.Mensajes.Select(Function(x) Left(x, 160))))
                                            Console.WriteLine(Passed & " passed, " & (Failed + 1) & " failed")
                                            Environment.Exit(1)
@@ -115,7 +116,7 @@ Public Module Dialogos
 
     ' Raised once for each form of the program that a job shows, so a test can act in it.
     Public Event AlAbrir(f As Form)
-    Private ReadOnly Vistos As New HashSet(Of Form), Vigilados As New HashSet(Of Form)
+    Public ReadOnly Vistos As New HashSet(Of Form), Vigilados As New HashSet(Of Form)
 
     Private Sub Reloj_Tick(sender As Object, e As EventArgs) Handles Reloj.Tick
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()

@@ -249,6 +249,7 @@ Public Module PruebasRequisiciones
                                    x.BtnImprimir.PerformClick()
                                    x.Close()
                                End Sub)
+        GlobalVariables.varReporteConsulta = 1 : GlobalVariables.varCriterioConsulta = "RazonSoc like '%x%'"
         Tecla(r, Keys.F8)
         Igual(2, existencias, "F8: existencias impresas desde VWExistArt")
         r.BtnHistorial.PerformClick()

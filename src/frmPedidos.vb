@@ -890,7 +890,7 @@ Public Class frmPedidos
             Estatus.Text = "RECEPCIONADA PARCIAL"
         ElseIf Estatus.Text = "RECEPCIONADA PARCIAL" Then
             Estatus.Text = "CANCELADA"
-        ElseIf Estatus.Text = "CANCELADO" Then
+        ElseIf Estatus.Text = "CANCELADA" Then
             Estatus.Text = "ABIERTA"
         End If
         QryInsUpDel("UPDATE Pedidos SET Estatus ='" & Estatus.Text & "' WHERE NoPedido=" & NoPedido.Text & "")

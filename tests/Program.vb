@@ -173,7 +173,16 @@ Public Module Ayudas
     Public Sub Cuando(Of T As Form)(accion As Action(Of T))
         Dim hecho = False
         AddHandler Dialogos.AlAbrir, Sub(f As Form)
-                                         If TypeOf f Is T AndAlso Not hecho Then hecho = True : accion(CType(f, T))
+                                         If TypeOf f Is T AndAlso Not hecho Then
+                                             hecho = True
+                                             Try
+                                                 accion(CType(f, T))
+                                             Catch ex As Exception
+                                                 ' The form is closed so the job returns and the test reports what went wrong.
+                                                 Mensajes.Add("falla en " & f.GetType().Name & ": " & ex.Message)
+                                                 f.Close()
+                                             End Try
+                                         End If
                                      End Sub
     End Sub
 

@@ -338,6 +338,55 @@ Public Module PruebasPedidos
     End Sub
 End Module
 
+Public Module PruebasPedidosHistorial
+    Public Sub PruebaPedidoEstatusBajaAperturaEHistorial()
+        PedidoBase()
+        Sql("DELETE FROM BitacoraRegs")
+        For Each n In {1, 2}
+            Sql("INSERT INTO Pedidos (NoPedido, NoReq, Capturo, Estatus, Fecha, FechaEnt, Proveedor, EnviarA, Direccion, DireccionEnv, Atencion, MetodoEnv, Obs, PrcIva, Moneda, SubTotal, Iva, Total, Notas) " &
+                "VALUES (@p0, '', 'Ana López', @p1, @p2, @p2, 'Ferretería Norte SA', 'Planta Norte', 'Av. Colón 5', 'Km 5', '', 'Paquetería', '', 0.16, 'PESOS MX', 20, 3.2, 23.2, '')", n, If(n = 1, "ABIERTA", "RECEPCIONADA PARCIAL"), Today)
+        Next
+        Sql("INSERT INTO PedidosDet (IdPedido, NoPedido, Linea, Codigo, Descripcion, Udm, Cantidad, Precio, Importe, PorRecibir) SELECT IdReg, NoPedido, 1, 'MAT-0001', 'Tornillo 1/4', 'PZA', 10, 2, 20, 10 FROM Pedidos")
+        Dim p = AbrePedido()
+        Dim abre = Sub(n As Integer)
+                       p.CboBusOC.SelectedIndex = Enumerable.Range(0, p.CboBusOC.Items.Count).First(Function(i) p.CboBusOC.GetItemText(p.CboBusOC.Items(i)).StartsWith(n & "-"))
+                       PruebasRequisiciones.Elige(p.CboBusOC, p.CboBusOC.Text)
+                   End Sub
+        Dialogos.Claves.Enqueue("Oc-1")
+        abre(2)
+        Igual("2|RECEPCIONADA PARCIAL|False", p.NoPedido.Text & "|" & p.Estatus.Text & "|" & p.btnGrabar.Enabled, "orden abierta por número, bloqueada por su estatus")
+        Cierto(Not p.btnCancelar.Enabled, "orden recibida no se elimina")
+        Dim estatus As New List(Of String)
+        For i = 1 To 2
+            p.LblEstatus.GetType().GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(p.LblEstatus, {EventArgs.Empty})
+            estatus.Add(CStr(Sql("SELECT Estatus FROM Pedidos WHERE NoPedido=2").Rows(0)(0)))
+        Next
+        Igual("CANCELADA,ABIERTA", String.Join(",", estatus), "estatus a mano: cancelada y de vuelta a abierta")
+        abre(1)
+        Dialogos.Respuesta = DialogResult.Yes
+        p.btnCancelar.PerformClick()
+        Igual("2", String.Join(",", Sql("SELECT NoPedido FROM Pedidos").Rows.Cast(Of DataRow).Select(Function(r) r(0))), "orden abierta eliminada")
+        Igual(1, Sql("SELECT * FROM BitacoraRegs WHERE Pantalla='Orden de Compra'").Rows.Count, "baja en la bitácora")
+
+        p.btnHistorial.PerformClick()
+        Dim h = Abierta(Of FrmPedidosHisto)()
+        h.bsCriterio.ComboBox.Text = "Proveedor" : h.bsFiltro.Text = "Norte" : Tecla(h.bsFiltro, Keys.Enter)
+        Igual(1, h.DGVDatos.Rows.Count, "búsqueda en el historial de órdenes")
+        Dim lista = -1
+        Cuando(Of FrmRepUniHCom)(Sub(r)
+                                     lista = Datos(r.RPVDatos).Rows.Count
+                                     r.Close()
+                                 End Sub)
+        h.btnPrint.PerformClick()
+        Igual(1, lista, "impresión del historial de órdenes")
+        p.save = False : p.Dispose()
+        Dialogos.Claves.Enqueue("Oc-1")
+        DobleClic(h.DGVDatos, 0)
+        Igual("2", Abierta(Of frmPedidos)().NoPedido.Text, "orden abierta desde el historial")
+        Abierta(Of frmPedidos)().Dispose() : h.Dispose()
+    End Sub
+End Module
+
 Public Module PruebasRecepciones
     Public Function AbreRecepcion() As frmRecepPed
         Dim m = Principal()
@@ -567,5 +616,64 @@ Public Module PruebasSalidas
         Menu(m.BtnCompras, m.BtnSalidasArt)
         Igual("", Abierta(Of FrmSalidas)().NoSalida.Text, "la siguiente apertura empieza vacía")
         Abierta(Of FrmSalidas)().Dispose()
+    End Sub
+End Module
+
+Public Module PruebasRecepcionesHistorial
+    Public Sub PruebaRecepcionPartidaHojasFacturaCancelacionEHistorial()
+        PedidoBase()
+        Sql("INSERT INTO Pedidos (NoPedido, Estatus, Proveedor, Moneda, PrcIva, Fecha) VALUES (1, 'ABIERTA', 'Ferretería Norte SA', 'PESOS MX', 0.16, @p0)", Today)
+        Sql("INSERT INTO PedidosDet (IdPedido, NoPedido, Linea, Codigo, Descripcion, Udm, Cantidad, Precio, Importe, PorRecibir) SELECT IdReg, 1, 1, 'MAT-0001', 'Tornillo 1/4', 'PZA', 10, 2, 20, 10 FROM Pedidos")
+        Sql("INSERT INTO PedidosDet (IdPedido, NoPedido, Linea, Codigo, Descripcion, Udm, Cantidad, Precio, Importe, PorRecibir) SELECT IdReg, 1, 2, 'MAT-0002', 'Tuerca 1/4', 'CAJA', 3, 60, 180, 3 FROM Pedidos")
+        Clave("Recepciones OC", "Rc-1")
+        Dim r = PruebasRecepciones.AbreRecepcion()
+        Dialogos.Claves.Enqueue("Rc-1")
+        r.btnNuevo.PerformClick()
+        r.NoPedido.SelectedIndex = 0 : PruebasRequisiciones.Elige(r.NoPedido, r.NoPedido.Text)
+        Dialogos.Respuesta = DialogResult.Yes
+        DobleClic(r.DGVArticulos, 1)
+        r.btnDelReg.PerformClick()
+        Igual("1:MAT-0001", String.Join(",", Sql("SELECT Linea, Codigo FROM RecepPedDet").Rows.Cast(Of DataRow).Select(Function(x) x(0) & ":" & x(1))), "partida eliminada de la recepción")
+        PruebasRecepciones.Recibe(r, 0, "10")
+        PruebasRecepciones.Factura(r, "COMPLETA")
+        Igual("OPER. TERMINADA|RECEPCIONADA", Sql("SELECT Estatus FROM RecepPed").Rows(0)(0) & "|" & Sql("SELECT Estatus FROM Pedidos").Rows(0)(0), "recepción grabada")
+
+        Dim hojas = -1
+        Cuando(Of FrmRepUniVCom)(Sub(x)
+                                     hojas = Datos(x.RPVDatos).Rows.Count
+                                     x.Close()
+                                 End Sub)
+        r.BtnHojas.PerformClick()
+        Igual("1|0", hojas & "|" & Sql("SELECT * FROM HojasIdent").Rows.Count, "hojas de identificación impresas y borradas")
+        Sql("UPDATE Pedidos SET Estatus='RECEPCIONADA PARCIAL'")
+        r.btnNuevo.PerformClick()
+        r.NoPedido.SelectedIndex = 0 : PruebasRequisiciones.Elige(r.NoPedido, r.NoPedido.Text)
+        r.btnCancelar.PerformClick()
+        Igual(1, Sql("SELECT * FROM RecepPed").Rows.Count, "recepción en proceso cancelada")
+
+        r.btnHistorial.PerformClick()
+        Dim h = Abierta(Of FrmRecepPedHisto)()
+        h.bsCriterio.ComboBox.Text = "Proveedor" : h.bsFiltro.Text = "Norte" : Tecla(h.bsFiltro, Keys.Enter)
+        Igual(1, h.DGVDatos.Rows.Count, "búsqueda en el historial de recepciones")
+        Dim lista = -1
+        Cuando(Of FrmRepUniHCom)(Sub(x)
+                                     lista = Datos(x.RPVDatos).Rows.Count
+                                     x.Close()
+                                 End Sub)
+        h.btnPrint.PerformClick()
+        Igual(1, lista, "impresión del historial de recepciones")
+        r.save = False : r.Dispose()
+        Dialogos.Claves.Enqueue("Rc-1")
+        DobleClic(h.DGVDatos, 0)
+        r = Abierta(Of frmRecepPed)()
+        Igual("F-1", r.NoFactura.Text, "recepción abierta desde el historial")
+        Cuando(Of frmAsigFact)(Sub(f)
+                                   f.NuevoNoFact.Text = "F-900"
+                                   Clic(f.btnRenum)
+                                   If f.Visible Then f.Enabled = True : f.Close()
+                               End Sub)
+        Clic(r.btnRenum)
+        Igual("F-900|F-900", Sql("SELECT NoFactura FROM RecepPed").Rows(0)(0) & "|" & r.NoFactura.Text, "factura reasignada")
+        r.Dispose() : h.Dispose()
     End Sub
 End Module

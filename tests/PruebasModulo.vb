@@ -58,6 +58,11 @@ Public Module PruebasModulo
         Igual(New Date(2099, 3, 15), Sql("SELECT Vencimiento FROM claves WHERE Usuario='prueba'").Rows(0)(0), "día-mes-año")
         Cierto(ObtenerClave("Catálogo de Clientes", "AbC"), "clave exacta")
         Cierto(Not ObtenerClave("Catálogo de Clientes", "abc"), "COLLATE _CS_AS distingue mayúsculas")
+        Using cn As New SqlConnection(GlobalVariables.cstring), c As New SqlCommand("SELECT @F", cn)
+            c.Parameters.Add("@F", SqlDbType.Date).Value = New Date(2026, 12, 15)
+            cn.Open()
+            Igual(New Date(2026, 12, 15), CDate(c.ExecuteScalar()), "parámetro DATE")
+        End Using
     End Sub
 
     Public Sub PruebaErrorSqlYConexionUsable()

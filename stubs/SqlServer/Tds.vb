@@ -225,7 +225,7 @@ Public Class TdsReader
                 Dim n = B()
                 If n = 0 Then Return DBNull.Value
                 Dim v = Take(3)
-                Return New DateTime(1, 1, 1).AddDays(v(0) Or (v(1) << 8) Or (v(2) << 16))
+                Return New DateTime(1, 1, 1).AddDays(CInt(v(0)) Or (CInt(v(1)) << 8) Or (CInt(v(2)) << 16))
             Case &H29, &H2A, &H2B
                 Dim scale = B()
                 Dim n = B()
@@ -238,7 +238,7 @@ Public Class TdsReader
                 Next
                 Dim time = TimeSpan.FromTicks(CLng(units * Math.Pow(10, 7 - scale)))
                 If t = &H29 Then Return time.ToString()
-                Return New DateTime(1, 1, 1).AddDays(v(tlen) Or (v(tlen + 1) << 8) Or (v(tlen + 2) << 16)).Add(time)
+                Return New DateTime(1, 1, 1).AddDays(CInt(v(tlen)) Or (CInt(v(tlen + 1)) << 8) Or (CInt(v(tlen + 2)) << 16)).Add(time)
             Case &HA7, &HAF, &HE7, &HEF, &HA5, &HAD
                 Dim max = U16()
                 If t <> &HA5 AndAlso t <> &HAD Then Pos += 5

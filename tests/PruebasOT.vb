@@ -24,7 +24,8 @@ Public Module PruebasOT
         p.Dispose()
     End Sub
 
-    Public Sub PruebaOTLotesOperacionLiberacionYOC()
+    ''' <summary>A work order for the PO-600 line, made in FrmOT as a user makes it (lots not yet split).</summary>
+    Public Function NuevaOT() As FrmOT
         For Each t In {"OT", "OTDet", "OC", "OCDet", "SecuenciaOpDet", "PersonalOP"}
             Sql("DELETE FROM " & t)
         Next
@@ -43,6 +44,11 @@ Public Module PruebasOT
         o.BtnNuevo.PerformClick()
         o.RegsDisp.DroppedDown = False
         o.RegsDisp.SelectedIndex = 1
+        Return o
+    End Function
+
+    Public Sub PruebaOTLotesOperacionLiberacionYOC()
+        Dim o = NuevaOT()
         Igual("PO-600|Aceros del Norte SA|2", o.NoPO.Text & "|" & o.Cliente.Text & "|" & o.DGV.Rows.Count, "línea de la OC y su ruta")
         o.Medidas.Text = "1 in"
         o.Lotes.Text = "2" : Tecla(o.Lotes, Keys.Enter)
@@ -86,6 +92,64 @@ Public Module PruebasOT
         o.Lotes.Text = "1" : Tecla(o.Lotes, Keys.Enter)
         Igual("5", o.Cantidad.Text, "un lote cargado se reparte con su propia cantidad")
         o.Dispose()
+    End Sub
+
+    Public Sub PruebaOTTiempoMuertoAjusteReinicioOperacionEHistorial()
+        Dim o = NuevaOT()
+        Sql("DELETE FROM CatOperaciones") : Sql("INSERT INTO CatOperaciones (Clave, Operacion) VALUES (30, 'Rectificado')")
+        o.Medidas.Text = "1 in"
+        o.Lotes.Text = "1" : Tecla(o.Lotes, Keys.Enter)
+        o.BtnGrabar.PerformClick()
+        Dim noOT = CInt(o.NoOT.Text)
+        AddHandler Dialogos.AlAbrir, Sub(f As Form)
+                                         If TypeOf f Is FrmAccesoOper Then
+                                             CType(f, FrmAccesoOper).txtPassword.Text = "4711"
+                                             Clic(CType(f, FrmAccesoOper).btnLogin)
+                                         End If
+                                     End Sub
+        Dialogos.Respuesta = DialogResult.Yes
+        o.CargaForm(noOT)
+        DobleClic(o.DGV, 0, "OnCellDoubleClick", 11)
+        DobleClic(o.DGV, 0, "OnCellDoubleClick", 16)
+        DobleClic(o.DGV, 0, "OnCellDoubleClick", 17)
+        Dim d = Sql("SELECT HInicioTM, HTerminoTM FROM OTDet WHERE NoOT=@p0 AND Sec=1", noOT).Rows(0)
+        Cierto(Not IsDBNull(d(0)) AndAlso Not IsDBNull(d(1)), "tiempo muerto iniciado y terminado")
+
+        Cuando(Of FrmTiempo)(Sub(t)
+                                 t.dtpHora.Value = Today.AddHours(7).AddMinutes(30)
+                                 t.BtnGrabar.PerformClick()
+                             End Sub)
+        Dialogos.Claves.Enqueue("Ot-1")
+        DobleClic(o.DGV, 0, "OnCellDoubleClick", 13)
+        Igual("07:30", CDate(Sql("SELECT HInicio FROM OTDet WHERE NoOT=@p0 AND Sec=1", noOT).Rows(0)(0)).ToString("HH:mm"), "hora de inicio ajustada")
+        Dialogos.Claves.Enqueue("Ot-1")
+        DobleClic(o.DGV, 0, "OnCellDoubleClick", 4)
+        Cierto(IsDBNull(Sql("SELECT HInicio FROM OTDet WHERE NoOT=@p0 AND Sec=1", noOT).Rows(0)(0)), "operación reiniciada")
+
+
+        Dim m = Principal()
+        Menu(m.BtnManufactura, m.BtnHistoOT)
+        Dim h = Abierta(Of FrmOTHisto)()
+        h.bsCriterio.ComboBox.Text = "No. P.O." : h.bsFiltro.Text = "PO-600" : Tecla(h.bsFiltro, Keys.Enter)
+        Igual(1, h.DGV.Rows.Count, "búsqueda en el historial de OT")
+        Dim lista = -1
+        Cuando(Of frmRepUniHMan)(Sub(r)
+                                     lista = Datos(r.RPVDatos).Rows.Count
+                                     r.Close()
+                                 End Sub)
+        h.btnPrint.PerformClick()
+        Igual(1, lista, "impresión del historial de OT")
+        h.Dispose()
+
+        Cuando(Of FrmOpers)(Sub(f)
+                                DobleClic(f.DGVLista, 0, "OnCellContentClick")
+                                f.Especificacion.Text = "Acabado fino" : f.Maquinaria.Text = "R-1-Rectificadora" : Valida(f.Maquinaria) : f.Estandar.Text = "10"
+                                f.btnInsertar.PerformClick()
+                            End Sub)
+        o.BtnAddOper.PerformClick()
+        Igual("30|Acabado fino|R", String.Join("|", Sql("SELECT Operacion, Especificacion, Maquina FROM OTDet WHERE NoOT=@p0 AND Sec=3", noOT).Rows(0).ItemArray), "operación agregada")
+        ' FrmOpers disposes itself inside its own ShowDialog; Mono then leaves the other windows disabled.
+        o.save = False : o.Dispose() : Principal().Enabled = True
     End Sub
 
     Public Function Lee(imagen As Object) As String

@@ -483,6 +483,8 @@ Public Module TSql
                     Return CDbl(v) <> 0
                 Case "float", "decimal"
                     Dim n As Double
+                    ' As for int, SQL Server stores '' written to a float column as 0.
+                    If c.Kind = "float" AndAlso TypeOf v Is String AndAlso String.IsNullOrWhiteSpace(v) Then Return 0.0
                     If TypeOf v Is String AndAlso Not Double.TryParse(v, NumberStyles.Float, CultureInfo.InvariantCulture, n) Then Return DBNull.Value
                     If TypeOf v Is String Then v = n
                     Return If(c.Kind = "float", CObj(CDbl(v)), CObj(CDec(v)))

@@ -69,6 +69,10 @@ Public Class FrmCatUniversalResponsive
             BindingSource1 = New BindingSource()
             BindingSource1.DataSource = ds.Tables(0).DefaultView
             BindingNavigator1.BindingSource = BindingSource1
+            ' Mono's DataGridView cannot auto-size columns while it binds them, nor when it binds again as its
+            ' handle is created, so the handle comes first and sizing waits until the columns are in.
+            Dim hWnd As IntPtr = DataGridView1.Handle
+            DataGridView1.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.None
             DataGridView1.DataSource = BindingSource1
 
 

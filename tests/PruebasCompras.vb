@@ -286,6 +286,14 @@ Public Module PruebasPedidos
         Dim p = AbrePedido()
         Dialogos.Claves.Enqueue("Oc-1")
         p.btnNuevo.PerformClick()
+        Cuando(Of frmCompradores)(Sub(c)
+                                      Dim t = CType(If(TypeOf c.DataGridView1.DataSource Is BindingSource, CType(c.DataGridView1.DataSource, BindingSource).DataSource, c.DataGridView1.DataSource), DataView).Table
+                                      t.Rows.Add(Nothing, "Planta Sur", "Renvaren", "Av. Sur 9", "Saltillo", "25000", "8440")
+                                      c.btnGrabar.PerformClick()
+                                  End Sub)
+        p.btnCompradores.PerformClick()
+        Igual("Planta Norte,Planta Sur", String.Join(",", Sql("SELECT Comprador FROM Compradores ORDER BY Id").Rows.Cast(Of DataRow).Select(Function(r) r(0))), "comprador agregado en su catálogo")
+        Igual(2, p.EnviarA.Items.Count, "el combo de envío se rellena")
         p.Proveedor.Text = "Ferretería Norte SA" : Tecla(p.Proveedor, Keys.Enter)
         p.EnviarA.Text = "Planta Norte" : Tecla(p.EnviarA, Keys.Enter)
         p.MetodoEnv.Text = "Paquetería" : p.Moneda.Text = "PESOS MX"

@@ -69,9 +69,20 @@ Public Module PruebasProductos
     End Function
 
     Public Sub PruebaProductosAltaCopiaMPEdicionEImpresion()
-        Sql("DELETE FROM Productos")
+        Sql("DELETE FROM Productos") : Sql("DELETE FROM CatUdM")
+        Sql("INSERT INTO CatUdM (Concepto) VALUES ('PIEZA'), ('LITRO')")
         Clave("Catálogo Productos de Fab.", "Prod-3")
         Dim p = AbreProductos()
+        Cuando(Of FrmCatUniversalResponsive)(Sub(cat)
+                                                  Dim t = CType(CType(cat.DataGridView1.DataSource, BindingSource).DataSource, DataView).Table
+                                                  t.Rows(0)("Concepto") = "PZA"
+                                                  t.Rows(1).Delete()
+                                                  t.Rows.Add(Nothing, "KG")
+                                                  cat.btnGrabar.PerformClick()
+                                              End Sub)
+        Clic(p.btnCatUDM)
+        Igual("KG,PZA", String.Join(",", Sql("SELECT Concepto FROM CatUdM ORDER BY Concepto").Rows.Cast(Of DataRow).Select(Function(r) r(0))), "catálogo editado en su pantalla")
+        Igual(2, p.UDM.Items.Count, "el combo de la pantalla se rellena")
         Dialogos.Claves.Enqueue("Prod-3")
         p.btnNuevo.PerformClick()
         p.btnGrabar.PerformClick()

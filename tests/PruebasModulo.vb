@@ -19,22 +19,6 @@ Public Module PruebasModulo
         Igual(0.0, DMaxCriterio("Linea", "ExplosionMatD", "IdReg=9"), "DMaxCriterio sin filas")
     End Sub
 
-    Public Sub PruebaCatalogoConSqlCommandBuilder()
-        Sql("DELETE FROM CatUdM")
-        Sql("INSERT INTO CatUdM (Concepto) VALUES ('PIEZA'), ('LITRO')")
-        Using cn As New SqlConnection(GlobalVariables.cstring), da As New SqlDataAdapter("SELECT * FROM CatUdM ORDER BY id", cn)
-            Dim ds As New DataSet
-            da.Fill(ds)
-            Dim t = ds.Tables(0)
-            t.Rows(0)("Concepto") = "PZA"
-            t.Rows(1).Delete()
-            t.Rows.Add(Nothing, "KG")
-            Dim cb As New SqlCommandBuilder(da)
-            da.Update(ds.GetChanges())
-        End Using
-        Igual("KG,PZA", String.Join(",", Sql("SELECT Concepto FROM CatUdM ORDER BY Concepto").Rows.Cast(Of DataRow).Select(Function(r) r(0))), "alta, cambio y baja guardados")
-    End Sub
-
     Public Sub PruebaScopeIdentityYTransaccion()
         Using cn As New SqlConnection(GlobalVariables.cstring)
             cn.Open()

@@ -254,7 +254,7 @@ Public Module PruebasOC
             o.NoParte.Text = l.Item1 : Tecla(o.NoParte, Keys.Enter)
             o.Cantidad.Text = l.Item2 : Tecla(o.Cantidad, Keys.Enter)
             o.FechaReq.Value = Today.AddDays(30)
-            o.btnAdd.PerformClick()
+            o.btnAdd.Focus() : o.btnAdd.PerformClick()
         Next
         o.PrcIva.Text = "16" : Tecla(o.PrcIva, Keys.Enter)
         o.BtnGrabar.PerformClick()
@@ -272,6 +272,25 @@ Public Module PruebasOC
                                  End Sub)
         o.btnImprimir.PerformClick()
         Igual(2, lineas, "impresión de la OC")
+
+        Sql("DELETE FROM CatPlantas")
+        Cuando(Of FrmCatUniversalResponsive)(Sub(cat)
+                                                  CType(CType(cat.DataGridView1.DataSource, BindingSource).DataSource, DataView).Table.Rows.Add(Nothing, "PLANTA NORTE")
+                                                  cat.btnGrabar.PerformClick()
+                                              End Sub)
+        Clic(o.btnCatPlanta)
+        Igual("PLANTA NORTE|1", Sql("SELECT Concepto FROM CatPlantas").Rows(0)(0) & "|" & o.Planta.Items.Count, "planta agregada y combo rellenado")
+        Tecla(o, Keys.F6)
+        Cierto(o.BtnGrabar.Enabled, "F6 desbloquea la OC guardada")
+        DobleClic(o.DGV, 0)
+        o.Cantidad.Text = "12" : Tecla(o.Cantidad, Keys.Enter)
+        o.btnAdd.Focus() : o.btnAdd.PerformClick()
+        DobleClic(o.DGV, 1)
+        o.btnDel.PerformClick()
+        Igual("1:BR-100:12", String.Join(",", Sql("SELECT Linea, NoParte, Cantidad FROM OCDet WHERE NoPO='PO-7781'").Rows.Cast(Of DataRow).Select(Function(r) r(0) & ":" & r(1) & ":" & r(2))), "partida editada y otra eliminada")
+        Dialogos.Respuesta = DialogResult.Yes
+        o.BtnEliminar.PerformClick()
+        Igual(0, Sql("SELECT * FROM OC WHERE NoPO='PO-7781'").Rows.Count + Sql("SELECT * FROM OCDet WHERE NoPO='PO-7781'").Rows.Count, "OC en espera eliminada con sus partidas")
         o.Dispose()
     End Sub
 
@@ -324,6 +343,15 @@ Public Module PruebasOC
         Menu(m.BtnManufactura, m.BtnHistDetOC)
         Dim d = Abierta(Of FrmOCDet)()
         Igual("PO-9001", d.DGV.Rows.Cast(Of DataGridViewRow).Single().Cells("NoPO").Value, "partida en registros para producción")
+        d.dtpDesde.Value = Today.AddDays(-1) : d.dtpHasta.Value = Today.AddDays(1)
+        d.bsCriterio.ComboBox.Text = "Cliente" : d.bsFiltro.Text = "Aceros" : Tecla(d.bsFiltro, Keys.Enter)
+        Dim partidas = -1
+        Cuando(Of frmRepUniHMan)(Sub(r)
+                                     partidas = Datos(r.RPVDatos).Rows.Count
+                                     r.Close()
+                                 End Sub)
+        d.btnPrint.PerformClick()
+        Igual(1, partidas, "registros para producción buscados por cliente e impresos")
         d.Dispose()
     End Sub
 End Module

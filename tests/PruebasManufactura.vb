@@ -181,6 +181,67 @@ Public Module PruebasSecuencias
     End Sub
 End Module
 
+Public Module PruebasSecuenciasHistorial
+    Public Sub PruebaSecuenciaCatalogoCopiaHistorialYBaja()
+        Sql("DELETE FROM SecuenciaOpMaster") : Sql("DELETE FROM SecuenciaOpDet") : Sql("DELETE FROM CatOperaciones") : Sql("DELETE FROM BitacoraRegs")
+        Sql("INSERT INTO CatOperaciones (Clave, Operacion) VALUES (10, 'Torneado')")
+        PruebasSecuencias.ProductoBase("BR-100") : PruebasSecuencias.ProductoBase("BR-200")
+        Clave("Edición Secuencia de Operaciones", "Seq-1")
+        Dim m = Principal()
+        Menu(m.BtnManufactura, m.btnSecuenciaOp)
+        Dim s = Abierta(Of FrmSecuenciaOp)()
+        Dialogos.Claves.Enqueue("Seq-1")
+        For Each np In {"BR-100", "BR-200"}
+            s.btnNuevo.PerformClick()
+            s.NoParte.Text = np : Tecla(s.NoParte, Keys.Enter)
+            If np = "BR-100" Then
+                Cuando(Of FrmCatUniversalResponsive)(Sub(cat)
+                                                          CType(CType(cat.DataGridView1.DataSource, BindingSource).DataSource, DataView).Table.Rows.Add(Nothing, 20, "Fresado")
+                                                          cat.btnGrabar.PerformClick()
+                                                      End Sub)
+                Clic(s.btnCatOperacion)
+                Igual(2, s.Operacion.Items.Count, "operación agregada al catálogo y al combo")
+            End If
+            For Each op In If(np = "BR-100", {"10", "20"}, {"10"})
+                s.Operacion.Text = op : s.Especificaciones.Text = "Spec " & op : s.Maquina.Text = "M-" & op : s.STD.Text = "5" : s.Costeo.Text = "10"
+                s.btnAdd.PerformClick()
+            Next
+            s.btnGrabar.PerformClick()
+        Next
+        Dim abre = Sub(np As String)
+                       Cuando(Of FrmHistSecuenciaOp)(Sub(h)
+                                                         h.bsCriterio.ComboBox.Text = "No Parte" : h.bsFiltro.Text = np : Tecla(h.bsFiltro, Keys.Enter)
+                                                         Igual(1, h.DGV.Rows.Count, "búsqueda en el historial de secuencias")
+                                                         If Dialogos.Claves.Count = 0 Then Dialogos.Claves.Enqueue("Seq-1")
+                                                         DobleClic(h.DGV, 0)
+                                                     End Sub)
+                       s.btnHistorial.PerformClick()
+                   End Sub
+        abre("BR-100")
+        s.BtnCopiar.PerformClick()
+        abre("BR-200")
+        Igual("BR-200", s.NoParte.Text, "secuencia abierta desde el historial")
+        s.BtnPegar.PerformClick()
+        Igual("1:10,2:20", String.Join(",", Sql("SELECT d.Secuencia, d.Operacion FROM SecuenciaOpDet d WHERE d.NoParte='BR-200' ORDER BY d.Secuencia").Rows.Cast(Of DataRow).Select(Function(r) r(0) & ":" & r(1))), "secuencia copiada a otra parte")
+        Dim lista = -1
+        Cuando(Of FrmHistSecuenciaOp)(Sub(h)
+                                          Cuando(Of frmRepUniVMan)(Sub(r)
+                                                                       lista = Datos(r.RPVDatos).Rows.Count
+                                                                       r.Close()
+                                                                   End Sub)
+                                          h.btnPrint.PerformClick()
+                                          h.Close()
+                                      End Sub)
+        s.btnHistorial.PerformClick()
+        Igual(2, lista, "impresión de la lista de secuencias")
+        Dialogos.Respuesta = DialogResult.Yes
+        s.btnEliminar.PerformClick()
+        Igual("BR-100", String.Join(",", Sql("SELECT NoParte FROM SecuenciaOpMaster").Rows.Cast(Of DataRow).Select(Function(r) r(0))), "secuencia eliminada")
+        Igual(0, Sql("SELECT * FROM SecuenciaOpDet WHERE NoParte='BR-200'").Rows.Count, "con sus pasos")
+        s.Dispose()
+    End Sub
+End Module
+
 Public Module PruebasExplosion
     Public Sub PruebaExplosionMaterialesCostoPorPiezaYEdicion()
         Sql("DELETE FROM ExplosionMat") : Sql("DELETE FROM ExplosionMatD")

@@ -148,6 +148,9 @@ Public Module PruebasSecuencias
         DobleClic(s.DGV, 1)
         s.btnDel.PerformClick()
         Igual("1:10:Torneado,2:30:Rectificado", String.Join(",", Sql("SELECT Secuencia, Operacion, DescOperacion FROM SecuenciaOpDet ORDER BY Secuencia").Rows.Cast(Of DataRow).Select(Function(r) r(0) & ":" & r(1) & ":" & r(2))), "pasos renumerados")
+        DobleClic(s.DGV, 0)
+        s.STD.Text = "8" : s.btnAdd.PerformClick()
+        Igual("8", Sql("SELECT STD FROM SecuenciaOpDet WHERE Secuencia=1").Rows(0)(0), "paso editado")
         s.btnGrabar.PerformClick()
         Igual("BR-100|2", String.Join("|", Sql("SELECT NoParte, NoOpers FROM SecuenciaOpMaster").Rows(0).ItemArray), "secuencia guardada")
 
@@ -270,13 +273,72 @@ Public Module PruebasExplosion
         Igual("1:AC-1018:15,2:TP-5:9", String.Join(",", Sql("SELECT Linea, NoParte, Total FROM ExplosionMatD ORDER BY Linea").Rows.Cast(Of DataRow).Select(Function(r) r(0) & ":" & r(1) & ":" & CDbl(r(2)))), "línea editada")
         x.btnGrabar.PerformClick()
         Igual(24.0, CDbl(Sql("SELECT CostoPP FROM ExplosionMat").Rows(0)(0)), "costo por pieza guardado")
+        Dialogos.Respuesta = DialogResult.Yes
+        DobleClic(x.DGV, 0)
+        x.btnDel.PerformClick()
+        Igual("1:TP-5", String.Join(",", Sql("SELECT Linea, NoParte FROM ExplosionMatD").Rows.Cast(Of DataRow).Select(Function(r) r(0) & ":" & r(1))), "línea eliminada y renumerada")
+        Dialogos.Respuesta = DialogResult.OK
         Dim lineas = -1
         Cuando(Of frmRepUniVMan)(Sub(r)
                                      lineas = Datos(r.RPVDatos, 1).Rows.Count
                                      r.Close()
                                  End Sub)
         x.btnImprimir.PerformClick()
-        Igual(2, lineas, "impresión del BOM")
+        Igual(1, lineas, "impresión del BOM con la línea que quedó")
+        x.Dispose()
+    End Sub
+End Module
+
+Public Module PruebasInspeccionYExplosionHistorial
+    Public Sub PruebaInspeccionPropiaBusquedaYBaja()
+        Sql("DELETE FROM InspeccionProc") : Sql("DELETE FROM InspeccionProcDet") : Sql("DELETE FROM SecuenciaOpMaster") : Sql("DELETE FROM SecuenciaOpDet")
+        PruebasSecuencias.ProductoBase("BR-100")
+        Sql("INSERT INTO SecuenciaOpMaster (NoReg, NoParte, Descripcion, Cliente, NoOpers) VALUES (1, 'BR-100', 'Pieza BR-100', 'Aceros del Norte SA', 1)")
+        Sql("INSERT INTO SecuenciaOpDet (IdOp, NoReg, Secuencia, Operacion, DescOperacion, Especificaciones, Maquina, STD, Costeo, NoParte) SELECT Id, 1, 1, 10, 'Torneado', 'Spec 10', 'M-10', '5', 10, 'BR-100' FROM SecuenciaOpMaster")
+        Clave("Inspección de Procesos", "Insp-1")
+        Dim m = Principal()
+        Menu(m.BtnManufactura, m.btnInspProc)
+        Dim i = Abierta(Of FrmInspeccionProcesos)()
+        Dialogos.Claves.Enqueue("Insp-1")
+        i.btnNuevo.PerformClick()
+        i.NoParte.Text = "BR-100" : Tecla(i.NoParte, Keys.Enter)
+        i.Operacion.SelectedIndex = 0
+        i.btnGrabar.PerformClick()
+        Cierto(Dialogos.Mensajes.Any(Function(x) x.Contains("Capture inspecciones")), "plan sin líneas rechazado")
+        i.Inspeccion.Text = "Diámetro" : i.Minima.Text = "9.9" : i.Nominal.Text = "10" : i.Maxima.Text = "10.1"
+        i.btnAdd.PerformClick()
+        i.btnGrabar.PerformClick()
+        Igual("BR-100|10*Torneado*Spec 10|1", String.Join("|", Sql("SELECT NoParte, Operacion FROM InspeccionProc").Rows(0).ItemArray) & "|" & Sql("SELECT * FROM InspeccionProcDet").Rows.Count, "plan de inspección guardado")
+        i.Dispose()
+        Menu(m.BtnManufactura, m.btnInspProc)
+        i = Abierta(Of FrmInspeccionProcesos)()
+        i.CboBusInspeccion.SelectedIndex = 0 : PruebasRequisiciones.Elige(i.CboBusInspeccion, i.CboBusInspeccion.Text)
+        Igual("BR-100|1", i.NoParte.Text & "|" & i.DGV.Rows.Count, "plan hallado y cargado")
+        Dialogos.Respuesta = DialogResult.Yes
+        Dialogos.Claves.Enqueue("Insp-1")
+        i.btnEliminar.PerformClick()
+        Igual(0, Sql("SELECT * FROM InspeccionProc").Rows.Count + Sql("SELECT * FROM InspeccionProcDet").Rows.Count, "plan eliminado con sus líneas")
+        i.Dispose()
+    End Sub
+
+    Public Sub PruebaExplosionHistorialAperturaYBaja()
+        Sql("DELETE FROM ExplosionMat") : Sql("DELETE FROM ExplosionMatD")
+        PruebasSecuencias.ProductoBase("BR-100") : PruebasSecuencias.ProductoBase("BR-200")
+        Sql("INSERT INTO ExplosionMat (Fecha, NoParte, Descripcion, Dibujo, Cliente, Capturo, CostoPP) VALUES (@p0, 'BR-100', 'Pieza BR-100', '', 'Aceros del Norte SA', 'Ana López', 19.5), (@p0, 'BR-200', 'Pieza BR-200', '', 'Aceros del Norte SA', 'Ana López', 7)", Today)
+        Sql("INSERT INTO ExplosionMatD (IdReg, Linea, Primario, NoParte, Descripcion, UDM, Costo, Cantidad, Total) SELECT Id, 1, 1, 'AC-1018', 'Barra', 'KG', 15, 1, 15 FROM ExplosionMat")
+        Clave("Explosión de Materiales", "Bom-1")
+        Dim m = Principal()
+        Menu(m.BtnManufactura, m.BtnBoms)
+        Dim x = Abierta(Of FrmExplosionMat)()
+        x.bsCriterio.ComboBox.Text = "No. Parte" : x.bsFiltro.Text = "BR-2" : Tecla(x.bsFiltro, Keys.Enter)
+        Igual(1, x.DGVHist.Rows.Count, "búsqueda en el historial de BOM")
+        Dialogos.Claves.Enqueue("Bom-1")
+        DobleClic(x.DGVHist, 0, "OnCellDoubleClick")
+        Igual("BR-200|1", x.NoParte.Text & "|" & x.DGV.Rows.Count, "BOM abierto desde el historial")
+        Dialogos.Respuesta = DialogResult.Yes
+        x.btnEliminar.PerformClick()
+        Igual("BR-100", String.Join(",", Sql("SELECT NoParte FROM ExplosionMat").Rows.Cast(Of DataRow).Select(Function(r) r(0))), "BOM eliminado")
+        Igual(1, Sql("SELECT * FROM ExplosionMatD").Rows.Count, "con sus líneas")
         x.Dispose()
     End Sub
 End Module

@@ -30,4 +30,8 @@ Public Class FrmAsigNoPO
     Private Sub btnCerrar_Click(sender As Object, e As EventArgs) Handles btnCerrar.Click
         Me.Close()
     End Sub
+    Private Sub FrmAsigNoPO_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+        ' Mono's ShowDialog disables a form that its caller showed and hid first (to load it before filling it).
+        BeginInvoke(New Action(Sub() Enabled = True))
+    End Sub
 End Class

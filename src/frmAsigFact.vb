@@ -46,4 +46,8 @@ Public Class frmAsigFact
 
         Me.Close()
     End Sub
+    Private Sub frmAsigFact_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+        ' Mono's ShowDialog disables a form that its caller showed and hid first (to load it before filling it).
+        BeginInvoke(New Action(Sub() Enabled = True))
+    End Sub
 End Class

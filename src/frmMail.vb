@@ -99,4 +99,8 @@ Public Class frmMail
         Adjunto1.Text = ""
         Adjunto2.Text = ""
     End Sub
+    Private Sub frmMail_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+        ' Mono's ShowDialog disables a form that its caller showed and hid first (to load it before filling it).
+        BeginInvoke(New Action(Sub() Enabled = True))
+    End Sub
 End Class

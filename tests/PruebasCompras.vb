@@ -205,8 +205,8 @@ Public Module PruebasRequisiciones
         r.Estatus.Text = "LIBERADA"
         Dim inicio = Date.Now
         Cuando(Of frmMail)(Sub(f)
-                               Clic(f.btnEnviar)
-                               If f.Visible Then f.Enabled = True : f.Close()
+                               f.btnEnviar.PerformClick()
+                               f.Close()
                            End Sub)
         r.btnProcesar.PerformClick()
         Dim correo = PruebasPacking.Correos(inicio).Single()
@@ -216,8 +216,8 @@ Public Module PruebasRequisiciones
         r.ClavePre.Text = "Pre-1" : Tecla(r.ClavePre, Keys.Enter)
         inicio = Date.Now
         Cuando(Of FrmMailAviso)(Sub(f)
-                                    Clic(f.btnEnviar)
-                                    If f.Visible Then f.Enabled = True : f.Close()
+                                    f.btnEnviar.PerformClick()
+                                    f.Close()
                                 End Sub)
         Elige(r.CboPre, "SI")
         Dim aviso = PruebasPacking.Correos(inicio).Single()
@@ -328,16 +328,16 @@ Public Module PruebasPedidos
 
         Dim inicio = Date.Now
         Cuando(Of frmMail)(Sub(f)
-                               Clic(f.btnEnviar)
-                               If f.Visible Then f.Enabled = True : f.Close()
+                               f.btnEnviar.PerformClick()
+                               f.Close()
                            End Sub)
         p.btnMail.PerformClick()
         Igual("ENVIADO MAIL", Sql("SELECT Estatus FROM Pedidos").Rows(0)(0), "orden enviada al proveedor")
         Cierto(PruebasPacking.Correos(inicio).Single().Contains("ventas@ferrenorte.example"), "correo al proveedor")
         inicio = Date.Now
         Cuando(Of FrmMailAviso)(Sub(f)
-                                    Clic(f.btnEnviar)
-                                    If f.Visible Then f.Enabled = True : f.Close()
+                                    f.btnEnviar.PerformClick()
+                                    f.Close()
                                 End Sub)
         p.btnMailReq.PerformClick()
         Dim aviso = PruebasPacking.Correos(inicio).Single()
@@ -677,8 +677,8 @@ Public Module PruebasRecepcionesHistorial
         Igual("F-1", r.NoFactura.Text, "recepción abierta desde el historial")
         Cuando(Of frmAsigFact)(Sub(f)
                                    f.NuevoNoFact.Text = "F-900"
-                                   Clic(f.btnRenum)
-                                   If f.Visible Then f.Enabled = True : f.Close()
+                                   f.btnRenum.PerformClick()
+                                   f.Close()
                                End Sub)
         Clic(r.btnRenum)
         Igual("F-900|F-900", Sql("SELECT NoFactura FROM RecepPed").Rows(0)(0) & "|" & r.NoFactura.Text, "factura reasignada")

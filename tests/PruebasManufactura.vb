@@ -433,9 +433,7 @@ Public Module PruebasOC
         Dialogos.Respuesta = DialogResult.Yes
         Cuando(Of FrmAsigNoPO)(Sub(a)
                                    a.NuevoNoPO.Text = "PO-9001"
-                                   Clic(a.btnRenum)
-                                   ' Mono leaves the dialog disabled after its message box, so its own Close is ignored.
-                                   If a.Visible Then a.Enabled = True : a.Close()
+                                   a.btnRenum.PerformClick()
                                End Sub)
         Clic(o.BtnPOCamb)
         Igual("PO-9001|PO-9001|PO-9001|False", Sql("SELECT NoPO FROM OC WHERE NoReg=@p0", noReg).Rows(0)(0) & "|" & Sql("SELECT NoPO FROM OCDet").Rows(0)(0) & "|" &
@@ -542,15 +540,15 @@ Public Module PruebasPacking
                                                          b.Buzones.Text = "embarques@cliente.example, calidad@cliente.example"
                                                          b.btnGuardar.PerformClick()
                                                      End Sub)
-                               Clic(f.btnSetup)
-                               Clic(f.btnLimpiar)
-                               Clic(f.btnCargar)
+                               f.btnSetup.PerformClick()
+                               f.btnLimpiar.PerformClick()
+                               f.btnCargar.PerformClick()
                                Dim para = f.Para.Text
                                Igual("embarques@cliente.example, calidad@cliente.example", para, "buzones editados y recargados")
                                f.Para.Text = ""
-                               Clic(f.btnEnviar)
+                               f.btnEnviar.PerformClick()
                                f.Para.Text = para
-                               Clic(f.btnEnviar)
+                               f.btnEnviar.PerformClick()
                                f.Close()
                            End Sub)
         p.btnMail.PerformClick()

@@ -64,7 +64,7 @@ Public Module PruebasOT
                                          If TypeOf f Is FrmAccesoOper Then
                                              Dim a = CType(f, FrmAccesoOper)
                                              a.txtPassword.Text = relojes.Dequeue()
-                                             Clic(a.btnLogin)
+                                             a.btnLogin.PerformClick()
                                          End If
                                      End Sub
         Cuando(Of FrmOTOperLib)(Sub(l)
@@ -104,7 +104,7 @@ Public Module PruebasOT
         AddHandler Dialogos.AlAbrir, Sub(f As Form)
                                          If TypeOf f Is FrmAccesoOper Then
                                              CType(f, FrmAccesoOper).txtPassword.Text = "4711"
-                                             Clic(CType(f, FrmAccesoOper).btnLogin)
+                                             CType(f, FrmAccesoOper).btnLogin.PerformClick()
                                          End If
                                      End Sub
         Dialogos.Respuesta = DialogResult.Yes

@@ -101,11 +101,20 @@ End Module
 Public Module Dialogos
     Public Mensajes As New List(Of String)
     Public Respuesta As DialogResult = DialogResult.OK
-    Public Claves As New Queue(Of String)
+    Public Claves As New Queue(Of String), Archivos As New Queue(Of String)
+
+    Private Iterator Function Controles(c As Control) As IEnumerable(Of Control)
+        For Each x As Control In c.Controls
+            Yield x
+            For Each y In Controles(x)
+                Yield y
+            Next
+        Next
+    End Function
     Private WithEvents Reloj As Windows.Forms.Timer
 
     Public Sub Reiniciar()
-        Mensajes.Clear() : Claves.Clear() : Respuesta = DialogResult.OK : Vistos.Clear()
+        Mensajes.Clear() : Claves.Clear() : Archivos.Clear() : Respuesta = DialogResult.OK : Vistos.Clear()
         If AlAbrirEvent IsNot Nothing Then
             For Each d In AlAbrirEvent.GetInvocationList()
                 RemoveHandler AlAbrir, CType(d, AlAbrirEventHandler)
@@ -126,6 +135,14 @@ Public Module Dialogos
                 ' Run outside the tick: Mono does not tick a timer again while its handler runs.
                 f.BeginInvoke(New Action(Sub()
                                              If f.Visible Then RaiseEvent AlAbrir(f) Else Vistos.Remove(f)
+                                         End Sub))
+            End If
+            If f.GetType().Name = "DialogForm" AndAlso f.Visible AndAlso f.IsHandleCreated AndAlso Vistos.Add(f) Then
+                ' Mono's open-file dialog: the next queued path is typed as the file name and opened.
+                f.BeginInvoke(New Action(Sub()
+                                             Dim todos = Controles(f).ToList()
+                                             If Archivos.Count > 0 Then todos.OfType(Of ComboBox)().Last(Function(c) c.GetType() Is GetType(ComboBox)).Text = Archivos.Dequeue()
+                                             todos.OfType(Of Button)().First(Function(b) b.Text = If(todos.OfType(Of ComboBox)().Last(Function(c) c.GetType() Is GetType(ComboBox)).Text = "", "Cancel", "Open")).PerformClick()
                                          End Sub))
             End If
             If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then

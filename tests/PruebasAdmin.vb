@@ -55,16 +55,25 @@ Public Module PruebasAdmin
                                              abierto.btnGuardar.PerformClick()
                                              abierto.Clave.Text = ""
                                              abierto.btnGuardar.PerformClick()
+                                             Dim fila = abierto.DGVClaves.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("Opcion").Value = "Catálogo de Clientes").Index
+                                             DobleClic(abierto.DGVClaves, fila, "OnCellDoubleClick")
+                                             abierto.Clave.Text = "Cli-8"
+                                             abierto.btnGuardar.PerformClick()
+                                             Sql("INSERT INTO claves (Usuario, Clave, Opcion, Vencimiento) VALUES ('Ana López', 'x', 'Borrar', '2099-12-31')")
+                                             abierto.CargarClaves()
+                                             Dialogos.Respuesta = DialogResult.Yes
+                                             DobleClic(abierto.DGVClaves, abierto.DGVClaves.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("Opcion").Value = "Borrar").Index, "OnCellDoubleClick")
+                                             abierto.btnEliminar.PerformClick()
                                              abierto.Close()
                                          End If
                                      End Sub
         Dialogos.Claves.Enqueue("Admin#1")
         Menu(f.BtnIT, f.BtnITControlAcc)
         Cierto(abierto IsNot Nothing, "frmControlACC abierto")
-        Igual(1, Sql("SELECT * FROM claves WHERE Opcion='Catálogo de Clientes' AND Clave='Cli-7'").Rows.Count, "clave guardada")
+        Igual("Cli-8|0", Sql("SELECT Clave FROM claves WHERE Opcion='Catálogo de Clientes'").Rows(0)(0) & "|" & Sql("SELECT * FROM claves WHERE Opcion='Borrar'").Rows.Count, "clave guardada, editada; otra eliminada")
         Cierto(Dialogos.Mensajes.Any(Function(m) m.Contains("Falta uno de los campos")), "campo vacío rechazado")
         Igual("Ana López", Sql("SELECT Usuario FROM BitacoraRegs WHERE Pantalla='Control de Accesos' AND Accion='Acceso'").Rows(0)(0), "bitácora del acceso")
-        Cierto(ObtenerClave("Catálogo de Clientes", "Cli-7"), "la nueva clave abre su opción")
+        Cierto(ObtenerClave("Catálogo de Clientes", "Cli-8") AndAlso Not ObtenerClave("Catálogo de Clientes", "Cli-7"), "la clave editada abre su opción")
     End Sub
 
     Public Sub PruebaUsuariosAltaConfirmacionYBaja()
@@ -83,6 +92,20 @@ Public Module PruebasAdmin
                                    u.Nivel.Text = "3"
                                    u.btnGrabar.PerformClick()
                                    Igual("3", Sql("SELECT Nivel FROM Usuarios WHERE Usuario='lmora'").Rows(0)(0), "usuario editado")
+                                   u.bsFiltro.Text = "zz"
+                                   Igual(0, u.DGVProve.Rows.Count, "filtro sin coincidencias")
+                                   u.bsFiltro.Text = "Mora"
+                                   Igual(1, u.DGVProve.Rows.Count, "filtro por nombre")
+                                   Dim foto = IO.Path.Combine(IO.Path.GetTempPath(), "renvaren-foto.png")
+                                   Using bmp As New Bitmap(6, 5) : bmp.Save(foto, Imaging.ImageFormat.Png) : End Using
+                                   Dialogos.Archivos.Enqueue(foto)
+                                   u.btnBuscImg.PerformClick()
+                                   u.btnGuardarImg.PerformClick()
+                                   Using guardada As New Bitmap(New IO.MemoryStream(CType(Sql("SELECT Logo FROM Usuarios").Rows(0)(0), Byte())))
+                                       Igual(6, guardada.Width, "foto elegida y guardada")
+                                   End Using
+                                   u.btnQuitarImg.PerformClick()
+                                   Cierto(u.Foto.Image.Width <> 6, "foto quitada de la pantalla")
                                    Dialogos.Respuesta = DialogResult.Yes
                                    u.btnNuevo.PerformClick()
                                    DobleClic(u.DGVProve, 0)

@@ -37,6 +37,17 @@ Public Module PruebasManufactura
         c.btnImprimir.PerformClick()
         Igual("2,1", String.Join(",", impresos), "filas impresas: todas, luego las halladas")
 
+        c.btnVerTodos.PerformClick()
+        Igual(2, c.DGVClientes.Rows.Count, "ver todos")
+        Dim foto = IO.Path.Combine(IO.Path.GetTempPath(), "renvaren-cliente.png")
+        Using bmp As New Bitmap(7, 5) : bmp.Save(foto, Imaging.ImageFormat.Png) : End Using
+        c.DGVClientes.CurrentCell = c.DGVClientes.Rows(0).Cells("RazonSoc")
+        c.btnEditar.PerformClick()
+        Dialogos.Archivos.Enqueue(foto)
+        c.btnBuscImg.PerformClick()
+        c.btnGuardarImg.PerformClick()
+        Igual(7, CargarImagen(CInt(c.Id.Text), "Foto", "Clientes").Width, "foto del cliente elegida y guardada")
+        c.DGVClientes.CurrentCell = c.DGVClientes.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("RazonSoc").Value = "Tornillos Rápidos SA").Cells("RazonSoc")
         Dialogos.Respuesta = DialogResult.Yes
         c.btnEditar.PerformClick()
         c.btnEliminar.PerformClick()
@@ -113,6 +124,20 @@ Public Module PruebasProductos
                                  End Sub)
         p.btnPrint.PerformClick()
         Igual(1, filas, "el reporte muestra lo hallado")
+        Dim plano = IO.Path.Combine(IO.Path.GetTempPath(), "BR-200.pdf")
+        IO.File.WriteAllBytes(plano, (New Microsoft.Reporting.WinForms.LocalReport()).Render("PDF"))
+        p.btnVerTodos.PerformClick()
+        Igual(2, p.DGV.Rows.Count, "ver todos")
+        DobleClic(p.DGV, p.DGV.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("NoParte").Value = "BR-200").Index)
+        Dialogos.Archivos.Enqueue(plano)
+        Clic(p.btnPathDibujo)
+        Cierto(p.PDF.Text.Contains("BR-200.pdf"), "el dibujo se muestra en el visor")
+        p.btnGrabar.PerformClick()
+        Igual(plano, Sql("SELECT Dibujo FROM Productos WHERE NoParte='BR-200'").Rows(0)(0), "dibujo guardado")
+        Sql("DELETE FROM BitacoraRegs")
+        Dialogos.Respuesta = DialogResult.Yes
+        p.btnEliminar.PerformClick()
+        Igual("0|1", Sql("SELECT * FROM Productos WHERE NoParte='BR-200'").Rows.Count & "|" & Sql("SELECT * FROM BitacoraRegs WHERE Accion='Eliminar Producto'").Rows.Count, "producto eliminado y en la bitácora")
         p.Dispose()
     End Sub
 End Module

@@ -259,6 +259,86 @@ Public Module PruebasRequisiciones
     End Sub
 End Module
 
+Public Module PruebasRequisicionesRechazo
+    Public Sub PruebaRequisicionPartidasCargoRechazoCotizacionBajaEHistorial()
+        Sql("DELETE FROM OC") : Sql("INSERT INTO OC (NoPO, NombreC, Estatus) VALUES ('PO-800', 'Aceros del Norte SA', 'EN PROCESO')")
+        Sql("DELETE FROM CatRechazos")
+        Dim r = PruebasRequisiciones.RequisicionBase()
+        Dim noReq = CInt(r.NoReq.Text)
+        r.CargoA.Text = "CLIENTE" : Tecla(r.CargoA, Keys.Enter)
+        r.POCliente.SelectedIndex = 0
+        DobleClic(r.DGVDatos, 0)
+        r.Cantidad.Text = "15" : Tecla(r.Cantidad, Keys.Enter)
+        r.btnAdd.Focus() : r.btnAdd.PerformClick()
+        Dialogos.Respuesta = DialogResult.Yes
+        DobleClic(r.DGVDatos, 1)
+        r.btnDel.PerformClick()
+        r.BtnGrabar.PerformClick()
+        Igual("1:MAT-0001:15|PO-800", String.Join(",", Sql("SELECT Linea, Codigo, Cantidad FROM ReqDet WHERE NoReq=@p0", noReq).Rows.Cast(Of DataRow).Select(Function(x) x(0) & ":" & x(1) & ":" & CDbl(x(2)))) & "|" & Sql("SELECT POCliente FROM Req WHERE NoReq=@p0", noReq).Rows(0)(0).ToString().Substring(0, 6), "partida editada, otra eliminada, cargo a la OC")
+
+        Cuando(Of FrmCatUniversalResponsive)(Sub(cat)
+                                                  CType(CType(cat.DataGridView1.DataSource, BindingSource).DataSource, DataView).Table.Rows.Add(Nothing, "Sin presupuesto")
+                                                  cat.btnGrabar.PerformClick()
+                                              End Sub)
+        Clic(r.BtnCatMotivos)
+        Igual(1, r.MotivoPre.Items.Count, "motivo agregado al catálogo y al combo")
+        r.Solicitante.Text = "Luis Mora-Compras"
+
+        Clave("Admin. Compras", "Adm-1") : Clave("Pre-Autorizar Requisiciones", "Pre-1")
+        r.AdminCompras.Text = "Adm-1" : Tecla(r.AdminCompras, Keys.Enter)
+        r.Estatus.Text = "LIBERADA"
+        r.ClavePre.Text = "Pre-1" : Tecla(r.ClavePre, Keys.Enter)
+        PruebasRequisiciones.Elige(r.CboPre, "NO")
+        Dim inicio = Date.Now
+        Cuando(Of FrmMailAviso)(Sub(f)
+                                    f.btnEnviar.PerformClick()
+                                    f.Close()
+                                End Sub)
+        r.MotivoPre.Text = "Sin presupuesto" : Valida(r.MotivoPre)
+        Igual("RECHAZADA|Sin presupuesto", String.Join("|", Sql("SELECT Estatus, MotivoPre FROM Req WHERE NoReq=@p0", noReq).Rows(0).ItemArray), "requisición rechazada con su motivo")
+        Dim aviso = PruebasPacking.Correos(inicio).Single()
+        Cierto(aviso.Contains("lmora@empresa.example") AndAlso aviso.Contains("RECHAZADA") AndAlso aviso.Contains("DEPTO COMPRAS"), "aviso de rechazo con remitente")
+
+        r.Estatus.Text = "COTIZADA"
+        inicio = Date.Now
+        Cuando(Of frmMail)(Sub(f)
+                               f.btnEnviar.PerformClick()
+                               f.Close()
+                           End Sub)
+        r.btnProcesar.PerformClick()
+        Dim cotizacion = PruebasPacking.Correos(inicio).Single()
+        Cierto(cotizacion.Contains("ventas@ferrenorte.example") AndAlso cotizacion.Contains("application/pdf"), "solicitud de cotización al proveedor con su PDF")
+        Igual("COTIZADA", Sql("SELECT Estatus FROM Req WHERE NoReq=@p0", noReq).Rows(0)(0), "estatus de la requisición")
+        r.BtnEliminar.PerformClick()
+        Cierto(Dialogos.Mensajes.Any(Function(x) x.Contains("no puede ser eliminada")) OrElse Sql("SELECT * FROM Req WHERE NoReq=@p0", noReq).Rows.Count = 1, "requisición cotizada no se elimina")
+
+        r.BtnNuevo.PerformClick()
+        Dim nueva = CInt(r.NoReq.Text)
+        r.BtnEliminar.PerformClick()
+        Igual(0, Sql("SELECT * FROM Req WHERE NoReq=@p0", nueva).Rows.Count, "requisición pendiente eliminada")
+        r.CboBusReq.SelectedIndex = Enumerable.Range(0, r.CboBusReq.Items.Count).First(Function(i) r.CboBusReq.GetItemText(r.CboBusReq.Items(i)).StartsWith(noReq & "-"))
+        PruebasRequisiciones.Elige(r.CboBusReq, r.CboBusReq.Text)
+        Igual(CStr(noReq) & "|COTIZADA", r.NoReq.Text & "|" & r.Estatus.Text, "requisición abierta por número")
+
+        r.BtnHistorial.PerformClick()
+        Dim l = Abierta(Of FrmRequisicionList)()
+        l.bsCriterio.ComboBox.Text = "No. Requisición" : l.bsFiltro.Text = CStr(noReq) : Tecla(l.bsFiltro, Keys.Enter)
+        Igual(1, l.DGVDatos.Rows.Count, "búsqueda en la lista de requisiciones")
+        Dim lista = -1
+        Cuando(Of FrmRepUniHCom)(Sub(x)
+                                     lista = Datos(x.RPVDatos).Rows.Count
+                                     x.Close()
+                                 End Sub)
+        l.btnPrint.PerformClick()
+        Igual(1, lista, "impresión de la lista")
+        r.save = False : r.Dispose()
+        Dialogos.Claves.Enqueue("Req-1")
+        DobleClic(l.DGVDatos, 0)
+        Igual(CStr(noReq), Abierta(Of FrmRequisicion)().NoReq.Text, "requisición abierta desde la lista")
+        Abierta(Of FrmRequisicion)().Dispose() : l.Dispose()
+    End Sub
+End Module
+
 Public Module PruebasPedidos
     Public Sub PedidoBase()
         For Each t In {"Pedidos", "PedidosDet", "Req", "ReqDet", "Articulos", "Proveedores", "Compradores", "Departamentos", "RecepPed", "RecepPedDet"}

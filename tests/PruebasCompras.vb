@@ -73,6 +73,34 @@ Public Module PruebasArticulos
                                   End Sub)
         a.btnImprimir.PerformClick()
         Igual(3, filas, "impresión del catálogo")
+        Dim foto = IO.Path.Combine(IO.Path.GetTempPath(), "renvaren-articulo.png")
+        Using bmp As New Bitmap(9, 4) : bmp.Save(foto, Imaging.ImageFormat.Png) : End Using
+        Dialogos.Archivos.Enqueue(foto)
+        a.btnBuscImg.PerformClick()
+        a.btnGuardarImg.PerformClick()
+        Igual(9, CargarImagen(CInt(a.Id.Text), "Foto", "Articulos").Width, "foto del artículo elegida y guardada")
+        Cuando(Of FrmCatUniversalResponsive)(Sub(cat)
+                                                  CType(CType(cat.DataGridView1.DataSource, BindingSource).DataSource, DataView).Table.Rows.Add(Nothing, "Eléctrico")
+                                                  cat.btnGrabar.PerformClick()
+                                              End Sub)
+        Sql("DELETE FROM CatCategoria")
+        a.BtnCategorias.PerformClick()
+        Igual(1, a.Categoria.Items.Count, "categoría agregada y combo rellenado")
+        a.bsCriterio.ComboBox.Text = "Tipo de Articulo" : a.bsFiltro.Text = "COMBO" : Tecla(a.bsFiltro, Keys.Enter)
+        Igual(1, a.DGVProds.Rows.Count, "búsqueda por tipo")
+        Dim codigos As New List(Of String)
+        Cuando(Of FrmRptListaV)(Sub(r)
+                                    codigos.AddRange(Datos(r.RPVDatos).Rows.Cast(Of DataRow).Select(Function(x) PruebasOT.Lee(x("CB"))))
+                                    r.Close()
+                                End Sub)
+        a.BtnImprimirCB.PerformClick()
+        Igual("COM-0001", String.Join(",", codigos), "códigos de barras de lo buscado")
+        a.btnVerTodos.PerformClick()
+        Igual(3, a.DGVProds.Rows.Count, "ver todos")
+        Sql("DELETE FROM BitacoraRegs")
+        DobleClic(a.DGVProds, a.DGVProds.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("Codigo").Value = "MAT-0002").Index)
+        a.btnEliminar.PerformClick()
+        Igual("0|1", Sql("SELECT * FROM Articulos WHERE Codigo='MAT-0002'").Rows.Count & "|" & Sql("SELECT * FROM BitacoraRegs").Rows.Count, "artículo sin existencia eliminado y en la bitácora")
         a.Dispose()
     End Sub
 
@@ -95,6 +123,13 @@ Public Module PruebasArticulos
                                                                  r.Close()
                                                              End Sub)
                                      l.Button1.PerformClick()
+                                     Dim almacen2 = -1
+                                     Cuando(Of FrmRptListaV)(Sub(v)
+                                                                 almacen2 = Datos(v.RPVDatos).Rows.Count
+                                                                 v.Close()
+                                                             End Sub)
+                                     l.Button2.PerformClick()
+                                     Igual(0, almacen2, "lista del almacén 2 vacía")
                                      l.Close()
                                  End Sub)
         Dialogos.Claves.Enqueue("Lv-1")
@@ -104,6 +139,13 @@ Public Module PruebasArticulos
         Dim ajuste As FrmAjustesProd = Nothing
         Cuando(Of FrmProdsNega)(Sub(n)
                                     Igual(2, n.DGVLista.Rows.Count, "artículos sin existencia")
+                                    Dim faltantes = -1
+                                    Cuando(Of FrmRptListaV)(Sub(v)
+                                                                faltantes = Datos(v.RPVDatos).Rows.Count
+                                                                v.Close()
+                                                            End Sub)
+                                    n.BtnImprimir.PerformClick()
+                                    Igual(2, faltantes, "impresión de los faltantes")
                                     Dialogos.Claves.Enqueue("Aj-1")
                                     n.btnNuevo.PerformClick()
                                     ajuste = Abierta(Of FrmAjustesProd)()
@@ -139,6 +181,13 @@ Public Module PruebasProveedores
         Igual("Aceros Monterrey SA:NO:0:0,Pinturas del Valle SA:SI:50000:30", String.Join(",", Sql("SELECT RazonSoc, Credito, LimiteCred, Plazo FROM Proveedores ORDER BY Id").Rows.Cast(Of DataRow).Select(Function(r) r(0) & ":" & r(1) & ":" & CDbl(r(2)) & ":" & CDbl(r(3)))), "proveedores y regla de crédito")
         p.bsCriterio.ComboBox.Text = "Razón Social" : p.bsFiltro.Text = "Aceros" : Tecla(p.bsFiltro, Keys.Enter)
         Igual(1, p.DGVProve.Rows.Count, "búsqueda por razón social")
+        Dim proveedores = -1
+        Cuando(Of FrmReportesCat)(Sub(r)
+                                      proveedores = Datos(r.RPVDatos).Rows.Count
+                                      r.Close()
+                                  End Sub)
+        p.btnImprimir.PerformClick()
+        Igual(1, proveedores, "impresión de lo buscado")
         DobleClic(p.DGVProve, 0)
         p.btnEval.PerformClick()
         Dim ev = Abierta(Of FrmEvalProveedor)()
@@ -155,7 +204,20 @@ Public Module PruebasProveedores
                                  End Sub)
         ev.btnImprimir.PerformClick()
         Igual(1, evaluaciones, "impresión de la evaluación")
-        ev.Close() : p.Dispose()
+        ev.Close()
+        Dim logo = IO.Path.Combine(IO.Path.GetTempPath(), "renvaren-logo.png")
+        Using bmp As New Bitmap(8, 3) : bmp.Save(logo, Imaging.ImageFormat.Png) : End Using
+        Dialogos.Archivos.Enqueue(logo)
+        p.btnBuscImg.PerformClick()
+        p.btnGuardarImg.PerformClick()
+        Igual(8, CargarImagen(CInt(p.Id.Text), "Foto", "Proveedores").Width, "logo del proveedor guardado")
+        Sql("DELETE FROM BitacoraRegs")
+        p.btnVerTodos.PerformClick()
+        DobleClic(p.DGVProve, p.DGVProve.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("RazonSoc").Value = "Pinturas del Valle SA").Index)
+        Dialogos.Respuesta = DialogResult.Yes
+        p.btnEliminar.PerformClick()
+        Igual("Aceros Monterrey SA|1", String.Join(",", Sql("SELECT RazonSoc FROM Proveedores").Rows.Cast(Of DataRow).Select(Function(r) r(0))) & "|" & Sql("SELECT * FROM BitacoraRegs WHERE Pantalla='Cat. Proveedores'").Rows.Count, "proveedor eliminado y en la bitácora")
+        p.Dispose()
     End Sub
 End Module
 

@@ -455,10 +455,22 @@ Public Module PruebasPedidos
         p.Cantidad.Text = "12" : Tecla(p.Cantidad, Keys.Enter)
         p.btnAddReg.Focus() : p.btnAddReg.PerformClick()
         Igual("1:MAT-0001:12:7,2:MAT-0002:3:", String.Join(",", Sql("SELECT Linea, Codigo, Cantidad, NoReq FROM PedidosDet ORDER BY Linea").Rows.Cast(Of DataRow).Select(Function(r) r(0) & ":" & r(1) & ":" & CDbl(r(2)) & ":" & r(3).ToString())), "partida de la requisición editada, no duplicada")
-        p.btnIva16.PerformClick()
+        p.Codigo.Text = "MAT-0001" : Tecla(p.Codigo, Keys.Enter)
+        p.Cantidad.Text = "5" : Tecla(p.Cantidad, Keys.Enter)
+        p.btnAddReg.Focus() : p.btnAddReg.PerformClick()
+        Dialogos.Respuesta = DialogResult.Yes
+        DobleClic(p.DGVArticulos, 1)
+        p.btnDelReg.PerformClick()
+        Igual("1:MAT-0001:12,2:MAT-0001:5", String.Join(",", Sql("SELECT Linea, Codigo, Cantidad FROM PedidosDet ORDER BY Linea").Rows.Cast(Of DataRow).Select(Function(r) r(0) & ":" & r(1) & ":" & CDbl(r(2)))), "partida eliminada y renumerada")
+        Dim totales As New List(Of String)
+        For Each b In {p.btnIva0, p.BtnIva8, p.btnIva16}
+            b.PerformClick()
+            totales.Add(CDbl(p.Total.Text).ToString("0.00"))
+        Next
+        Igual("34.00,36.72,39.44", String.Join(",", totales), "totales con IVA 0, 8 y 16%")
         p.btnGrabar.PerformClick()
         Dim ped = Sql("SELECT NoPedido, Total, Estatus FROM Pedidos").Rows(0)
-        Igual("236.64|ABIERTA", CDbl(ped(1)) & "|" & ped(2), "orden guardada con IVA 16%")
+        Igual("39.44|ABIERTA", CDbl(ped(1)) & "|" & ped(2), "orden guardada con IVA 16%")
         Igual("True|" & ped(0), CBool(Sql("SELECT Ordenada FROM Req").Rows(0)(0)) & "|" & Sql("SELECT NoOC FROM Req").Rows(0)(0), "requisición marcada como ordenada")
         Dim lineas = -1
         Cuando(Of FrmRepUniVCom)(Sub(x)
@@ -554,7 +566,12 @@ Public Module PruebasRecepciones
         r.BtnSubTotal.PerformClick()
         r.TotalFactura.Text = r.Total.Text : r.TipoR.Text = tipo : r.NoFactura.Text = "F-" & r.NoRecep.Text
         r.FechaFac.Format = DateTimePickerFormat.Short
-        r.PDFArchivo.Text = "factura.pdf" : r.XMLArchivo.Text = "factura.xml"
+        For Each ext In {"pdf", "xml"}
+            Dim archivo = IO.Path.Combine(IO.Path.GetTempPath(), "factura-" & r.NoRecep.Text & "." & ext)
+            IO.File.WriteAllText(archivo, ext)
+            Dialogos.Archivos.Enqueue(archivo)
+            If ext = "pdf" Then r.btnPatPDf.PerformClick() Else r.btnPathXML.PerformClick()
+        Next
         r.btnRecalc.PerformClick()
         r.btnGrabar.PerformClick()
     End Sub

@@ -208,6 +208,17 @@ Public Module Ayudas
         Return Application.OpenForms.OfType(Of T)().LastOrDefault()
     End Function
 
+    ''' <summary>Runs a print job and returns how many rows the report viewer of the form T it opens was handed.</summary>
+    Public Function Impreso(Of T As Form)(imprimir As Action, Optional i As Integer = 0) As Integer
+        Dim filas = -1
+        Cuando(Of T)(Sub(r)
+                         filas = Datos(CType(r.GetType().GetProperty("RPVDatos", BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(r), Microsoft.Reporting.WinForms.ReportViewer), i).Rows.Count
+                         r.Close()
+                     End Sub)
+        imprimir()
+        Return filas
+    End Function
+
     ''' <summary>The rows the report viewer of a form was handed.</summary>
     Public Function Datos(visor As Microsoft.Reporting.WinForms.ReportViewer, Optional i As Integer = 0) As DataTable
         Return CType(visor.LocalReport.DataSources(i).Value, DataTable)

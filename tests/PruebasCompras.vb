@@ -66,13 +66,7 @@ Public Module PruebasArticulos
         a.btnEliminar.PerformClick()
         Cierto(Dialogos.Mensajes.Any(Function(x) x.Contains("cuenta con EXISTENCIA")), "baja con existencia rechazada")
         Igual(1, Sql("SELECT * FROM Articulos WHERE Codigo='MAT-0001'").Rows.Count, "artículo con existencia conservado")
-        Dim filas = -1
-        Cuando(Of FrmReportesCat)(Sub(r)
-                                      filas = Datos(r.RPVDatos).Rows.Count
-                                      r.Close()
-                                  End Sub)
-        a.btnImprimir.PerformClick()
-        Igual(3, filas, "impresión del catálogo")
+        Igual(3, Impreso(Of FrmReportesCat)(Sub() a.btnImprimir.PerformClick()), "impresión del catálogo")
         Dim foto = IO.Path.Combine(IO.Path.GetTempPath(), "renvaren-articulo.png")
         Using bmp As New Bitmap(9, 4) : bmp.Save(foto, Imaging.ImageFormat.Png) : End Using
         Dialogos.Archivos.Enqueue(foto)
@@ -123,13 +117,7 @@ Public Module PruebasArticulos
                                                                  r.Close()
                                                              End Sub)
                                      l.Button1.PerformClick()
-                                     Dim almacen2 = -1
-                                     Cuando(Of FrmRptListaV)(Sub(v)
-                                                                 almacen2 = Datos(v.RPVDatos).Rows.Count
-                                                                 v.Close()
-                                                             End Sub)
-                                     l.Button2.PerformClick()
-                                     Igual(0, almacen2, "lista del almacén 2 vacía")
+                                     Igual(0, Impreso(Of FrmRptListaV)(Sub() l.Button2.PerformClick()), "lista del almacén 2 vacía")
                                      l.Close()
                                  End Sub)
         Dialogos.Claves.Enqueue("Lv-1")
@@ -139,13 +127,7 @@ Public Module PruebasArticulos
         Dim ajuste As FrmAjustesProd = Nothing
         Cuando(Of FrmProdsNega)(Sub(n)
                                     Igual(2, n.DGVLista.Rows.Count, "artículos sin existencia")
-                                    Dim faltantes = -1
-                                    Cuando(Of FrmRptListaV)(Sub(v)
-                                                                faltantes = Datos(v.RPVDatos).Rows.Count
-                                                                v.Close()
-                                                            End Sub)
-                                    n.BtnImprimir.PerformClick()
-                                    Igual(2, faltantes, "impresión de los faltantes")
+                                    Igual(2, Impreso(Of FrmRptListaV)(Sub() n.BtnImprimir.PerformClick()), "impresión de los faltantes")
                                     Dialogos.Claves.Enqueue("Aj-1")
                                     n.btnNuevo.PerformClick()
                                     ajuste = Abierta(Of FrmAjustesProd)()
@@ -181,13 +163,7 @@ Public Module PruebasProveedores
         Igual("Aceros Monterrey SA:NO:0:0,Pinturas del Valle SA:SI:50000:30", String.Join(",", Sql("SELECT RazonSoc, Credito, LimiteCred, Plazo FROM Proveedores ORDER BY Id").Rows.Cast(Of DataRow).Select(Function(r) r(0) & ":" & r(1) & ":" & CDbl(r(2)) & ":" & CDbl(r(3)))), "proveedores y regla de crédito")
         p.bsCriterio.ComboBox.Text = "Razón Social" : p.bsFiltro.Text = "Aceros" : Tecla(p.bsFiltro, Keys.Enter)
         Igual(1, p.DGVProve.Rows.Count, "búsqueda por razón social")
-        Dim proveedores = -1
-        Cuando(Of FrmReportesCat)(Sub(r)
-                                      proveedores = Datos(r.RPVDatos).Rows.Count
-                                      r.Close()
-                                  End Sub)
-        p.btnImprimir.PerformClick()
-        Igual(1, proveedores, "impresión de lo buscado")
+        Igual(1, Impreso(Of FrmReportesCat)(Sub() p.btnImprimir.PerformClick()), "impresión de lo buscado")
         DobleClic(p.DGVProve, 0)
         p.btnEval.PerformClick()
         Dim ev = Abierta(Of FrmEvalProveedor)()
@@ -197,13 +173,7 @@ Public Module PruebasProveedores
         Next
         ev.btnGrabar.PerformClick()
         Igual(0.9, Math.Round(CDbl(Sql("SELECT Calificacion FROM Proveedores WHERE RazonSoc='Aceros Monterrey SA'").Rows(0)(0)), 4), "calificación del proveedor")
-        Dim evaluaciones = -1
-        Cuando(Of FrmRepUniVCom)(Sub(r)
-                                     evaluaciones = Datos(r.RPVDatos).Rows.Count
-                                     r.Close()
-                                 End Sub)
-        ev.btnImprimir.PerformClick()
-        Igual(1, evaluaciones, "impresión de la evaluación")
+        Igual(1, Impreso(Of FrmRepUniVCom)(Sub() ev.btnImprimir.PerformClick()), "impresión de la evaluación")
         ev.Close()
         Dim logo = IO.Path.Combine(IO.Path.GetTempPath(), "renvaren-logo.png")
         Using bmp As New Bitmap(8, 3) : bmp.Save(logo, Imaging.ImageFormat.Png) : End Using
@@ -295,13 +265,7 @@ Public Module PruebasRequisiciones
         Dialogos.Respuesta = DialogResult.Yes
         r.BtnDuplicar.PerformClick()
         Igual(2, Sql("SELECT * FROM ReqDet WHERE NoReq=@p0", noReq + 1).Rows.Count, "duplicado con sus partidas")
-        Dim impresas = -1
-        Cuando(Of FrmRepUniVCom)(Sub(x)
-                                     impresas = Datos(x.RPVDatos, 1).Rows.Count
-                                     x.Close()
-                                 End Sub)
-        r.btnImprimir.PerformClick()
-        Igual(2, impresas, "impresión de la requisición")
+        Igual(2, Impreso(Of FrmRepUniVCom)(Sub() r.btnImprimir.PerformClick(), 1), "impresión de la requisición")
         Dim existencias = -1
         Cuando(Of FrmExistArt)(Sub(x)
                                    Cuando(Of FrmRptListaV)(Sub(v)
@@ -386,13 +350,7 @@ Public Module PruebasRequisicionesRechazo
         Dim l = Abierta(Of FrmRequisicionList)()
         l.bsCriterio.ComboBox.Text = "No. Requisición" : l.bsFiltro.Text = CStr(noReq) : Tecla(l.bsFiltro, Keys.Enter)
         Igual(1, l.DGVDatos.Rows.Count, "búsqueda en la lista de requisiciones")
-        Dim lista = -1
-        Cuando(Of FrmRepUniHCom)(Sub(x)
-                                     lista = Datos(x.RPVDatos).Rows.Count
-                                     x.Close()
-                                 End Sub)
-        l.btnPrint.PerformClick()
-        Igual(1, lista, "impresión de la lista")
+        Igual(1, Impreso(Of FrmRepUniHCom)(Sub() l.btnPrint.PerformClick()), "impresión de la lista")
         r.save = False : r.Dispose()
         Dialogos.Claves.Enqueue("Req-1")
         DobleClic(l.DGVDatos, 0)
@@ -472,13 +430,7 @@ Public Module PruebasPedidos
         Dim ped = Sql("SELECT NoPedido, Total, Estatus FROM Pedidos").Rows(0)
         Igual("39.44|ABIERTA", CDbl(ped(1)) & "|" & ped(2), "orden guardada con IVA 16%")
         Igual("True|" & ped(0), CBool(Sql("SELECT Ordenada FROM Req").Rows(0)(0)) & "|" & Sql("SELECT NoOC FROM Req").Rows(0)(0), "requisición marcada como ordenada")
-        Dim lineas = -1
-        Cuando(Of FrmRepUniVCom)(Sub(x)
-                                     lineas = Datos(x.RPVDatos, 1).Rows.Count
-                                     x.Close()
-                                 End Sub)
-        p.btnImprimir.PerformClick()
-        Igual(2, lineas, "impresión de la orden")
+        Igual(2, Impreso(Of FrmRepUniVCom)(Sub() p.btnImprimir.PerformClick(), 1), "impresión de la orden")
 
         Dim inicio = Date.Now
         Cuando(Of frmMail)(Sub(f)
@@ -534,13 +486,7 @@ Public Module PruebasPedidosHistorial
         Dim h = Abierta(Of FrmPedidosHisto)()
         h.bsCriterio.ComboBox.Text = "Proveedor" : h.bsFiltro.Text = "Norte" : Tecla(h.bsFiltro, Keys.Enter)
         Igual(1, h.DGVDatos.Rows.Count, "búsqueda en el historial de órdenes")
-        Dim lista = -1
-        Cuando(Of FrmRepUniHCom)(Sub(r)
-                                     lista = Datos(r.RPVDatos).Rows.Count
-                                     r.Close()
-                                 End Sub)
-        h.btnPrint.PerformClick()
-        Igual(1, lista, "impresión del historial de órdenes")
+        Igual(1, Impreso(Of FrmRepUniHCom)(Sub() h.btnPrint.PerformClick()), "impresión del historial de órdenes")
         p.save = False : p.Dispose()
         Dialogos.Claves.Enqueue("Oc-1")
         DobleClic(h.DGVDatos, 0)
@@ -610,13 +556,7 @@ Public Module PruebasRecepciones
         Factura(r, "COMPLETA")
         Igual("1|RECEPCIONADA", Sql("SELECT NoPedido FROM RecepPed WHERE NoRecep=@p0", segunda).Rows(0)(0) & "|" & Sql("SELECT Estatus FROM Pedidos").Rows(0)(0), "la recepción reabierta se graba con su orden")
         Igual("MAT-0001:10:10,MAT-0002:3:30", existencias(), "existencia tras la segunda recepción")
-        Dim filas = -1
-        Cuando(Of FrmRepUniHCom)(Sub(x)
-                                     filas = Datos(x.RPVDatos, 1).Rows.Count
-                                     x.Close()
-                                 End Sub)
-        r.btnImprimir.PerformClick()
-        Igual(1, filas, "impresión de la recepción")
+        Igual(1, Impreso(Of FrmRepUniHCom)(Sub() r.btnImprimir.PerformClick(), 1), "impresión de la recepción")
         r.Dispose()
     End Sub
 End Module
@@ -650,13 +590,7 @@ Public Module PruebasSalidas
         Igual("MAT-0002:5,MAT-0001:1,MAT-0002:1,MAT-0001:1", String.Join(",", Sql("SELECT Codigo, CantSalida FROM SalidasDet ORDER BY Linea").Rows.Cast(Of DataRow).Select(Function(r) r(0) & ":" & CDbl(r(1)))), "partidas: código, combo en sus componentes y escaneo")
         s.btnGrabar.PerformClick()
         Igual("MAT-0001:8:8,MAT-0002:2.4:24", String.Join(",", Sql("SELECT Codigo, Existencia, ExistenciaVTA FROM Articulos WHERE Tipo<>'COMBO' ORDER BY Codigo").Rows.Cast(Of DataRow).Select(Function(r) r(0) & ":" & CDbl(r(1)) & ":" & CDbl(r(2)))), "existencia tras la salida")
-        Dim impresas = -1
-        Cuando(Of FrmRepUniVCom)(Sub(x)
-                                     impresas = Datos(x.RPVDatos, 1).Rows.Count
-                                     x.Close()
-                                 End Sub)
-        s.btnImprimir.PerformClick()
-        Igual(4, impresas, "impresión de la salida")
+        Igual(4, Impreso(Of FrmRepUniVCom)(Sub() s.btnImprimir.PerformClick(), 1), "impresión de la salida")
         s.save = False : s.Dispose()
 
         Clave("Ajustes de Inventario", "Aj-1")
@@ -710,13 +644,7 @@ Public Module PruebasSalidas
         Menu(m.BtnCompras, m.BtnSugCompras)
         Dim sug = Abierta(Of FrmSugeridoComp)()
         Igual("COM-0001,MAT-0002", String.Join(",", sug.DGVLista.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("Codigo").Value)), "sugerido: lo que está en o bajo su mínimo")
-        Dim sugeridos = -1
-        Cuando(Of FrmRepUniHCom)(Sub(r)
-                                     sugeridos = Datos(r.RPVDatos).Rows.Count
-                                     r.Close()
-                                 End Sub)
-        sug.btnImprimir.PerformClick()
-        Igual(2, sugeridos, "impresión del sugerido")
+        Igual(2, Impreso(Of FrmRepUniHCom)(Sub() sug.btnImprimir.PerformClick()), "impresión del sugerido")
         sug.Dispose()
     End Sub
 
@@ -767,13 +695,7 @@ Public Module PruebasSalidas
         Dim h = Abierta(Of FrmSalidasHisto)()
         h.bsCriterio.ComboBox.Text = "Solicitante" : h.bsFiltro.Text = "Mora" : Tecla(h.bsFiltro, Keys.Enter)
         Igual(1, h.DGVDatos.Rows.Count, "búsqueda en el historial")
-        Dim lista = -1
-        Cuando(Of FrmRepUniHCom)(Sub(r)
-                                     lista = Datos(r.RPVDatos).Rows.Count
-                                     r.Close()
-                                 End Sub)
-        h.btnPrint.PerformClick()
-        Igual(1, lista, "impresión del historial de salidas")
+        Igual(1, Impreso(Of FrmRepUniHCom)(Sub() h.btnPrint.PerformClick()), "impresión del historial de salidas")
         s.Dispose()
         Dialogos.Claves.Enqueue("Sal-1")
         DobleClic(h.DGVDatos, 0)
@@ -822,13 +744,7 @@ Public Module PruebasRecepcionesHistorial
         Dim h = Abierta(Of FrmRecepPedHisto)()
         h.bsCriterio.ComboBox.Text = "Proveedor" : h.bsFiltro.Text = "Norte" : Tecla(h.bsFiltro, Keys.Enter)
         Igual(1, h.DGVDatos.Rows.Count, "búsqueda en el historial de recepciones")
-        Dim lista = -1
-        Cuando(Of FrmRepUniHCom)(Sub(x)
-                                     lista = Datos(x.RPVDatos).Rows.Count
-                                     x.Close()
-                                 End Sub)
-        h.btnPrint.PerformClick()
-        Igual(1, lista, "impresión del historial de recepciones")
+        Igual(1, Impreso(Of FrmRepUniHCom)(Sub() h.btnPrint.PerformClick()), "impresión del historial de recepciones")
         r.save = False : r.Dispose()
         Dialogos.Claves.Enqueue("Rc-1")
         DobleClic(h.DGVDatos, 0)

@@ -117,13 +117,7 @@ Public Module PruebasProductos
         p.bsFiltro.Text = "BR-2"
         Tecla(p.bsFiltro, Keys.Enter)
         Igual(1, p.DGV.Rows.Count, "búsqueda por número de parte")
-        Dim filas = -1
-        Cuando(Of frmRepUniHMan)(Sub(r)
-                                     filas = Datos(r.RPVDatos).Rows.Count
-                                     r.Close()
-                                 End Sub)
-        p.btnPrint.PerformClick()
-        Igual(1, filas, "el reporte muestra lo hallado")
+        Igual(1, Impreso(Of frmRepUniHMan)(Sub() p.btnPrint.PerformClick()), "el reporte muestra lo hallado")
         Dim plano = IO.Path.Combine(IO.Path.GetTempPath(), "BR-200.pdf")
         IO.File.WriteAllBytes(plano, (New Microsoft.Reporting.WinForms.LocalReport()).Render("PDF"))
         p.btnVerTodos.PerformClick()
@@ -189,22 +183,10 @@ Public Module PruebasSecuencias
         Dim idInsp = Sql("SELECT Id FROM InspeccionProc").Rows(0)(0)
         Igual(idInsp, Sql("SELECT NoInspeccion FROM SecuenciaOpDet WHERE Secuencia=2").Rows(0)(0), "el paso enlaza su inspección")
         Igual("30-Rectificado|Diámetro", String.Join("|", Sql("SELECT Operacion, Inspeccion FROM InspeccionProcDet").Rows(0).ItemArray), "línea de inspección")
-        Dim lineas = -1
-        Cuando(Of frmRepUniHMan)(Sub(r)
-                                     lineas = Datos(r.RPVDatos, 1).Rows.Count
-                                     r.Close()
-                                 End Sub)
-        i.btnImprimir.PerformClick()
-        Igual(1, lineas, "impresión de la inspección")
+        Igual(1, Impreso(Of frmRepUniHMan)(Sub() i.btnImprimir.PerformClick(), 1), "impresión de la inspección")
         i.Dispose()
 
-        Dim pasos = -1
-        Cuando(Of frmRepUniVMan)(Sub(r)
-                                     pasos = Datos(r.RPVDatos, 1).Rows.Count
-                                     r.Close()
-                                 End Sub)
-        s.btnImprimir.PerformClick()
-        Igual(2, pasos, "impresión de la secuencia")
+        Igual(2, Impreso(Of frmRepUniVMan)(Sub() s.btnImprimir.PerformClick(), 1), "impresión de la secuencia")
         s.Dispose()
     End Sub
 End Module
@@ -303,13 +285,7 @@ Public Module PruebasExplosion
         x.btnDel.PerformClick()
         Igual("1:TP-5", String.Join(",", Sql("SELECT Linea, NoParte FROM ExplosionMatD").Rows.Cast(Of DataRow).Select(Function(r) r(0) & ":" & r(1))), "línea eliminada y renumerada")
         Dialogos.Respuesta = DialogResult.OK
-        Dim lineas = -1
-        Cuando(Of frmRepUniVMan)(Sub(r)
-                                     lineas = Datos(r.RPVDatos, 1).Rows.Count
-                                     r.Close()
-                                 End Sub)
-        x.btnImprimir.PerformClick()
-        Igual(1, lineas, "impresión del BOM con la línea que quedó")
+        Igual(1, Impreso(Of frmRepUniVMan)(Sub() x.btnImprimir.PerformClick(), 1), "impresión del BOM con la línea que quedó")
         x.Dispose()
     End Sub
 End Module
@@ -413,13 +389,7 @@ Public Module PruebasOC
         Sql("INSERT INTO OT (NoPO, CantFinal, Disponible, Embarcado) VALUES ('PO-7781', 8, 6, 2), ('PO-7781', 4, 3, 1)")
         o.ActTotal.PerformClick()
         Igual("12|9|3", o.CantFinal.Text & "|" & o.Disponible.Text & "|" & o.Embarcado.Text, "totales de producción desde las OT")
-        Dim lineas = -1
-        Cuando(Of frmRepUniVMan)(Sub(r)
-                                     lineas = Datos(r.RPVDatos, 1).Rows.Count
-                                     r.Close()
-                                 End Sub)
-        o.btnImprimir.PerformClick()
-        Igual(2, lineas, "impresión de la OC")
+        Igual(2, Impreso(Of frmRepUniVMan)(Sub() o.btnImprimir.PerformClick(), 1), "impresión de la OC")
 
         Sql("DELETE FROM CatPlantas")
         Cuando(Of FrmCatUniversalResponsive)(Sub(cat)
@@ -473,13 +443,7 @@ Public Module PruebasOC
         Igual(2, h.DGVDatos.Rows.Count, "OC del rango de fechas")
         h.bsCriterio.ComboBox.Text = "Cliente" : h.bsFiltro.Text = "Aceros" : Tecla(h.bsFiltro, Keys.Enter)
         Igual("PO-9001", h.DGVDatos.Rows.Cast(Of DataGridViewRow).Single().Cells("NoPO").Value, "búsqueda por cliente en el rango")
-        Dim impresas = -1
-        Cuando(Of frmRepUniHMan)(Sub(r)
-                                     impresas = Datos(r.RPVDatos).Rows.Count
-                                     r.Close()
-                                 End Sub)
-        h.btnPrint.PerformClick()
-        Igual(1, impresas, "impresión del historial")
+        Igual(1, Impreso(Of frmRepUniHMan)(Sub() h.btnPrint.PerformClick()), "impresión del historial")
         Dialogos.Claves.Enqueue("OC-1")
         DobleClic(h.DGVDatos, 0)
         o = Abierta(Of FrmOC)()
@@ -491,13 +455,7 @@ Public Module PruebasOC
         Igual("PO-9001", d.DGV.Rows.Cast(Of DataGridViewRow).Single().Cells("NoPO").Value, "partida en registros para producción")
         d.dtpDesde.Value = Today.AddDays(-1) : d.dtpHasta.Value = Today.AddDays(1)
         d.bsCriterio.ComboBox.Text = "Cliente" : d.bsFiltro.Text = "Aceros" : Tecla(d.bsFiltro, Keys.Enter)
-        Dim partidas = -1
-        Cuando(Of frmRepUniHMan)(Sub(r)
-                                     partidas = Datos(r.RPVDatos).Rows.Count
-                                     r.Close()
-                                 End Sub)
-        d.btnPrint.PerformClick()
-        Igual(1, partidas, "registros para producción buscados por cliente e impresos")
+        Igual(1, Impreso(Of frmRepUniHMan)(Sub() d.btnPrint.PerformClick()), "registros para producción buscados por cliente e impresos")
         d.Dispose()
     End Sub
 End Module
@@ -581,13 +539,7 @@ Public Module PruebasPacking
         Dim correo = Correos(inicio).Single()
         Cierto(correo.Contains("DEPTO. EMPAQUE") AndAlso correo.Contains("calidad@cliente.example") AndAlso correo.Contains("filename=Packing-" & p.NoPack.Text & ".pdf"), "correo con el PDF del packing: " & correo.Substring(0, Math.Min(400, correo.Length)))
 
-        Dim embarcadas = -1
-        Cuando(Of frmRepUniVMan)(Sub(r)
-                                     embarcadas = Datos(r.RPVDatos, 1).Rows.Count
-                                     r.Close()
-                                 End Sub)
-        p.BtnImprimir.PerformClick()
-        Igual(1, embarcadas, "impresión del packing con sus líneas embarcadas")
+        Igual(1, Impreso(Of frmRepUniVMan)(Sub() p.BtnImprimir.PerformClick(), 1), "impresión del packing con sus líneas embarcadas")
         Dim noPack = p.NoPack.Text
         p.BtnEliminar.PerformClick()
         Cierto(Dialogos.Mensajes.Any(Function(x) x.Contains("no puede ser eliminado")), "packing procesado no se elimina")
@@ -604,13 +556,7 @@ Public Module PruebasPacking
         Igual(1, h.DGVDatos.Rows.Count, "historial de packings")
         h.bsCriterio.ComboBox.Text = "Cliente" : h.bsFiltro.Text = "Aceros" : Tecla(h.bsFiltro, Keys.Enter)
         Igual(1, h.DGVDatos.Rows.Count, "búsqueda por cliente")
-        Dim lista = -1
-        Cuando(Of frmRepUniHMan)(Sub(r)
-                                     lista = Datos(r.RPVDatos).Rows.Count
-                                     r.Close()
-                                 End Sub)
-        h.btnPrint.PerformClick()
-        Igual(1, lista, "impresión del historial")
+        Igual(1, Impreso(Of frmRepUniHMan)(Sub() h.btnPrint.PerformClick()), "impresión del historial")
         DobleClic(h.DGVDatos, 0)
         Igual(noPack, Abierta(Of FrmPackL)().NoPack.Text, "packing abierto desde el historial")
         h.Dispose() : Abierta(Of FrmPackL)().Dispose()

@@ -132,13 +132,7 @@ Public Module PruebasOT
         Dim h = Abierta(Of FrmOTHisto)()
         h.bsCriterio.ComboBox.Text = "No. P.O." : h.bsFiltro.Text = "PO-600" : Tecla(h.bsFiltro, Keys.Enter)
         Igual(1, h.DGV.Rows.Count, "búsqueda en el historial de OT")
-        Dim lista = -1
-        Cuando(Of frmRepUniHMan)(Sub(r)
-                                     lista = Datos(r.RPVDatos).Rows.Count
-                                     r.Close()
-                                 End Sub)
-        h.btnPrint.PerformClick()
-        Igual(1, lista, "impresión del historial de OT")
+        Igual(1, Impreso(Of frmRepUniHMan)(Sub() h.btnPrint.PerformClick()), "impresión del historial de OT")
         h.Dispose()
 
         Cuando(Of FrmOpers)(Sub(f)

@@ -208,6 +208,14 @@ Public Module Ayudas
         Return Application.OpenForms.OfType(Of T)().LastOrDefault()
     End Function
 
+    ''' <summary>In the catalogue editor the job opens next, a row is added with these values and saved.</summary>
+    Public Sub AgregaEnCatalogo(ParamArray valores As Object())
+        Cuando(Of FrmCatUniversalResponsive)(Sub(cat)
+                                                  CType(CType(cat.DataGridView1.DataSource, BindingSource).DataSource, DataView).Table.Rows.Add(valores)
+                                                  cat.btnGrabar.PerformClick()
+                                              End Sub)
+    End Sub
+
     ''' <summary>Runs a print job and returns how many rows the report viewer of the form T it opens was handed.</summary>
     Public Function Impreso(Of T As Form)(imprimir As Action, Optional i As Integer = 0) As Integer
         Dim filas = -1

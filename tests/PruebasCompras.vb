@@ -73,10 +73,7 @@ Public Module PruebasArticulos
         a.btnBuscImg.PerformClick()
         a.btnGuardarImg.PerformClick()
         Igual(9, CargarImagen(CInt(a.Id.Text), "Foto", "Articulos").Width, "foto del artículo elegida y guardada")
-        Cuando(Of FrmCatUniversalResponsive)(Sub(cat)
-                                                  CType(CType(cat.DataGridView1.DataSource, BindingSource).DataSource, DataView).Table.Rows.Add(Nothing, "Eléctrico")
-                                                  cat.btnGrabar.PerformClick()
-                                              End Sub)
+        AgregaEnCatalogo(Nothing, "Eléctrico")
         Sql("DELETE FROM CatCategoria")
         a.BtnCategorias.PerformClick()
         Igual(1, a.Categoria.Items.Count, "categoría agregada y combo rellenado")
@@ -302,10 +299,7 @@ Public Module PruebasRequisicionesRechazo
         r.BtnGrabar.PerformClick()
         Igual("1:MAT-0001:15|PO-800", String.Join(",", Sql("SELECT Linea, Codigo, Cantidad FROM ReqDet WHERE NoReq=@p0", noReq).Rows.Cast(Of DataRow).Select(Function(x) x(0) & ":" & x(1) & ":" & CDbl(x(2)))) & "|" & Sql("SELECT POCliente FROM Req WHERE NoReq=@p0", noReq).Rows(0)(0).ToString().Substring(0, 6), "partida editada, otra eliminada, cargo a la OC")
 
-        Cuando(Of FrmCatUniversalResponsive)(Sub(cat)
-                                                  CType(CType(cat.DataGridView1.DataSource, BindingSource).DataSource, DataView).Table.Rows.Add(Nothing, "Sin presupuesto")
-                                                  cat.btnGrabar.PerformClick()
-                                              End Sub)
+        AgregaEnCatalogo(Nothing, "Sin presupuesto")
         Clic(r.BtnCatMotivos)
         Igual(1, r.MotivoPre.Items.Count, "motivo agregado al catálogo y al combo")
         r.Solicitante.Text = "Luis Mora-Compras"

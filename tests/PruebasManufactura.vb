@@ -205,10 +205,7 @@ Public Module PruebasSecuenciasHistorial
             s.btnNuevo.PerformClick()
             s.NoParte.Text = np : Tecla(s.NoParte, Keys.Enter)
             If np = "BR-100" Then
-                Cuando(Of FrmCatUniversalResponsive)(Sub(cat)
-                                                          CType(CType(cat.DataGridView1.DataSource, BindingSource).DataSource, DataView).Table.Rows.Add(Nothing, 20, "Fresado")
-                                                          cat.btnGrabar.PerformClick()
-                                                      End Sub)
+                AgregaEnCatalogo(Nothing, 20, "Fresado")
                 Clic(s.btnCatOperacion)
                 Igual(2, s.Operacion.Items.Count, "operación agregada al catálogo y al combo")
             End If
@@ -392,10 +389,7 @@ Public Module PruebasOC
         Igual(2, Impreso(Of frmRepUniVMan)(Sub() o.btnImprimir.PerformClick(), 1), "impresión de la OC")
 
         Sql("DELETE FROM CatPlantas")
-        Cuando(Of FrmCatUniversalResponsive)(Sub(cat)
-                                                  CType(CType(cat.DataGridView1.DataSource, BindingSource).DataSource, DataView).Table.Rows.Add(Nothing, "PLANTA NORTE")
-                                                  cat.btnGrabar.PerformClick()
-                                              End Sub)
+        AgregaEnCatalogo(Nothing, "PLANTA NORTE")
         Clic(o.btnCatPlanta)
         Igual("PLANTA NORTE|1", Sql("SELECT Concepto FROM CatPlantas").Rows(0)(0) & "|" & o.Planta.Items.Count, "planta agregada y combo rellenado")
         Tecla(o, Keys.F6)

@@ -4,8 +4,8 @@
 # run/mail), installs this machine's settings the first time, and opens the program (under Xvfb when there is no display).
 set -eo pipefail
 cd "$(dirname "$0")"
-if ! command -v mono >/dev/null || ! command -v xvfb-run >/dev/null || ! command -v openssl >/dev/null; then
-  apt-get update -q && DEBIAN_FRONTEND=noninteractive apt-get install -y -q mono-complete xvfb libgdiplus openssl ca-certificates
+if ! command -v mono >/dev/null || ! command -v xvfb-run >/dev/null || ! command -v openssl >/dev/null || ! command -v xdg-open >/dev/null; then
+  apt-get update -q && DEBIAN_FRONTEND=noninteractive apt-get install -y -q mono-complete xvfb libgdiplus openssl ca-certificates xdg-utils
 fi
 [ -f tests/bin/Debug/net48/RenvarenTests.exe ] || dotnet build tests/RenvarenTests.vbproj -nologo -v q
 [ -f stubs/SqlServer/bin/Debug/net10.0/SqlServer.dll ] || dotnet build stubs/SqlServer/SqlServer.vbproj -nologo -v q

@@ -730,9 +730,9 @@ Public Class FrmClientes
         ' message.
         If filePath <> String.Empty Then
             If System.IO.File.Exists(filePath) Then
-                ' Process.Start with a file path opens it with the program Windows associates with
-                ' its extension.
-                System.Diagnostics.Process.Start(filePath)
+                ' AbrirConPredeterminado opens it with the program the desktop associates with its
+                ' extension.
+                AbrirConPredeterminado(filePath)
             Else
                 MessageBox.Show("El archivo no existe.")
             End If

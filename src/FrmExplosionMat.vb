@@ -931,7 +931,7 @@ Public Class FrmExplosionMat
                .UseShellExecute = True
                }
 
-                Process.Start(psi)
+                AbrirConPredeterminado(pdfPath)
             Catch ex As Exception
                 MessageBox.Show("No se pudo abrir el archivo PDF.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try

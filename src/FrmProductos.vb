@@ -652,7 +652,7 @@ TipoProducto=@TipoProducto, Dibujo=@Dibujo, Revision=@Revision, Costo=@Costo, Mo
                 ' Abrir el archivo PDF con la aplicación predeterminada del sistema
                 Dim startInfo As New ProcessStartInfo(pdfPath)
                 startInfo.UseShellExecute = True
-                Process.Start(startInfo)
+                AbrirConPredeterminado(pdfPath)
             Catch ex As Exception
                 ' Manejar cualquier error que pueda ocurrir al intentar abrir el PDF
                 MessageBox.Show("No se pudo abrir el archivo PDF.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)

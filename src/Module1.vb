@@ -18,6 +18,13 @@ Module Module1
                 .UseShellExecute = True ' Importante para abrir el archivo con la app predeterminada
                     }
 
+            ' Fuera de Windows Mono 6 ya no entrega el archivo al abridor del escritorio: se le pasa a xdg-open
+            If Environment.OSVersion.Platform = PlatformID.Unix Then
+                Dim abridor = Process.Start(New ProcessStartInfo("xdg-open", """" & ruta & """") With {.UseShellExecute = False})
+                abridor.WaitForExit()
+                If abridor.ExitCode <> 0 Then Throw New FileNotFoundException(ruta)
+                Exit Sub
+            End If
             Process.Start(psi)
         Catch ex As Exception
             MessageBox.Show("Atención! el dibujo no existe en el Path especificado o bien la ubicación se encuentra fuera de esta red.", "Mensaje del Sistema", MessageBoxButtons.OK, MessageBoxIcon.Error)

@@ -65,7 +65,7 @@ Partial Public Class frmRecepPed
         If rutaArchivo = "" Then Exit Sub
 
         If File.Exists(rutaArchivo) Then
-            Process.Start(rutaArchivo)
+            AbrirConPredeterminado(rutaArchivo)
         Else
             MessageBox.Show("El archivo no existe.")
         End If

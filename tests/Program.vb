@@ -169,10 +169,21 @@ Public Module Ayudas
         control.GetType().GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {New KeyEventArgs(k)})
     End Sub
 
-    ''' <summary>A click on a control that has no PerformClick (PictureBox, Label).</summary>
-    Public Sub Clic(control As Control)
-        control.GetType().GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {EventArgs.Empty})
+    ''' <summary>A click, or another mouse event such as "OnDoubleClick", on a control that has no PerformClick (PictureBox, Label).</summary>
+    Public Sub Clic(control As Control, Optional evento As String = "OnClick")
+        control.GetType().GetMethod(evento, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {EventArgs.Empty})
     End Sub
+
+    ''' <summary>Runs a job that hands a file to the desktop's opener and returns the names of the files opened: with no
+    ''' application set for the file, xdg-open runs $BROWSER, here a copy into an empty folder.</summary>
+    Public Function Abierto(abrir As Action) As String
+        Dim carpeta = Path.Combine(Path.GetTempPath(), "renvaren-abiertos")
+        If Directory.Exists(carpeta) Then Directory.Delete(carpeta, True)
+        Directory.CreateDirectory(carpeta)
+        Environment.SetEnvironmentVariable("BROWSER", "cp %s " & carpeta)
+        abrir()
+        Return String.Join(",", Directory.GetFiles(carpeta).Select(AddressOf Path.GetFileName))
+    End Function
 
     ''' <summary>A double click on a grid row, as the user picks a record.</summary>
     Public Sub DobleClic(dgv As DataGridView, fila As Integer, Optional evento As String = "OnCellContentDoubleClick", Optional col As Integer = -1)

@@ -550,6 +550,7 @@ Public Module PruebasRecepciones
         Factura(r, "COMPLETA")
         Igual("1|RECEPCIONADA", Sql("SELECT NoPedido FROM RecepPed WHERE NoRecep=@p0", segunda).Rows(0)(0) & "|" & Sql("SELECT Estatus FROM Pedidos").Rows(0)(0), "la recepción reabierta se graba con su orden")
         Igual("MAT-0001:10:10,MAT-0002:3:30", existencias(), "existencia tras la segunda recepción")
+        Igual("factura-" & segunda & ".pdf", Abierto(Sub() Clic(r.PDFArchivo, "OnDoubleClick")), "la factura se abre con su aplicación")
         Igual(1, Impreso(Of FrmRepUniHCom)(Sub() r.btnImprimir.PerformClick(), 1), "impresión de la recepción")
         r.Dispose()
     End Sub

@@ -47,6 +47,11 @@ Public Module PruebasManufactura
         c.btnBuscImg.PerformClick()
         c.btnGuardarImg.PerformClick()
         Igual(7, CargarImagen(CInt(c.Id.Text), "Foto", "Clientes").Width, "foto del cliente elegida y guardada")
+        Dim encuesta = IO.Path.Combine(IO.Path.GetTempPath(), "encuesta.xlsx")
+        IO.File.WriteAllText(encuesta, "encuesta")
+        Dialogos.Archivos.Enqueue(encuesta)
+        c.btnPatEncuesta.PerformClick()
+        Igual("encuesta.xlsx", Abierto(Sub() Clic(c.PathEncuesta, "OnDoubleClick")), "la encuesta se abre con su aplicación")
         c.DGVClientes.CurrentCell = c.DGVClientes.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("RazonSoc").Value = "Tornillos Rápidos SA").Cells("RazonSoc")
         Dialogos.Respuesta = DialogResult.Yes
         c.btnEditar.PerformClick()
@@ -128,6 +133,7 @@ Public Module PruebasProductos
         Cierto(p.PDF.Text.Contains("BR-200.pdf"), "el dibujo se muestra en el visor")
         p.btnGrabar.PerformClick()
         Igual(plano, Sql("SELECT Dibujo FROM Productos WHERE NoParte='BR-200'").Rows(0)(0), "dibujo guardado")
+        Igual("BR-200.pdf", Abierto(Sub() Clic(p.btnGrande)), "ver grande entrega el dibujo al abridor del escritorio")
         Sql("DELETE FROM BitacoraRegs")
         Dialogos.Respuesta = DialogResult.Yes
         p.btnEliminar.PerformClick()

@@ -15,7 +15,6 @@ Public Class FrmAjustesProd
     End Sub
     Private Sub btnCerrar_Click(sender As Object, e As EventArgs) Handles btnCerrar.Click
         Me.Close()
-        Me.Dispose()
         CerrarFormulario()
     End Sub
 

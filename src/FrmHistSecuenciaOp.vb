@@ -25,7 +25,6 @@ Public Class FrmHistSecuenciaOp
     End Sub
 
     Private Sub btnCerrar_Click(sender As Object, e As EventArgs) Handles btnCerrar.Click
-        Me.Dispose()
         Me.Close()
     End Sub
 

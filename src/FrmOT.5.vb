@@ -301,6 +301,8 @@ Partial Public Class FrmOT
             ' Reset before the dialog so a True left from an earlier call does not insert a row.
             GlobalVariables.VarInsertar = False
             FrmOpers.ShowDialog()
+            ' Disposed once it returns: Mono never ends a ShowDialog whose form disposes itself inside it.
+            FrmOpers.Dispose()
             If GlobalVariables.VarInsertar = True Then
                 ' The new operation takes the next sequence after the highest, e.g. 30 gives 31,
                 ' and starts with QTY, Scrap and Retr at 0.

@@ -247,6 +247,8 @@ Partial Public Class FrmOT
             BindingSource1.DataSource = ds.Tables(0).DefaultView
 
             DGV.DataSource = BindingSource1
+            ' Mono's DataGridView makes no column for the barcode image (byte[]); it is added so FormatoFilas finds all 22.
+            If DGV.Columns.Count < ds.Tables(0).Columns.Count Then DGV.Columns.Add(New DataGridViewImageColumn With {.DataPropertyName = "CBOPeracion", .Name = "CBOPeracion"})
             ' Formatting runs after binding because the grid rows exist only then.
             FormatoFilas()
             cnOdbc.Close()

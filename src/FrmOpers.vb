@@ -9,7 +9,6 @@ Public Class FrmOpers
     Private Sub btnCerrar_Click(sender As Object, e As EventArgs) Handles btnCerrar.Click
         ' Closing with this button reports that nothing is to be inserted.
         VarInsertar = False
-        Dispose()
         Close()
     End Sub
     Private Sub PanelBarraTitulo_MouseMove(sender As Object, e As MouseEventArgs) Handles PanelBarraTitulo.MouseMove
@@ -162,7 +161,6 @@ Public Class FrmOpers
         VarEspecific = Especificacion.Text
         VarMaquina = CodigoMaq.Text
         VarStd = Estandar.Text
-        Dispose()
         Close()
     End Sub
 

@@ -64,7 +64,7 @@ Public Class frmAccesoConfig
     End Sub
 
     Private Sub btnCerrar_Click(sender As Object, e As EventArgs) Handles btnCerrar.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub frmAccesoConfig_Load(sender As Object, e As EventArgs) Handles Me.Load

@@ -27,7 +27,6 @@ Public Class frmUsuarios
     End Sub
 
     Private Sub btnCerrar_Click_1(sender As Object, e As EventArgs) Handles btnCerrar.Click
-        Me.Dispose()
         Me.Close()
 
         Call CerrarFormulario()

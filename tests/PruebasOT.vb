@@ -142,8 +142,43 @@ Public Module PruebasOT
                             End Sub)
         o.BtnAddOper.PerformClick()
         Igual("30|Acabado fino|R", String.Join("|", Sql("SELECT Operacion, Especificacion, Maquina FROM OTDet WHERE NoOT=@p0 AND Sec=3", noOT).Rows(0).ItemArray), "operación agregada")
-        ' FrmOpers disposes itself inside its own ShowDialog; Mono then leaves the other windows disabled.
-        o.save = False : o.Dispose() : Principal().Enabled = True
+        Cierto(Principal().Enabled AndAlso o.Enabled, "las ventanas siguen activas tras agregar la operación")
+        o.save = False : o.Dispose()
+    End Sub
+
+    Public Sub PruebaOTDesdeHistorialImpresionBajaYCierrePO()
+        Dim o = NuevaOT()
+        o.Medidas.Text = "1 in"
+        o.Lotes.Text = "2" : Tecla(o.Lotes, Keys.Enter)
+        o.BtnGrabar.PerformClick()
+        Dim lotes = Sql("SELECT NoOT FROM OT ORDER BY NoOT").Rows.Cast(Of DataRow).Select(Function(r) CInt(r(0))).ToList()
+        o.save = False : o.Dispose()
+        Dim m = Principal()
+        Menu(m.BtnManufactura, m.BtnHistoOT)
+        Dim h = Abierta(Of FrmOTHisto)()
+        DobleClic(h.DGV, h.DGV.Rows.Cast(Of DataGridViewRow).First(Function(r) CInt(r.Cells("NoOT").Value) = lotes(1)).Index)
+        o = Abierta(Of FrmOT)()
+        Igual(lotes(1) & "|2/2", o.NoOT.Text & "|" & o.NoLote.Text, "OT abierta desde el historial")
+        Igual(2, Impreso(Of frmRepUniVMan)(Sub() o.BtnImprimir.PerformClick(), 1), "impresión de la OT con sus operaciones")
+        Sql("DELETE FROM BitacoraRegs")
+        Dialogos.Claves.Enqueue("Ot-1")
+        Dialogos.Respuesta = DialogResult.Yes
+        o.BtnEliminar.PerformClick()
+        Igual("1|2|1", Sql("SELECT * FROM OT").Rows.Count & "|" & Sql("SELECT * FROM OTDet").Rows.Count & "|" & Sql("SELECT * FROM BitacoraRegs WHERE Accion='Eliminar OT'").Rows.Count, "lote eliminado con sus operaciones y en la bitácora")
+
+        o.CargaForm(lotes(0))
+        AddHandler Dialogos.AlAbrir, Sub(f As Form)
+                                         If TypeOf f Is FrmAccesoOper Then
+                                             CType(f, FrmAccesoOper).txtPassword.Text = "4711"
+                                             CType(f, FrmAccesoOper).btnLogin.PerformClick()
+                                         End If
+                                     End Sub
+        DobleClic(o.DGV, 0, "OnCellDoubleClick", 11)
+        Cierto(Not Dialogos.Mensajes.Any(Function(x) x.Contains("Exception")), "las operaciones se recargan sin error: " & String.Join(" | ", Dialogos.Mensajes))
+        Dialogos.Claves.Enqueue("Ot-1")
+        o.BtnCerrarPO.PerformClick()
+        Igual("TERMINADA TOTAL|TERMINADA TOTAL|DISP. P/PACKING", Sql("SELECT Estatus FROM OT").Rows(0)(0) & "|" & Sql("SELECT Estatus FROM OCDet").Rows(0)(0) & "|" & Sql("SELECT Estatus FROM OC").Rows(0)(0), "OC cerrada a mano")
+        h.Dispose() : o.save = False : o.Dispose()
     End Sub
 
     Public Function Lee(imagen As Object) As String

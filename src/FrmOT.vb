@@ -242,12 +242,15 @@ Partial Public Class FrmOT
             ds = New DataSet
 
             da.Fill(ds)
+            ' Under Mono the grid is detached first (it kept its current row past the end of a shorter list) and gets the
+            ' barcode image column (byte[]) that Mono's DataGridView does not make, so FormatoFilas finds all 22.
+            DGV.DataSource = Nothing
+            DGV.Columns.Clear()
             ' Binding the DefaultView lets the grid sort and filter through BindingSource1 without
             ' requerying.
             BindingSource1.DataSource = ds.Tables(0).DefaultView
 
             DGV.DataSource = BindingSource1
-            ' Mono's DataGridView makes no column for the barcode image (byte[]); it is added so FormatoFilas finds all 22.
             If DGV.Columns.Count < ds.Tables(0).Columns.Count Then DGV.Columns.Add(New DataGridViewImageColumn With {.DataPropertyName = "CBOPeracion", .Name = "CBOPeracion"})
             ' Formatting runs after binding because the grid rows exist only then.
             FormatoFilas()

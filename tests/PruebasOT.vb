@@ -3,7 +3,7 @@ Imports ZXing
 
 Public Module PruebasOT
     Public Sub PruebaPersonalOperativoAltaEdicionYBaja()
-        Sql("DELETE FROM PersonalOP")
+        Sql("DELETE FROM PersonalOP") : Sql("DELETE FROM BitacoraRegs")
         Clave("Personal Operativo", "Per-1")
         Dim m = Principal()
         Menu(m.BtnManufactura, m.BtnRecepMP)
@@ -21,6 +21,14 @@ Public Module PruebasOT
         p.btnGrabar.PerformClick()
         Igual("Pedro Ruiz|4711|2", String.Join("|", Sql("SELECT Nombre, NoReloj, Turno FROM PersonalOP").Rows(0).ItemArray), "operador editado")
         Cierto(ObtenerClaveOP("4711") AndAlso Not ObtenerClaveOP("4712"), "el número de reloj es su clave")
+        Dim foto = IO.Path.Combine(IO.Path.GetTempPath(), "renvaren-operador.png")
+        Using bmp As New Bitmap(6, 3) : bmp.Save(foto, Imaging.ImageFormat.Png) : End Using
+        Dialogos.Archivos.Enqueue(foto)
+        p.btnBuscImg.PerformClick() : p.btnGuardarImg.PerformClick()
+        Igual(6, CargarImagen(CInt(p.Id.Text), "Foto", "PersonalOP").Width, "foto del operador elegida y guardada")
+        Dialogos.Respuesta = DialogResult.Yes
+        p.btnEliminar.PerformClick()
+        Igual("0|1", Sql("SELECT * FROM PersonalOP").Rows.Count & "|" & Sql("SELECT * FROM BitacoraRegs WHERE Accion='Eliminar Regisro'").Rows.Count, "operador eliminado y en la bitácora")
         p.Dispose()
     End Sub
 
@@ -68,11 +76,11 @@ Public Module PruebasOT
                                          End If
                                      End Sub
         Cuando(Of FrmOTOperLib)(Sub(l)
-                                    l.Final.Text = "5" : l.Scrap.Text = "0" : l.Retrabajo.Text = "0"
+                                    l.Final.Text = "5" : l.Scrap.Text = "0" : l.Retrabajo.Text = "0" : Valida(l.Retrabajo)
                                     l.BtnGrabar.PerformClick()
                                 End Sub)
         Cuando(Of FrmOTQTYLib)(Sub(l)
-                                   l.Final.Text = "4" : l.Scrap.Text = "1" : l.Retrabajo.Text = "0"
+                                   l.Final.Text = "4" : l.Scrap.Text = "1" : l.Retrabajo.Text = "0" : Valida(l.Retrabajo)
                                    l.BtnGrabar.PerformClick()
                                End Sub)
         Dialogos.Respuesta = DialogResult.Yes
@@ -88,7 +96,13 @@ Public Module PruebasOT
         DobleClic(o.DGV, 1, "OnCellDoubleClick", 11)
         Igual("4|1|4", String.Join("|", Sql("SELECT CantFinal, Scrap, Disponible FROM OT WHERE NoOT=@p0", noOT).Rows(0).ItemArray), "piezas liberadas por calidad")
         Igual("4", CStr(Sql("SELECT CantFinal FROM OC").Rows(0)(0)), "la OC sigue a sus OT")
-        o.CargaForm(CInt(lotes.Rows(1)(0)))
+        Dialogos.Claves.Enqueue("Qc-1")
+        DobleClic(o.DGV, 1, "OnCellDoubleClick", 3)
+        Igual("0|0|0|1", String.Join("|", Sql("SELECT CantFinal, Scrap, Disponible FROM OT WHERE NoOT=@p0", noOT).Rows(0).ItemArray) & "|" & Sql("SELECT * FROM OTDet WHERE NoOT=@p0", noOT).Rows.Count, "liberación de calidad deshecha")
+        o.Comentarios.Text = "Urgente" : o.BtnGrabar.PerformClick()
+        Igual("Urgente", Sql("SELECT Notas FROM OT WHERE NoOT=@p0", noOT).Rows(0)(0), "OT actualizada")
+        o.CboBusOT.Text = lotes.Rows(1)(0) & "-Aceros del Norte SA" : Tecla(o.CboBusOT, Keys.Enter)
+        Igual(lotes.Rows(1)(0) & "|2/2", o.NoOT.Text & "|" & o.NoLote.Text, "OT buscada y cargada")
         o.Lotes.Text = "1" : Tecla(o.Lotes, Keys.Enter)
         Igual("5", o.Cantidad.Text, "un lote cargado se reparte con su propia cantidad")
         o.Dispose()

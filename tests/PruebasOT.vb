@@ -91,7 +91,7 @@ Public Module PruebasOT
         DobleClic(o.DGV, 0, "OnCellDoubleClick", 11)
         Igual("Pedro Ruiz|INICIADA", Sql("SELECT Autorizacion FROM OTDet WHERE NoOT=@p0 AND Sec=1", noOT).Rows(0)(0) & "|" & Sql("SELECT Estatus FROM OT WHERE NoOT=@p0", noOT).Rows(0)(0), "operación iniciada")
         DobleClic(o.DGV, 0, "OnCellDoubleClick", 11)
-        Igual("5|True", Sql("SELECT Qty, Terminado FROM OTDet WHERE NoOT=@p0 AND Sec=1", noOT).Rows(0)(0) & "|" & CBool(Sql("SELECT Terminado FROM OTDet WHERE NoOT=@p0 AND Sec=1", noOT).Rows(0)(0)), "operación terminada")
+        Igual("5|True|50%", Sql("SELECT Qty, Terminado FROM OTDet WHERE NoOT=@p0 AND Sec=1", noOT).Rows(0)(0) & "|" & CBool(Sql("SELECT Terminado FROM OTDet WHERE NoOT=@p0 AND Sec=1", noOT).Rows(0)(0)) & "|" & Sql("SELECT EstatusPorcent FROM OT WHERE NoOT=@p0", noOT).Rows(0)(0), "operación terminada y avance de la OT")
         Dialogos.Claves.Enqueue("Qc-1")
         DobleClic(o.DGV, 1, "OnCellDoubleClick", 11)
         Igual("4|1|4", String.Join("|", Sql("SELECT CantFinal, Scrap, Disponible FROM OT WHERE NoOT=@p0", noOT).Rows(0).ItemArray), "piezas liberadas por calidad")

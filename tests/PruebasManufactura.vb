@@ -52,6 +52,11 @@ Public Module PruebasManufactura
         Dialogos.Archivos.Enqueue(encuesta)
         c.btnPatEncuesta.PerformClick()
         Igual("encuesta.xlsx", Abierto(Sub() Clic(c.PathEncuesta, "OnDoubleClick")), "la encuesta se abre con su aplicación")
+        For Each f In {Tuple.Create(c.FechaEnc, MouseButtons.Left), Tuple.Create(c.FechaProxEnc, MouseButtons.Right)}
+            f.Item1.GetType().GetMethod("OnMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.Item1, {New MouseEventArgs(f.Item2, 1, 1, 1, 0)})
+        Next
+        c.btnGrabar.PerformClick()
+        Igual(Today.ToString("yyyy-MM-dd") & "||" & encuesta, String.Join("|", Sql("SELECT FechaEnc, FechaProxEnc, PathEncuesta FROM Clientes WHERE Id=@p0", CInt(c.Id.Text)).Rows(0).ItemArray), "fechas de encuesta: hoy y en blanco")
         c.DGVClientes.CurrentCell = c.DGVClientes.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("RazonSoc").Value = "Tornillos Rápidos SA").Cells("RazonSoc")
         Dialogos.Respuesta = DialogResult.Yes
         c.btnEditar.PerformClick()

@@ -43,7 +43,28 @@ Public Class SqlSession
                 End If
             Next
         End If
+        ' A value written to a date column is stored as that type, whatever text it came as; text columns keep the text.
+        For Each table In Query("SELECT name FROM sqlite_master WHERE type='table' AND name NOT LIKE 'sqlite_%'")
+            For Each col In TableColumns(table).Where(Function(x) x.Value.Decl.ToUpperInvariant().Contains("DATE"))
+                Dim fn = If(col.Value.Decl.ToUpperInvariant() = "DATE", "TSQL_DATE", "TSQL_DATETIME")
+                For Each ev In {"INSERT", "UPDATE OF """ & col.Key & """"}
+                    Exec("CREATE TRIGGER IF NOT EXISTS ""tsql_" & table & "_" & col.Key & "_" & ev.Split(" "c)(0) & """ AFTER " & ev & " ON """ & table & """ WHEN NEW.""" & col.Key &
+                         """ IS NOT NULL BEGIN UPDATE """ & table & """ SET """ & col.Key & """ = " & fn & "(NEW.""" & col.Key & """) WHERE rowid = NEW.rowid; END")
+                Next
+            Next
+        Next
     End Sub
+
+    Private Shared Function Query(sql As String) As List(Of String)
+        Dim r As New List(Of String)
+        Using c = Db.CreateCommand()
+            c.CommandText = sql
+            Using rd = c.ExecuteReader()
+                While rd.Read() : r.Add(rd.GetString(0)) : End While
+            End Using
+        End Using
+        Return r
+    End Function
 
     Public LastError As String
 
@@ -156,10 +177,11 @@ Public Class SqlSession
 
     Private Function Command(t As List(Of String), vars As Dictionary(Of String, Object)) As SqliteCommand
         Dim c = Db.CreateCommand()
-        c.CommandText = TSql.Translate(t, LastIdentity)
+        Dim asText As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
+        c.CommandText = TSql.Translate(t, LastIdentity, asText)
         For Each name In t.Where(Function(x) x.StartsWith("@") AndAlso Not x.StartsWith("@@")).Distinct(StringComparer.OrdinalIgnoreCase)
             If Not vars.ContainsKey(name) Then Throw New Exception("Debe declarar la variable escalar """ & name & """.")
-            c.Parameters.AddWithValue(name, TSql.ToSqlite(vars(name)))
+            c.Parameters.AddWithValue(name, TSql.ToSqlite(vars(name), asText.Contains(name)))
         Next
         Return c
     End Function
@@ -269,13 +291,14 @@ Public Module TSql
         Return Canonical(If(dateOnly, d.Date, d))
     End Function
 
-    ''' <summary>A .NET value as SQLite stores it: dates as canonical text, booleans as 0/1.</summary>
-    Public Function ToSqlite(v As Object) As Object
+    ''' <summary>A .NET value as SQLite stores it: dates as canonical text, booleans as 0/1. Text being assigned stays as
+    ''' written (a date column's trigger stores it as a date).</summary>
+    Public Function ToSqlite(v As Object, Optional asText As Boolean = False) As Object
         If v Is Nothing Then Return DBNull.Value
         If TypeOf v Is DateTime Then Return Canonical(v)
         If TypeOf v Is Boolean Then Return If(CBool(v), 1L, 0L)
         If TypeOf v Is Decimal Then Return CDbl(v)
-        If TypeOf v Is String Then
+        If TypeOf v Is String AndAlso Not asText Then
             Dim d As DateTime
             If ParseDate(v, d) Then Return Canonical(d)
         End If
@@ -367,15 +390,21 @@ Public Module TSql
         Return all
     End Function
 
-    ''' <summary>Rewrites one T-SQL statement as SQLite.</summary>
-    Public Function Translate(t As List(Of String), identity As Long) As String
+    ''' <summary>Rewrites one T-SQL statement as SQLite. Date-like text is made canonical where it is compared, and kept
+    ''' as written where an INSERT's VALUES or an UPDATE's SET assigns it; the parameters found there go in asText.</summary>
+    Public Function Translate(t As List(Of String), identity As Long, Optional asText As HashSet(Of String) = Nothing) As String
         Dim o As New List(Of String)
         Dim limits As New Dictionary(Of Integer, String)
         Dim depth = 0
         Dim i = 0
+        Dim first = If(t.Count > 0, t(0).ToUpperInvariant(), "")
+        Dim assigning = False
         While i < t.Count
             Dim tok = t(i)
             Dim u = tok.ToUpperInvariant()
+            If depth = 0 AndAlso ((first = "INSERT" AndAlso u = "VALUES") OrElse (first = "UPDATE" AndAlso u = "SET")) Then assigning = True
+            If u = "WHERE" OrElse u = "SELECT" Then assigning = False
+            If assigning AndAlso asText IsNot Nothing AndAlso tok.StartsWith("@") Then asText.Add(tok)
             Dim nextTok = If(i + 1 < t.Count, t(i + 1), "")
             If (u = "DBO" OrElse u = """DBO""") AndAlso nextTok = "." Then
                 i += 2 : Continue While
@@ -410,7 +439,7 @@ Public Module TSql
                     tok = "1"
                 ElseIf inner.Equals("false", StringComparison.OrdinalIgnoreCase) Then
                     tok = "0"
-                ElseIf ParseDate(inner, d) Then
+                ElseIf Not assigning AndAlso ParseDate(inner, d) Then
                     tok = "'" & Canonical(d) & "'"
                 End If
             ElseIf tok = "(" Then

@@ -262,6 +262,7 @@ Public Module PruebasRequisiciones
         Dialogos.Respuesta = DialogResult.Yes
         r.BtnDuplicar.PerformClick()
         Igual(2, Sql("SELECT * FROM ReqDet WHERE NoReq=@p0", noReq + 1).Rows.Count, "duplicado con sus partidas")
+        Igual(noReq + 1 & "|PENDIENTE||True", r.NoReq.Text & "|" & r.Estatus.Text & "|" & r.NombreAut.Text & "|" & r.BtnGrabar.Enabled, "el duplicado se carga en pantalla, sin autorizar")
         Igual(2, Impreso(Of FrmRepUniVCom)(Sub() r.btnImprimir.PerformClick(), 1), "impresión de la requisición")
         Dim existencias = -1
         Cuando(Of FrmExistArt)(Sub(x)

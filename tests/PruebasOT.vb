@@ -110,7 +110,7 @@ Public Module PruebasOT
 
     Public Sub PruebaOTTiempoMuertoAjusteReinicioOperacionEHistorial()
         Dim o = NuevaOT()
-        Sql("DELETE FROM CatOperaciones") : Sql("INSERT INTO CatOperaciones (Clave, Operacion) VALUES (30, 'Rectificado')")
+        Sql("DELETE FROM CatOperaciones") : Sql("INSERT INTO CatOperaciones (Clave, Operacion) VALUES (40, 'Pulido'), (30, 'Rectificado')")
         o.Medidas.Text = "1 in"
         o.Lotes.Text = "1" : Tecla(o.Lotes, Keys.Enter)
         o.BtnGrabar.PerformClick()
@@ -150,6 +150,7 @@ Public Module PruebasOT
         h.Dispose()
 
         Cuando(Of FrmOpers)(Sub(f)
+                                f.bsCriterio.ComboBox.Text = "Operación" : f.bsFiltro.Text = "Rect" : Tecla(f.bsFiltro, Keys.Enter)
                                 DobleClic(f.DGVLista, 0, "OnCellContentClick")
                                 f.Especificacion.Text = "Acabado fino" : f.Maquinaria.Text = "R-1-Rectificadora" : Valida(f.Maquinaria) : f.Estandar.Text = "10"
                                 f.btnInsertar.PerformClick()

@@ -15,6 +15,11 @@ Public Module PruebasOT
         Cierto(Dialogos.Mensajes.Any(Function(x) x.Contains("campo Supervisor es obligatorio")), "supervisor vacío rechazado")
         p.Supervisor.Text = "Luis Mora" : p.btnGrabar.PerformClick()
         Igual("4711", Sql("SELECT NoReloj FROM PersonalOP WHERE Nombre='Pedro Ruiz'").Rows(0)(0), "operador guardado")
+        Dim filas = Function(texto As String)
+                        p.bsFiltro.Text = texto
+                        Return p.DGVPersonal.Rows.Count
+                    End Function
+        Igual("0|1", filas("Mora") & "|" & filas("ruiz"), "filtro por nombre")
         DobleClic(p.DGVPersonal, 0)
         p.Turno.Text = "2"
         Valida(p.Nombre) : Valida(p.NoReloj)

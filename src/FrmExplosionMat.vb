@@ -927,10 +927,6 @@ Public Class FrmExplosionMat
 
         If File.Exists(pdfPath) Then
             Try
-                Dim psi As New ProcessStartInfo(pdfPath) With {
-               .UseShellExecute = True
-               }
-
                 AbrirConPredeterminado(pdfPath)
             Catch ex As Exception
                 MessageBox.Show("No se pudo abrir el archivo PDF.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)

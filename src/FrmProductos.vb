@@ -650,8 +650,6 @@ TipoProducto=@TipoProducto, Dibujo=@Dibujo, Revision=@Revision, Costo=@Costo, Mo
         If File.Exists(pdfPath) Then
             Try
                 ' Abrir el archivo PDF con la aplicación predeterminada del sistema
-                Dim startInfo As New ProcessStartInfo(pdfPath)
-                startInfo.UseShellExecute = True
                 AbrirConPredeterminado(pdfPath)
             Catch ex As Exception
                 ' Manejar cualquier error que pueda ocurrir al intentar abrir el PDF

@@ -145,6 +145,46 @@ Public Module PruebasAdmin
 End Module
 
 Public Module PruebasFormas
+    ''' <summary>Every screen of FrmMain's three menu groups: its title bar crossed by the pointer, then closed with
+    ''' its own close button, with no exception and no message box, and FrmMain still usable.</summary>
+    Public Sub PruebaCadaPantallaDelMenuSeArrastraYCierra()
+        Dim m = Principal()
+        Clave("Acceso a Usuarios", "Usr-1") : Clave("Acceso a Control de Accesos", "Admin#1")
+        Dim fallas As New List(Of String)
+        For Each grupo In {(m.BtnManufactura, {m.btnClientes, m.BtnProductos, m.btnSecuenciaOp, m.btnInspProc, m.BtnOCCliente, m.BtnHistOC, m.BtnHistDetOC, m.BtnOT, m.BtnHistoOT, m.BtnBoms, m.BtnPackingL, m.BtnHistoPackL, m.BtnRecepMP}),
+                           (m.BtnCompras, {m.BtnCatArt, m.BtnCatProve, m.BtnReqElec, m.BtnOCProv, m.BtnRecepOC, m.BtnSalidasArt, m.BtnDetalleEntSal, m.BtnInventario, m.BtnSugCompras}),
+                           (m.BtnIT, {m.BtnITUsuarios, m.BtnITControlAcc, m.BtnITConfig})}
+            For Each entrada In grupo.Item2
+                Dialogos.Reiniciar()
+                Dialogos.Claves.Enqueue("Usr-1") : Dialogos.Claves.Enqueue("Admin#1")
+                Dim cerradas As New List(Of String)
+                AddHandler Dialogos.AlAbrir, Sub(f As Form)
+                                                 Try
+                                                     Dim barra = f.Controls.Find("PanelBarraTitulo", True)(0)
+                                                     barra.GetType().GetMethod("OnMouseMove", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(barra, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+                                                     If TypeOf f Is frmAccesoConfig Then CType(f, frmAccesoConfig).txtPassword.Text = ClaveMaestra : CType(f, frmAccesoConfig).btnLogin.PerformClick() : Return
+                                                     Clic(f.Controls.Find("btnCerrar", True)(0))
+                                                 Catch ex As Exception
+                                                     fallas.Add(f.Name & ": " & If(ex.InnerException, ex).Message)
+                                                 End Try
+                                                 cerradas.Add(f.Name)
+                                             End Sub
+                Menu(grupo.Item1, entrada)
+                For i = 1 To 100
+                    If cerradas.Count > 0 AndAlso Not Application.OpenForms.Cast(Of Form)().Any(Function(x) x.Visible AndAlso Not TypeOf x Is FrmMain) Then Exit For
+                    Application.DoEvents() : Threading.Thread.Sleep(20)
+                Next
+                If cerradas.Count = 0 Then fallas.Add(entrada.Name & " no abrió su pantalla")
+                For Each sobrante In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Visible AndAlso Not TypeOf x Is FrmMain).ToList()
+                    fallas.Add(sobrante.Name & " sigue abierta") : sobrante.Dispose()
+                Next
+                fallas.AddRange(Dialogos.Mensajes.Select(Function(x) entrada.Name & ": " & Left(x, 200)))
+            Next
+        Next
+        Cierto(fallas.Count = 0, String.Join("; ", fallas))
+        Cierto(m.Visible AndAlso m.Enabled, "FrmMain sigue disponible")
+    End Sub
+
     Public Sub PruebaCadaFormaSeConstruye()
         Dim fallas As New List(Of String)
         For Each t In GetType(FrmMain).Assembly.GetTypes().Where(Function(x) GetType(Form).IsAssignableFrom(x) AndAlso Not x.IsAbstract)

@@ -90,10 +90,12 @@ Public Class FrmArticulos
             adapter1.Fill(dset1)
 
 
+            DGVProds.DataSource = Nothing
             BindingSource1.DataSource = dset1.Tables(0).DefaultView
 
             BindingNavigator1.BindingSource = BindingSource1
             DGVProds.DataSource = BindingSource1
+            ColumnasImagen(DGVProds, dset1.Tables(0))
 
 
 
@@ -283,10 +285,12 @@ Public Class FrmArticulos
             adapter1.Fill(dset1)
 
 
+            DGVProds.DataSource = Nothing
             BindingSource1.DataSource = dset1.Tables(0).DefaultView
 
             BindingNavigator1.BindingSource = BindingSource1
             DGVProds.DataSource = BindingSource1
+            ColumnasImagen(DGVProds, dset1.Tables(0))
 
 
 
@@ -343,7 +347,10 @@ Public Class FrmArticulos
             adapter1.Fill(dset1)
 
 
+            DGVProds.DataSource = Nothing
             BindingSource1.DataSource = dset1.Tables(0).DefaultView
+            DGVProds.DataSource = BindingSource1
+            ColumnasImagen(DGVProds, dset1.Tables(0))
 
             BindingNavigator1.BindingSource = BindingSource1
 
@@ -999,7 +1006,7 @@ Public Class FrmArticulos
     ''' warning and clears Descripcion.
     ''' </summary>
     Private Sub Codigo_Validated(sender As Object, e As EventArgs) Handles Codigo.Validated, CodigoBar.Validated
-        If save = False And PassReg = False Then
+        If save = False And PassReg = False And sender.Text <> "" Then
             MsgBox("Atención! para empezar a capturar haga click en el boton NUEVO,... Boton Guardar DESHABILITADO")
             Descripcion.Text = ""
             Exit Sub
@@ -1007,7 +1014,7 @@ Public Class FrmArticulos
     End Sub
 
     Private Sub Descripcion_Validated(sender As Object, e As EventArgs) Handles Descripcion.Validated
-        If save = False And PassReg = False Then
+        If save = False And PassReg = False And Descripcion.Text <> "" Then
             MsgBox("Atención! para empezar a capturar haga click en el boton NUEVO,... Boton Guardar DESHABILITADO")
             Descripcion.Text = ""
             Exit Sub
@@ -1082,12 +1089,13 @@ Public Class FrmArticulos
     ''' </summary>
     Private Sub UDMVta_Validated(sender As Object, e As EventArgs) Handles UDMVta.Validated
         Dim pve As Double
+        If PrecioC.Text = "" Then Exit Sub
         If UDM.Text = UDMVta.Text Then
             pve = CDbl(PrecioC.Text)
             PrecioV.Text = pve.ToString("C2")
 
         Else
-            ' There is no Try here: empty or non-numeric PrecioC or PiezasXuni throws. A
+            ' There is no Try here: an empty PiezasXuni or a non-numeric PrecioC throws. A
             ' PiezasXuni of 0 gives Double division by zero, which yields infinity rather than an
             ' error.
             pve = CDbl(PrecioC.Text) / CInt(PiezasXuni.Text)

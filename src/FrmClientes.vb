@@ -107,9 +107,11 @@ Public Class FrmClientes
             dadataLinea.Fill(ds)
             ' The grid and the navigator share one BindingSource, so moving with the navigator
             ' also moves the grid's current row.
+            DGVClientes.DataSource = Nothing
             BindingSource1.DataSource = ds.Tables(0).DefaultView
             BindingNavigator1.BindingSource = BindingSource1
             DGVClientes.DataSource = BindingSource1
+            ColumnasImagen(DGVClientes, ds.Tables(0))
             ' Same positional hiding as LlenaDatos, but only up to index 26, so here at least 27
             ' columns are needed.
             DGVClientes.Columns(1).Visible = False
@@ -232,9 +234,11 @@ Public Class FrmClientes
             Dim dadapter As New SqlClient.SqlDataAdapter(cmdCliente)
             Dim ds As New DataSet
             dadapter.Fill(ds)
+            DGVClientes.DataSource = Nothing
             BindingSource1.DataSource = ds.Tables(0).DefaultView
             BindingNavigator1.BindingSource = BindingSource1
             DGVClientes.DataSource = BindingSource1
+            ColumnasImagen(DGVClientes, ds.Tables(0))
             ' Columns are hidden by position in the SELECT * result, so adding or reordering
             ' Clientes columns shifts what is hidden; this call needs at least 28 columns (index
             ' 27), otherwise the catch reports the error and FormatoFilas is skipped.
@@ -374,9 +378,9 @@ Public Class FrmClientes
             QryInsUpDel(queryInsUpd)
             CargarDGV()
             If Id.Text = "" Then
-                ' After an INSERT the new Id is looked up by RazonSoc plus NombreComp, so that
-                ' pair has to identify one row for Id to get the right record.
-                Id.Text = DLookup("Id", "Clientes", "RazonSoc='" & SqlTexto(RazonSoc.Text) & "' and NombreComp='" & SqlTexto(NombreComp.Text) & "'") 'Usando la Funcion DLookup
+                ' After an INSERT the new Id is the highest one with its RazonSoc and NombreComp: another
+                ' branch of the same customer has the same pair.
+                Id.Text = DMaxCriterio("Id", "Clientes", "RazonSoc='" & SqlTexto(RazonSoc.Text) & "' and NombreComp='" & SqlTexto(NombreComp.Text) & "'") 'Usando la Funcion DLookup
             End If
 
 
@@ -407,9 +411,11 @@ Public Class FrmClientes
             Dim dadapter As New SqlClient.SqlDataAdapter(cmdAlta)
             Dim ds As New DataSet
             dadapter.Fill(ds)
+            DGVClientes.DataSource = Nothing
             BindingSource1.DataSource = ds.Tables(0).DefaultView
             BindingNavigator1.BindingSource = BindingSource1
             DGVClientes.DataSource = BindingSource1
+            ColumnasImagen(DGVClientes, ds.Tables(0))
             DGVClientes.Columns(1).Visible = False
             DGVClientes.Columns(3).Visible = False
             DGVClientes.Columns(13).Visible = False
@@ -660,21 +666,21 @@ Public Class FrmClientes
     Private Sub Sucursal_Validated(sender As Object, e As EventArgs) Handles Sucursal.Validated
         ' Outside a capture, text typed into this field is thrown away with a warning; only
         ' Sucursal, NombreComp and RazonSoc have this guard.
-        If save = False And PassReg = False Then
+        If save = False And PassReg = False And Sucursal.Text <> "" Then
             MsgBox("Atención! para empezar a capturar haga click en el boton NUEVO,... Boton Guardar DESHABILITADO", MsgBoxStyle.OkOnly)
             Sucursal.Text = ""
         End If
     End Sub
 
     Private Sub NombreComp_Validated(sender As Object, e As EventArgs) Handles NombreComp.Validated
-        If save = False And PassReg = False Then
+        If save = False And PassReg = False And NombreComp.Text <> "" Then
             MsgBox("Atención! para empezar a capturar haga click en el boton NUEVO,... Boton Guardar DESHABILITADO", MsgBoxStyle.OkOnly)
             NombreComp.Text = ""
         End If
     End Sub
 
     Private Sub RazonSoc_Validated(sender As Object, e As EventArgs) Handles RazonSoc.Validated
-        If save = False And PassReg = False Then
+        If save = False And PassReg = False And RazonSoc.Text <> "" Then
             MsgBox("Atención! para empezar a capturar haga click en el boton NUEVO,... Boton Guardar DESHABILITADO", MsgBoxStyle.OkOnly)
             RazonSoc.Text = ""
         End If

@@ -419,6 +419,7 @@ Public Class FrmExplosionMat
 
             Da.Fill(Dt)
 
+            DGV.DataSource = Nothing
             BindingSource1.DataSource = Dt.Tables(0).DefaultView
             DGV.DataSource = BindingSource1
 
@@ -595,7 +596,7 @@ Public Class FrmExplosionMat
             If NoParteMP.Text = NoParte.Text Then
                 MsgBox("Atención! No. de Parte debe ser diferente al No. Parte Principal, imposible agregar", vbInformation, "Mensaje del Sistema")
                 NoParteMP.Text = ""
-                Descripcion.Text = ""
+                DescripcionMP.Text = ""
                 Cantidad.Text = ""
             Else
                 ' Single quotes are doubled because the part number is spliced into a string
@@ -618,6 +619,8 @@ Public Class FrmExplosionMat
     End Sub
 
     Private Sub NoParte_Validated(sender As Object, e As EventArgs) Handles NoParte.Validated
+        ' The part this BOM already holds is not loaded again (Mono validates every field when the form closes).
+        If NoParte.Text = DLookup("NoParte", "ExplosionMat", "Id=" & Val(Id.Text)) Then Exit Sub
         CargarMP()
     End Sub
     Private Sub NoParte_KeyDown(sender As Object, e As KeyEventArgs) Handles NoParte.KeyDown

@@ -70,6 +70,7 @@ Public Class FrmInventarioAJS
 
             ' The grid and BindingNavigator1 share BindingSource1, so position and count follow
             ' the grid.
+            DGVLista.DataSource = Nothing
             BindingSource1.DataSource = ds.Tables(0).DefaultView
 
             BindingNavigator1.BindingSource = BindingSource1
@@ -106,7 +107,7 @@ Public Class FrmInventarioAJS
         DGVLista.Columns("Codigo").Width = 70
         DGVLista.Columns("CodigoBar").Width = 100
         DGVLista.Columns("Descripcion").Width = 350
-        DGVLista.Columns("UdmVTA").Width = 80
+        DGVLista.Columns("UdmVta").Width = 80
         DGVLista.Columns("ExistenciaVTA").Width = 80
         DGVLista.Columns("PrecioV").Width = 100
 
@@ -252,6 +253,7 @@ Public Class FrmInventarioAJS
             da = New SqlClient.SqlDataAdapter(cmd)
             da.Fill(ds)
 
+            DGVLista.DataSource = Nothing
             BindingSource1.DataSource = ds.Tables(0).DefaultView
 
             BindingNavigator1.BindingSource = BindingSource1
@@ -299,6 +301,7 @@ Public Class FrmInventarioAJS
             da = New SqlClient.SqlDataAdapter(cmd)
             da.Fill(ds)
 
+            DGVLista.DataSource = Nothing
             BindingSource1.DataSource = ds.Tables(0).DefaultView
 
             BindingNavigator1.BindingSource = BindingSource1

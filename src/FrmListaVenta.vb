@@ -205,8 +205,10 @@ Public Class FrmListaVenta
             Dim ADP As New SqlClient.SqlDataAdapter(SQLComm)
             Dim DS As New DataSet
             ADP.Fill(DS)
+            DGVLista.DataSource = Nothing
             Me.BindingSource1.DataSource = DS.Tables(0).DefaultView()
             DGVLista.DataSource = Me.BindingSource1
+            ColumnasImagen(DGVLista, DS.Tables(0))
             ' These columns are hidden by position, so this depends on the table's column order.
             ' With fewer than eight columns it throws, and the Catch shows the error.
             DGVLista.Columns(6).Visible = False

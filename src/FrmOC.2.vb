@@ -209,6 +209,7 @@ Partial Public Class FrmOC
             Dim MyDA As New SqlDataAdapter(MyCommandD)
             Dim MyList As New DataSet()
             MyDA.Fill(MyList)
+            DGV.DataSource = Nothing
             BindingSource1.DataSource = MyList.Tables(0).DefaultView
             DGV.DataSource = BindingSource1
             FormatoFilas()
@@ -479,6 +480,7 @@ Partial Public Class FrmOC
     End Sub
 
     Private Sub PrcIva_Validated(sender As Object, e As EventArgs) Handles PrcIva.Validated
+        If PrcIva.Text = "" Then Exit Sub
         CalcularIVA()
     End Sub
 

@@ -23,7 +23,7 @@ Partial Public Class FrmOC
     End Sub
 
     Private Sub Gastos_Validated(sender As Object, e As EventArgs) Handles Gastos.Validated
-
+        If Gastos.Text = "" Then Exit Sub
         CalcularIVA()
 
     End Sub
@@ -72,6 +72,7 @@ Partial Public Class FrmOC
 
     End Sub
     Private Sub Cantidad_Validated(sender As Object, e As EventArgs) Handles Cantidad.Validated
+        If Precio.Text = "" Then Exit Sub
         CalcularTotalProd()
     End Sub
     Private Sub Cantidad_KeyDown(sender As Object, e As KeyEventArgs) Handles Cantidad.KeyDown
@@ -297,6 +298,7 @@ Partial Public Class FrmOC
     End Function
 
     Private Sub NoPO_Validated(sender As Object, e As EventArgs) Handles NoPO.Validated
+        If Not NoPO.Enabled Then Exit Sub
         If Not (NoPO.Text = Nothing Or
             IsDBNull(NoPO.Text) Or
             NoPO.Text = "") Then

@@ -67,11 +67,13 @@ Public Class FrmPersonalOP
             dap = New SqlDataAdapter(cmm)
             ds = New DataSet()
             dap.Fill(ds)
+            DGVPersonal.DataSource = Nothing
             BindingSource1.DataSource = ds.Tables(0).DefaultView
             BindingNavigator1.BindingSource = BindingSource1
             DGVPersonal.DataSource = BindingSource1
             ' Columns are hidden and titled by position in SELECT *. The grid layout therefore
             ' depends on the column order of PersonalOP.
+            ColumnasImagen(DGVPersonal, ds.Tables(0))
             DGVPersonal.Columns(1).Visible = False
             DGVPersonal.Columns(9).Visible = False
             FormatoFilas()
@@ -392,7 +394,7 @@ Public Class FrmPersonalOP
         BindingSource1.Filter = Busq & " like '%" & bsFiltro.Text.Replace("'", "''") & "%'"
     End Sub
     Private Sub Nombre_Validated(sender As Object, e As EventArgs) Handles Nombre.Validated
-        If save = False And PassReg = False Then
+        If save = False And PassReg = False And Nombre.Text <> "" Then
             ' Validated fires when focus leaves the field. Without a capture started by Nuevo, the
             ' typed text is discarded.
             MsgBox("Atención! para empezar a capturar haga click en el boton NUEVO,... Boton Guardar DESHABILITADO")
@@ -400,7 +402,7 @@ Public Class FrmPersonalOP
         End If
     End Sub
     Private Sub NoReloj_Validated(sender As Object, e As EventArgs) Handles NoReloj.Validated
-        If save = False And PassReg = False Then
+        If save = False And PassReg = False And NoReloj.Text <> "" Then
             MsgBox("Atención! para empezar a capturar haga click en el boton NUEVO,... Boton Guardar DESHABILITADO")
             NoReloj.Text = ""
         End If

@@ -78,6 +78,7 @@ Public Class FrmProductos
             da = New SqlDataAdapter(cmd)
             ds = New DataSet
             da.Fill(ds) ' When we use the Fill command for SqlClient we can give it three parameters: (DataSet, Table Start, Table Name) The default values are (DataSet,0, 'Table') These are fine, because we are using only one table the default values are acceptable.
+            DGV.DataSource = Nothing
             BindingSource1.DataSource = ds.Tables(0).DefaultView
             BindingNavigator1.BindingSource = BindingSource1
             DGV.DataSource = BindingSource1
@@ -568,6 +569,7 @@ TipoProducto=@TipoProducto, Dibujo=@Dibujo, Revision=@Revision, Costo=@Costo, Mo
             da = New SqlDataAdapter(cmd)
             ds = New DataSet
             da.Fill(ds) ' When we use the Fill command for SqlClient we can give it three parameters: (DataSet, Table Start, Table Name) The default values are (DataSet,0, 'Table') These are fine, because we are using only one table the default values are acceptable.
+            DGV.DataSource = Nothing
             BindingSource1.DataSource = ds.Tables(0).DefaultView
             BindingNavigator1.BindingSource = BindingSource1
             DGV.DataSource = BindingSource1
@@ -595,6 +597,7 @@ TipoProducto=@TipoProducto, Dibujo=@Dibujo, Revision=@Revision, Costo=@Costo, Mo
             da = New SqlDataAdapter(cmd)
             ds = New DataSet
             da.Fill(ds) ' When we use the Fill command for SqlClient we can give it three parameters: (DataSet, Table Start, Table Name) The default values are (DataSet,0, 'Table') These are fine, because we are using only one table the default values are acceptable.
+            DGV.DataSource = Nothing
             BindingSource1.DataSource = ds.Tables(0).DefaultView
             BindingNavigator1.BindingSource = BindingSource1
             DGV.DataSource = BindingSource1
@@ -662,14 +665,14 @@ TipoProducto=@TipoProducto, Dibujo=@Dibujo, Revision=@Revision, Costo=@Costo, Mo
     ''' Typing is discarded only before any password entry with no capture running.
     ''' </summary>
     Private Sub NoParte_Validated(sender As Object, e As EventArgs) Handles NoParte.Validated
-        If save = False And PassReg = False Then
+        If save = False And PassReg = False And NoParte.Text <> "" Then
             MsgBox("Atención! para empezar a capturar haga click en el boton NUEVO,... Boton Guardar DESHABILITADO")
             NoParte.Text = ""
         End If
     End Sub
 
     Private Sub Descripcion_Validated(sender As Object, e As EventArgs) Handles Descripcion.Validated
-        If save = False And PassReg = False Then
+        If save = False And PassReg = False And Descripcion.Text <> "" Then
             MsgBox("Atención! para empezar a capturar haga click en el boton NUEVO,... Boton Guardar DESHABILITADO")
             Descripcion.Text = ""
         End If
@@ -677,6 +680,7 @@ TipoProducto=@TipoProducto, Dibujo=@Dibujo, Revision=@Revision, Costo=@Costo, Mo
 
     Private Sub NoParteMP_Validated(sender As Object, e As EventArgs) Handles NoParteMP.Validated
         If save = False And PassReg = False Then
+            If NoParteMP.Text = "" Then Exit Sub
             MsgBox("Atención! para empezar a capturar haga click en el boton NUEVO,... Boton Guardar DESHABILITADO")
             NoParteMP.Text = ""
         Else

@@ -124,6 +124,7 @@ Partial Public Class FrmRequisicion
             Dim da As New SqlDataAdapter(cmd)
             Dim ds As New DataSet()
             da.Fill(ds)
+            DGVDatos.DataSource = Nothing
             BindingSource1.DataSource = ds.Tables(0).DefaultView
             DGVDatos.DataSource = BindingSource1
 

@@ -176,6 +176,7 @@ Public Class FrmSalidas
             Adapt.Fill(Dt)
             ' The grid is bound through a DataView, so its rows always reflect the DataTable just
             ' filled.
+            DGVArticulos.DataSource = Nothing
             BindingSource1.DataSource = Dt.Tables(0).DefaultView
             DGVArticulos.DataSource = BindingSource1
 
@@ -196,7 +197,7 @@ Public Class FrmSalidas
             DGVArticulos.Columns("Precio").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
             DGVArticulos.Columns("Importe").DefaultCellStyle.Format = "C2"
             DGVArticulos.Columns("Importe").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-            DGVArticulos.Columns("ExistenciaVTa").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+            DGVArticulos.Columns("ExistenciaVta").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
             DGVArticulos.Columns("UdmVta").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
             Call FormatoFilas()
             Cn.Close()
@@ -316,6 +317,7 @@ Public Class FrmSalidas
         End If
     End Sub
     Private Sub Codigo_Validated(sender As Object, e As EventArgs) Handles Codigo.Validated
+        If Codigo.Text = "" Then Exit Sub
         OrigenScan = "Codigo"
         Call CargaRegistro()
     End Sub
@@ -328,6 +330,7 @@ Public Class FrmSalidas
         End If
     End Sub
     Private Sub CodigoScan_Validated(sender As Object, e As EventArgs) Handles CodigoScan.Validated
+        If CodigoScan.Text = "" Then Exit Sub
         OrigenScan = "Scan"
         Call CargaRegistroSCAN()
     End Sub
@@ -400,6 +403,7 @@ Public Class FrmSalidas
     End Sub
 
     Private Sub Descripcion_Validated(sender As Object, e As EventArgs) Handles Descripcion.Validated
+        If Descripcion.Text = "" Then Exit Sub
         OrigenScan = "DESCRIPCION"
         Call CargaRegistroDesc()
     End Sub

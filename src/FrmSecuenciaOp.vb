@@ -279,7 +279,8 @@ Public Class FrmSecuenciaOp
     End Sub
 
     Private Sub NoParte_Validated(sender As Object, e As EventArgs) Handles NoParte.Validated
-        If NoParte.Text <> "" Then
+        ' The part this sequence already holds is not looked up again (Mono validates every field when the form closes).
+        If NoParte.Text <> "" And NoParte.Text <> DLookup("NoParte", "SecuenciaOpMaster", "Id=" & Val(Id.Text)) Then
             CargarMP()
         End If
     End Sub

@@ -223,8 +223,10 @@ Public Class Frmcombos
             Dim adapter As SqlDataAdapter = New SqlDataAdapter(SqlCmd)
             Dim ds As DataSet = New DataSet()
             adapter.Fill(ds)
+            DGVLista.DataSource = Nothing
             BindingSource1.DataSource = ds.Tables(0).DefaultView
             DGVLista.DataSource = BindingSource1
+            ColumnasImagen(DGVLista, ds.Tables(0))
 
             ' These positions follow the column order of Combos under SELECT *. Adding or
             ' reordering table columns changes which ones are hidden.

@@ -30,6 +30,23 @@ Module Module1
             MessageBox.Show("Atención! el dibujo no existe en el Path especificado o bien la ubicación se encuentra fuera de esta red.", "Mensaje del Sistema", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
+    ' El DataGridView de Mono no crea columna para los campos de imagen (byte[]) y el código oculta y titula columnas por
+    ' posición: cada una se pone donde la tabla la tiene (en Windows la rejilla ya la tiene ahí y no cambia nada).
+    Public Sub ColumnasImagen(dgv As DataGridView, tabla As DataTable)
+        Dim imagenes = tabla.Columns.Cast(Of DataColumn)().Where(Function(c) c.DataType Is GetType(Byte())).ToList()
+        For Each c In imagenes
+            If dgv.Columns.Contains(c.ColumnName) AndAlso dgv.Columns(c.ColumnName).Index <> c.Ordinal Then dgv.Columns.Remove(c.ColumnName)
+        Next
+        For Each c In imagenes.Where(Function(x) Not dgv.Columns.Contains(x.ColumnName))
+            RemoveHandler dgv.CellFormatting, AddressOf ImagenNula
+            AddHandler dgv.CellFormatting, AddressOf ImagenNula
+            dgv.Columns.Insert(c.Ordinal, New DataGridViewImageColumn With {.DataPropertyName = c.ColumnName, .Name = c.ColumnName})
+        Next
+    End Sub
+    ' Mono no convierte un campo de imagen nulo: la celda queda vacía.
+    Private Sub ImagenNula(sender As Object, e As DataGridViewCellFormattingEventArgs)
+        If IsDBNull(e.Value) AndAlso TypeOf CType(sender, DataGridView).Columns(e.ColumnIndex) Is DataGridViewImageColumn Then e.Value = Nothing : e.FormattingApplied = True
+    End Sub
     Public Function CheckForm(ByVal _form As Form) As Boolean
         For Each frm As Form In Application.OpenForms
             If frm.Name = _form.Name Then Return True

@@ -39,6 +39,7 @@ Public Class frmConfig
         GlobalVariables.cstringDOS = Trim(ConnStringLoc.Text)
         MsgBox("Configuración guardada.", MsgBoxStyle.Information, "Mensaje del Sistema")
         Me.Close()
+        Call CerrarFormulario()
     End Sub
 
     Private Sub btnCerrar_Click(sender As Object, e As EventArgs) Handles btnCerrar.Click

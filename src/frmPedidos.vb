@@ -524,6 +524,7 @@ Public Class frmPedidos
         End If
     End Sub
     Private Sub Descripcion_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Descripcion.Validated
+        If Descripcion.Text = "" Then Exit Sub
         CargaRegistroDesc()
     End Sub
     Private Sub Descripcion_KeyDown(sender As Object, e As KeyEventArgs) Handles Descripcion.KeyDown

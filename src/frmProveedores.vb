@@ -93,6 +93,7 @@ Public Class frmProveedores
             Dim sdDatos As SqlDataAdapter = New SqlDataAdapter(cmd)
             dsDatos = New DataSet
             sdDatos.Fill(dsDatos)
+            DGVProve.DataSource = Nothing
             BindingSource1.DataSource = dsDatos.Tables(0).DefaultView
             BindingNavigator1.BindingSource = BindingSource1
 
@@ -251,6 +252,7 @@ Public Class frmProveedores
             Dim sdDatos As SqlDataAdapter = New SqlDataAdapter(cmd)
             dsDatos = New DataSet
             sdDatos.Fill(dsDatos)
+            DGVProve.DataSource = Nothing
             BindingSource1.DataSource = dsDatos.Tables(0).DefaultView
             BindingNavigator1.BindingSource = BindingSource1
 
@@ -526,6 +528,7 @@ Public Class frmProveedores
             Dim sdDatos As SqlDataAdapter = New SqlDataAdapter(cmd)
             dsDatos = New DataSet
             sdDatos.Fill(dsDatos)
+            DGVProve.DataSource = Nothing
             BindingSource1.DataSource = dsDatos.Tables(0).DefaultView
             BindingNavigator1.BindingSource = BindingSource1
 
@@ -931,7 +934,7 @@ Public Class frmProveedores
 
         ' Before Nuevo, or before any password has been accepted, typed text here is discarded.
         ' Once PassReg is True the guard never fires again.
-        If save = False And PassReg = False Then
+        If save = False And PassReg = False And Tipo.Text <> "" Then
             MsgBox("Atención! para empezar a capturar haga click en el boton NUEVO,... Boton Guardar DESHABILITADO")
             Tipo.Text = ""
         End If
@@ -940,7 +943,7 @@ Public Class frmProveedores
 
     Private Sub RazonSoc_Validated(sender As Object, e As EventArgs) Handles RazonSoc.Validated
 
-        If save = False And PassReg = False Then
+        If save = False And PassReg = False And RazonSoc.Text <> "" Then
             MsgBox("Atención! para empezar a capturar haga click en el boton NUEVO,... Boton Guardar DESHABILITADO")
             RazonSoc.Text = ""
 
@@ -950,7 +953,7 @@ Public Class frmProveedores
 
     Private Sub NombreCom_Validated(sender As Object, e As EventArgs) Handles NombreCom.Validated
 
-        If save = False And PassReg = False Then
+        If save = False And PassReg = False And NombreCom.Text <> "" Then
             MsgBox("Atención! para empezar a capturar haga click en el boton NUEVO,... Boton Guardar DESHABILITADO")
             NombreCom.Text = ""
         End If

@@ -110,6 +110,9 @@ Partial Public Class frmRecepPed
                 ' Only these two exact status strings change the buttons. Any other status leaves
                 ' the buttons and lock state as they were before.
                 If Estatus.Text = "EN PROCESO" Then
+                    ' Not saved yet: its VAT and currency are its PO's, as when the PO was first picked.
+                    PrcIVA.Text = DLookupNum("PrcIva", "Pedidos", "NoPedido=" & VarNoOC)
+                    Moneda.Text = DLookup("Moneda", "Pedidos", "NoPedido=" & VarNoOC)
                     btnGrabar.Enabled = True
                     btnAddReg.Enabled = True
                     btnDelReg.Enabled = True
@@ -228,8 +231,8 @@ Partial Public Class frmRecepPed
             DGVArticulos.Columns("Entrada").DefaultCellStyle.Format = "F2"
             DGVArticulos.Columns("PorRecibir").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
             DGVArticulos.Columns("PorRecibir").DefaultCellStyle.Format = "F2"
-            DGVArticulos.Columns("ExistenciaVta").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-            DGVArticulos.Columns("ExistenciaVta").DefaultCellStyle.Format = "F2"
+            DGVArticulos.Columns("ExistenciaVTA").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+            DGVArticulos.Columns("ExistenciaVTA").DefaultCellStyle.Format = "F2"
 
             FormatoFilas()
 

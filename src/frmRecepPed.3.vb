@@ -5,7 +5,7 @@ Partial Public Class frmRecepPed
     'En esta parte del codigo se incluyen propiedades compartidas a todo el "Form"
 
     Private Sub btnGrabar_Click(sender As Object, e As EventArgs) Handles btnGrabar.Click
-        If TotalB.Text = 0 Then
+        If Val(TotalB.Text) = 0 Then
             'Colocar aqui alerta si no tiene detalle.
             MsgBox("Atención!, Imposible continuar no se ha completado el detalle de esta Recepción, total de bultos a recibir = " & "0.", vbCritical, "Mensaje del Sistema")
             Exit Sub

@@ -158,13 +158,13 @@ Partial Public Class frmRecepPed
 
     Private Sub Entrada_KeyDown(sender As Object, e As KeyEventArgs) Handles Entrada.KeyDown
         If e.KeyCode = Keys.Enter Then
-            ' Importe uses the received quantity, not the ordered one. For example, Cantidad 10,
-            ' Entrada 4 and Precio 2.5 give Importe 10 and PorRecibir 6, and with PiezasXU 12 and
-            ' different units, ExistenciaVTA is 48.
+            ' Importe uses the received quantity, not the ordered one. For example, 10 pending when
+            ' the row was opened, Entrada 4 and Precio 2.5 give Importe 10 and PorRecibir 6, and with
+            ' PiezasXU 12 and different units, ExistenciaVTA is 48.
             If Not (Entrada.Text Is Nothing Or IsDBNull(Entrada.Text) Or Entrada.Text = "") Then
                 Dim VarImporte As Double = CType(Entrada.Text, Double) * CType(Precio.Text, Double)
                 Importe.Text = VarImporte.ToString("C2")
-                PorRecibir.Text = CType(Cantidad.Text, Double) - CType(Entrada.Text, Double)
+                PorRecibir.Text = VarPorRec - CType(Entrada.Text, Double)
                 If UdmC.Text <> UdmV.Text Then
                     ExistenciaVTA.Text = CType(PiezasXU.Text, Double) * CType(Entrada.Text, Double)
                 Else
@@ -181,7 +181,7 @@ Partial Public Class frmRecepPed
         If Not (Entrada.Text Is Nothing Or IsDBNull(Entrada.Text) Or Entrada.Text = "") Then
             Dim VarImporte As Double = CType(Entrada.Text, Double) * CType(Precio.Text, Double)
             Importe.Text = VarImporte.ToString("C2")
-            PorRecibir.Text = CType(Cantidad.Text, Double) - CType(Entrada.Text, Double)
+            PorRecibir.Text = VarPorRec - CType(Entrada.Text, Double)
             If UdmC.Text <> UdmV.Text Then
                 ExistenciaVTA.Text = CType(PiezasXU.Text, Double) * CType(Entrada.Text, Double)
             Else
@@ -359,6 +359,9 @@ Partial Public Class frmRecepPed
                     ' Only these two status values change the buttons. Any other status leaves
                     ' them as they were.
                     If Estatus.Text = "EN PROCESO" Then
+                        ' Not saved yet: its VAT and currency are its PO's, as when the PO was first picked.
+                        PrcIVA.Text = DLookupNum("PrcIva", "Pedidos", "NoPedido=" & VarNoOC)
+                        Moneda.Text = DLookup("Moneda", "Pedidos", "NoPedido=" & VarNoOC)
                         btnGrabar.Enabled = True
                         btnAddReg.Enabled = True
                         btnDelReg.Enabled = True

@@ -139,6 +139,7 @@ Public Module PruebasAdmin
         Igual(Conexion, mostrada, "frmConfig muestra la conexión")
         Global.RENVAREN.My.MySettings.Default.Reload()
         Igual("Renvaren Norte", Desencriptar(Global.RENVAREN.My.MySettings.Default.Empresa), "guardada cifrada en user.config")
+        Igual(Color.FromArgb(&H5E, &H5E, &H62), m.BtnITConfig.BackColor, "el botón del menú vuelve a su color al guardar")
         EscribeSettings(Reflection.Assembly.GetEntryAssembly().Location)
         Global.RENVAREN.My.MySettings.Default.Reload()
     End Sub
@@ -151,12 +152,16 @@ Public Module PruebasFormas
         Dim m = Principal()
         Clave("Acceso a Usuarios", "Usr-1") : Clave("Acceso a Control de Accesos", "Admin#1")
         Dim fallas As New List(Of String)
+        ' Mono hands an exception of a window message (the close's validation) to Application.ThreadException; the
+        ' program's own start ends on it.
+        Dim alFallar As Threading.ThreadExceptionEventHandler = Sub(o, ex) fallas.Add(ex.Exception.Message & " @ " & ex.Exception.ToString().Split(CChar(vbLf)).FirstOrDefault(Function(l) l.Contains("RENVAREN")))
+        AddHandler Application.ThreadException, alFallar
         For Each grupo In {(m.BtnManufactura, {m.btnClientes, m.BtnProductos, m.btnSecuenciaOp, m.btnInspProc, m.BtnOCCliente, m.BtnHistOC, m.BtnHistDetOC, m.BtnOT, m.BtnHistoOT, m.BtnBoms, m.BtnPackingL, m.BtnHistoPackL, m.BtnRecepMP}),
                            (m.BtnCompras, {m.BtnCatArt, m.BtnCatProve, m.BtnReqElec, m.BtnOCProv, m.BtnRecepOC, m.BtnSalidasArt, m.BtnDetalleEntSal, m.BtnInventario, m.BtnSugCompras}),
                            (m.BtnIT, {m.BtnITUsuarios, m.BtnITControlAcc, m.BtnITConfig})}
             For Each entrada In grupo.Item2
                 Dialogos.Reiniciar()
-                Dialogos.Claves.Enqueue("Usr-1") : Dialogos.Claves.Enqueue("Admin#1")
+                Dialogos.Claves.Enqueue(If(entrada Is m.BtnITUsuarios, "Usr-1", "Admin#1"))
                 Dim cerradas As New List(Of String)
                 AddHandler Dialogos.AlAbrir, Sub(f As Form)
                                                  Try
@@ -181,7 +186,8 @@ Public Module PruebasFormas
                 fallas.AddRange(Dialogos.Mensajes.Select(Function(x) entrada.Name & ": " & Left(x, 200)))
             Next
         Next
-        Cierto(fallas.Count = 0, String.Join("; ", fallas))
+        RemoveHandler Application.ThreadException, alFallar
+        Cierto(fallas.Count = 0, String.Join("; ", fallas).Replace(vbLf, " "))
         Cierto(m.Visible AndAlso m.Enabled, "FrmMain sigue disponible")
     End Sub
 

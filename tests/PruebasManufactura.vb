@@ -63,6 +63,9 @@ Public Module PruebasManufactura
         c.btnEliminar.PerformClick()
         Igual(0, Sql("SELECT * FROM Clientes WHERE RazonSoc='Tornillos Rápidos SA'").Rows.Count, "cliente eliminado")
         Igual(1, Sql("SELECT * FROM BitacoraRegs WHERE Accion='Eliminar Cliente'").Rows.Count, "baja en la bitácora")
+        Cliente(c, "Aceros del Norte SA", "Juan Pérez")
+        c.Sucursal.Text = "Planta 2" : c.btnGrabar.PerformClick()
+        Igual("Matriz,Planta 2", String.Join(",", Sql("SELECT Sucursal FROM Clientes ORDER BY Id").Rows.Cast(Of DataRow).Select(Function(r) r(0))), "la segunda sucursal se edita sin tocar la primera")
         c.Dispose()
     End Sub
 End Module
@@ -286,8 +289,10 @@ Public Module PruebasExplosion
         x.Cantidad.Text = "2" : Tecla(x.Cantidad, Keys.Enter)
         x.btnAdd.PerformClick()
         Igual("1:AC-1018:15,2:TP-5:9", String.Join(",", Sql("SELECT Linea, NoParte, Total FROM ExplosionMatD ORDER BY Linea").Rows.Cast(Of DataRow).Select(Function(r) r(0) & ":" & r(1) & ":" & CDbl(r(2)))), "línea editada")
+        x.NoParteMP.Text = "BR-100" : Tecla(x.NoParteMP, Keys.Enter)
         x.btnGrabar.PerformClick()
         Igual(24.0, CDbl(Sql("SELECT CostoPP FROM ExplosionMat").Rows(0)(0)), "costo por pieza guardado")
+        Igual("Pieza BR-100", Sql("SELECT Descripcion FROM ExplosionMat").Rows(0)(0), "la parte propia como componente no borra la descripción")
         Dialogos.Respuesta = DialogResult.Yes
         DobleClic(x.DGV, 0)
         x.btnDel.PerformClick()

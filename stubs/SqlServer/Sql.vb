@@ -161,7 +161,7 @@ Public Class SqlSession
                     If k = "INSERT" Then LastIdentity = Identity()
                     Return Nothing
                 End If
-                Dim r = ReadResult(rd)
+                Dim r = ReadResult(rd, t)
                 count = r.Rows.Count
                 Return r
             End Using
@@ -212,12 +212,15 @@ Public Class SqlSession
         Return Columns(table)
     End Function
 
-    Private Function ReadResult(rd As SqliteDataReader) As TdsResult
+    Private Function ReadResult(rd As SqliteDataReader, t As List(Of String)) As TdsResult
         Dim r As New TdsResult
         Dim schema = rd.GetSchemaTable()
         Dim decls(rd.FieldCount - 1) As String
+        ' SQL Server names a column as the select list spells it, SQLite as its table declares it.
+        Dim lista = t.TakeWhile(Function(x) Not x.Equals("FROM", StringComparison.OrdinalIgnoreCase)).ToList()
         For i = 0 To rd.FieldCount - 1
-            Dim col As New TdsColumn With {.Name = rd.GetName(i)}
+            Dim nombre = rd.GetName(i)
+            Dim col As New TdsColumn With {.Name = If(lista.FirstOrDefault(Function(x) x.Equals(nombre, StringComparison.OrdinalIgnoreCase)), nombre)}
             Dim baseTable = TryCast(schema.Rows(i)("BaseTableName"), String)
             Dim baseCol = TryCast(schema.Rows(i)("BaseColumnName"), String)
             If Not String.IsNullOrEmpty(baseTable) AndAlso Not String.IsNullOrEmpty(baseCol) Then

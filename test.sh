@@ -24,6 +24,7 @@ for p in $RENVAREN_SQL_PORT 587; do
 done
 cd tests/bin/Debug/net48
 mkdir -p "C:/GARVETOR-SFT/PDFs"   # Mono reads the code's C:\GARVETOR-SFT\PDFs as this relative folder
-# Mono's WinForms may throw while tearing down the forms at exit: the runner's closing line decides.
-XDG_DATA_HOME="$DATA" MONO_IOMAP=all xvfb-run -a mono RenvarenTests.exe "$@" 2>&1 | tee "$DATA/out.txt" || true
+# Mono's WinForms may throw while tearing down the forms at exit: the runner's closing line decides. HOME is the run's
+# own, so Mono's open-file dialog does not start in a folder an earlier run remembered and that is gone.
+HOME="$DATA" XDG_DATA_HOME="$DATA" MONO_IOMAP=all xvfb-run -a mono RenvarenTests.exe "$@" 2>&1 | tee "$DATA/out.txt" || true
 grep -qE '^[0-9]+ passed, 0 failed$' "$DATA/out.txt"

@@ -378,14 +378,14 @@ Partial Public Class FrmRequisicion
     'REQUISICION RECHAZADA. ACTUALIZA MOTIVO DE PRE/AUTORIZACION Y GENERA ESTATUS RECHAZADA. MANDA LLAMAR RUTINA DE RECHAZO SI LO ES.
     'Solo cuando el motivo cambia: Mono valida todos los campos al cerrar la forma.
     Private Sub MotivoPre_Validated(sender As Object, e As EventArgs) Handles MotivoPre.Validated
-        If CboPre.Text = "NO" AndAlso MotivoPre.Text <> DLookup("MotivoPre", "Req", "NoReq=" & NoReq.Text) Then
+        If CboPre.Text = "NO" AndAlso MotivoPre.Text <> DLookup("MotivoPre", "Req", "NoReq=" & CLng(Val(NoReq.Text))) Then
             QryInsUpDel("UPDATE Req SET MotivoPre ='" & Replace(MotivoPre.Text, "'", "''") & "' WHERE NoReq=" & NoReq.Text & "")
             ReqRechazada() 'Genera mensaje de rechazo y modifica estatus a rechazado.
         End If
     End Sub
 
     Private Sub MotivoAut_Validated(sender As Object, e As EventArgs) Handles MotivoAut.Validated
-        If CboAut.Text = "NO" AndAlso MotivoAut.Text <> DLookup("MotivoAut", "Req", "NoReq=" & NoReq.Text) Then
+        If CboAut.Text = "NO" AndAlso MotivoAut.Text <> DLookup("MotivoAut", "Req", "NoReq=" & CLng(Val(NoReq.Text))) Then
             QryInsUpDel("UPDATE Req SET MotivoAut ='" & Replace(MotivoAut.Text, "'", "''") & "' WHERE NoReq=" & NoReq.Text & "")
             ReqRechazada() 'Genera mensaje de rechazo y modifica estatus a rechazado.
         End If

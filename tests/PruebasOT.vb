@@ -120,12 +120,7 @@ Public Module PruebasOT
         o.Lotes.Text = "1" : Tecla(o.Lotes, Keys.Enter)
         o.BtnGrabar.PerformClick()
         Dim noOT = CInt(o.NoOT.Text)
-        AddHandler Dialogos.AlAbrir, Sub(f As Form)
-                                         If TypeOf f Is FrmAccesoOper Then
-                                             CType(f, FrmAccesoOper).txtPassword.Text = "4711"
-                                             CType(f, FrmAccesoOper).btnLogin.PerformClick()
-                                         End If
-                                     End Sub
+        ClaveOperador("4711")
         Dialogos.Respuesta = DialogResult.Yes
         o.CargaForm(noOT)
         DobleClic(o.DGV, 0, "OnCellDoubleClick", 11)
@@ -187,18 +182,23 @@ Public Module PruebasOT
         Igual("1|2|1", Sql("SELECT * FROM OT").Rows.Count & "|" & Sql("SELECT * FROM OTDet").Rows.Count & "|" & Sql("SELECT * FROM BitacoraRegs WHERE Accion='Eliminar OT'").Rows.Count, "lote eliminado con sus operaciones y en la bitácora")
 
         o.CargaForm(lotes(0))
-        AddHandler Dialogos.AlAbrir, Sub(f As Form)
-                                         If TypeOf f Is FrmAccesoOper Then
-                                             CType(f, FrmAccesoOper).txtPassword.Text = "4711"
-                                             CType(f, FrmAccesoOper).btnLogin.PerformClick()
-                                         End If
-                                     End Sub
+        ClaveOperador("4711")
         DobleClic(o.DGV, 0, "OnCellDoubleClick", 11)
         Cierto(Not Dialogos.Mensajes.Any(Function(x) x.Contains("Exception")), "las operaciones se recargan sin error: " & String.Join(" | ", Dialogos.Mensajes))
         Dialogos.Claves.Enqueue("Ot-1")
         o.BtnCerrarPO.PerformClick()
         Igual("TERMINADA TOTAL|TERMINADA TOTAL|DISP. P/PACKING", Sql("SELECT Estatus FROM OT").Rows(0)(0) & "|" & Sql("SELECT Estatus FROM OCDet").Rows(0)(0) & "|" & Sql("SELECT Estatus FROM OC").Rows(0)(0), "OC cerrada a mano")
         h.Dispose() : o.save = False : o.Dispose()
+    End Sub
+
+    ''' <summary>Every operator access prompt the job opens is answered with this clock-card password.</summary>
+    Public Sub ClaveOperador(clave As String)
+        AddHandler Dialogos.AlAbrir, Sub(f As Form)
+                                         If TypeOf f Is FrmAccesoOper Then
+                                             CType(f, FrmAccesoOper).txtPassword.Text = clave
+                                             CType(f, FrmAccesoOper).btnLogin.PerformClick()
+                                         End If
+                                     End Sub
     End Sub
 
     Public Function Lee(imagen As Object) As String

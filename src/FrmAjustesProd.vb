@@ -3,13 +3,16 @@ Public Class FrmAjustesProd
     Private Declare Sub SendMessage Lib "user32.Dll" (ByVal hWnd As IntPtr,
                      ByVal wMsg As Integer, ByVal wParam As Integer,
                      ByVal lParam As Integer)
+    Private GuardadoOk As Boolean
     Private Sub lblEncabezado_MouseMove(sender As Object, e As MouseEventArgs) Handles LblEncabezado.MouseMove
+        If e.Button <> MouseButtons.Left Then Exit Sub
         ' Releasing the mouse capture first lets Windows take over the drag. This form has no
         ' border, so the header is the only place it can be moved from.
         ReleaseCapture()
         SendMessage(Me.Handle, &H112&, &HF012&, 0)
     End Sub
     Private Sub PanelBarraTitulo_MouseMove(sender As Object, e As MouseEventArgs) Handles PanelBarraTitulo.MouseMove
+        If e.Button <> MouseButtons.Left Then Exit Sub
         ReleaseCapture()
         SendMessage(Me.Handle, &H112&, &HF012&, 0)
     End Sub
@@ -186,6 +189,8 @@ Public Class FrmAjustesProd
             comando = Nothing
         Catch ex As Exception
             MsgBox(ex.ToString, MsgBoxStyle.Information)
+        Finally
+            sqlConexion.Close()
         End Try
     End Sub
     Private Sub btnVerTodos_Click(sender As Object, e As EventArgs) Handles btnVerTodos.Click
@@ -228,6 +233,7 @@ Public Class FrmAjustesProd
         'Preguntamos si quiere guardar
         If MsgBox("Atención! esta a punto de realizar un ajuste de inventario y modificar la existencia del articulo. Esta seguro(a) de continuar?", MsgBoxStyle.YesNo, "Mensaje del Sistema") = vbYes Then
             GuardarRegistro()
+            If Not GuardadoOk Then Exit Sub
             btnGrabar.Enabled = False
             btnEliminar.Enabled = False
             Me.DialogResult = DialogResult.OK
@@ -237,16 +243,22 @@ Public Class FrmAjustesProd
         End If
     End Sub
     Sub GuardarRegistro()
+        GuardadoOk = False
         Dim SQL As String = "INSERT INTO AjustesInv (TipoReg, Fecha, Realizo, Codigo, Descripcion, Udm, Motivo, ExActual, ExDeseada, Cantidad, Precio, Importe) " &
-        "VALUES ('" & TipoAjuste.Text.Replace("'", "''") & "','" & Fecha.Value.ToString("yyyy-MM-dd") & "', '" & Realizo.Text.Replace("'", "''") & "', '" & Codigo.Text.Replace("'", "''") & "', '" & Descripcion.Text.Replace("'", "''") & "', '" & Udm.Text.Replace("'", "''") & "', '" & Motivo.Text.Replace("'", "''") & "', " & CDbl(ExActual.Text) & ", " & CDbl(ExDeseada.Text) & ", " &
-        CDbl(Cantidad.Text) & ", " & CDbl(Precio.Text) & ", " & CDbl(Importe.Text) & ")"
+        "VALUES ('" & TipoAjuste.Text.Replace("'", "''") & "','" & Fecha.Value.ToString("yyyy-MM-dd") & "', '" & Realizo.Text.Replace("'", "''") & "', '" & Codigo.Text.Replace("'", "''") & "', '" & Descripcion.Text.Replace("'", "''") & "', '" & Udm.Text.Replace("'", "''") & "', '" & Motivo.Text.Replace("'", "''") & "', " & CDbl(ExActual.Text).ToString(System.Globalization.CultureInfo.InvariantCulture) & ", " & CDbl(ExDeseada.Text).ToString(System.Globalization.CultureInfo.InvariantCulture) & ", " &
+        CDbl(Cantidad.Text).ToString(System.Globalization.CultureInfo.InvariantCulture) & ", " & CDbl(Precio.Text).ToString(System.Globalization.CultureInfo.InvariantCulture) & ", " & CDbl(Importe.Text).ToString(System.Globalization.CultureInfo.InvariantCulture) & ")"
 
         'Mensajes de error
         Try
             ' The history row is inserted before the stock changes. Its ExActual is the value read
             ' when the form loaded.
+            If CDbl(DLookup("PiezasXUni", "Articulos", "Codigo='" & Codigo.Text.Replace("'", "''") & "'")) = 0 Then
+                MsgBox("Atención!, el articulo no tiene Piezas por Unidad definidas.", MsgBoxStyle.Critical, "Mensaje del Sistema")
+                Exit Sub
+            End If
             QryInsUpDel(SQL)
             RealizarAjuste()
+            GuardadoOk = True
             'Mensaje
             CargarDGV()
             MsgBox("Atencion! Ajuste realizado exitosamente.", MsgBoxStyle.Information, "Mensaje del Sistema")
@@ -264,15 +276,15 @@ Public Class FrmAjustesProd
         'Ajuste nueva Capacidad
         Dim ExisU As Double
         ' Existencia is kept in purchase units and ExistenciaVTA in sale pieces. For example, a
-        ' desired 24 pieces with PiezasXUni 12 gives Existencia 2. A PiezasXUni of 0 gives
-        ' Infinity, or NaN when the desired stock is also 0.
+        ' desired 24 pieces with PiezasXUni 12 gives Existencia 2. GuardarRegistro refuses a
+        ' PiezasXUni of 0 before this runs.
         ExisU = ExDec / PiezasxU
 
         ' The desired stock is written as the new total, not added to the old one. The adjustment
         ' therefore replaces whatever ExistenciaVTA holds at this moment, even if it has changed
         ' since ExActual was read on load.
-        QryInsUpDel("UPDATE Articulos SET ExistenciaVTA =" & ExDec & " WHERE Codigo='" & Codigo.Text.Replace("'", "''") & "'")
-        QryInsUpDel("UPDATE Articulos SET Existencia =" & ExisU & " WHERE Codigo='" & Codigo.Text.Replace("'", "''") & "'")
+        QryInsUpDel("UPDATE Articulos SET ExistenciaVTA =" & ExDec.ToString(System.Globalization.CultureInfo.InvariantCulture) & " WHERE Codigo='" & Codigo.Text.Replace("'", "''") & "'")
+        QryInsUpDel("UPDATE Articulos SET Existencia =" & ExisU.ToString(System.Globalization.CultureInfo.InvariantCulture) & " WHERE Codigo='" & Codigo.Text.Replace("'", "''") & "'")
 
         'Regresamos las existencias
         If VarOrigenAjuste = "Articulos" Then

@@ -17,8 +17,10 @@ Public Class FrmCatUniversalResponsive
     ''' released first so the message sent next can move the form with the pointer.
     ''' </summary>
     Private Sub PanelBarraTitulo_MouseMove(sender As Object, e As MouseEventArgs) Handles PanelBarraTitulo.MouseMove
-        ReleaseCapture()
-        SendMessage(Handle, 274, 61458, 0)
+        If e.Button = MouseButtons.Left Then
+            ReleaseCapture()
+            SendMessage(Handle, 274, 61458, 0)
+        End If
     End Sub
 
     Dim connectionString As String
@@ -32,6 +34,7 @@ Public Class FrmCatUniversalResponsive
     Dim CampoOrden As String
     Dim cbox As ComboBox
     Dim tTitulo As String
+    Dim guardadoFallido As Boolean
 
     ''' <summary>
     ''' Rebuilds the grid from scratch. tblname must be called first; the name goes straight into
@@ -89,6 +92,8 @@ Public Class FrmCatUniversalResponsive
 
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            If connection IsNot Nothing Then connection.Close()
         End Try
     End Sub
     ''' <summary>
@@ -115,6 +120,7 @@ Public Class FrmCatUniversalResponsive
     End Sub
 
     Sub GuardarDGV()
+        guardadoFallido = False
         Try
             ' The builder must exist before Update so insert, update and delete commands come from
             ' the select.
@@ -126,6 +132,7 @@ Public Class FrmCatUniversalResponsive
             MsgBox("Datos Guardados.", vbInformation)
 
         Catch ex As Exception
+            guardadoFallido = True
             MsgBox(ex.ToString)
         End Try
     End Sub
@@ -157,6 +164,7 @@ Public Class FrmCatUniversalResponsive
 
     Private Sub btnGrabar_Click(sender As Object, e As EventArgs) Handles btnGrabar.Click
         GuardarDGV()
+        If guardadoFallido Then Exit Sub
         ' Saving first lets the caller's combo list the saved rows.
         LlenarDatosFormulario()
         Close()

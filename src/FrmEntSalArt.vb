@@ -108,6 +108,8 @@ Public Class FrmEntSalArt
             cn.Close()
         Catch ex As Exception
             MsgBox(ex.ToString, MsgBoxStyle.Information)
+        Finally
+            cn.Dispose()
         End Try
         SQL = "SELECT * from DetalleSal order by Nosalida desc"
         cn = New SqlConnection(GlobalVariables.cstring)
@@ -142,6 +144,8 @@ Public Class FrmEntSalArt
             cmd = Nothing
         Catch ex As Exception
             MsgBox(ex.ToString, MsgBoxStyle.Information)
+        Finally
+            cn.Dispose()
         End Try
     End Sub
     ''' <summary>
@@ -215,6 +219,7 @@ Public Class FrmEntSalArt
                 ' The order matters. The work tables are filled first, the grids then reload from
                 ' them, and Totalizar sums the grid rows, so it has to run last.
                 CrearRegs()
+                If ErrorCrearRegs Then Exit Sub
                 CargaDGV()
                 Totalizar()
                 MsgBox("Atención!, Busqueda realizada con exito", MsgBoxStyle.Information, "Mensaje del Sistema")
@@ -236,6 +241,7 @@ Public Class FrmEntSalArt
                 ' be non-empty.
                 Codigo.Text = DLookup("codigo", "Articulos", "descripcion='" & Descripcion.Text.Replace("'", "''") & "'")
                 CrearRegs()
+                If ErrorCrearRegs Then Exit Sub
                 CargaDGV()
                 Totalizar()
                 MsgBox("Atención!, Busqueda realizada con exito", MsgBoxStyle.Information, "Mensaje del Sistema")
@@ -246,6 +252,7 @@ Public Class FrmEntSalArt
     ''' Shared by the four queries in CrearRegs and replaced by each one in turn.
     ''' </summary>
     Dim Ds As DataSet
+    Dim ErrorCrearRegs As Boolean = False
     ''' <summary>
     ''' Copies one source row into a work table. The Campo* arguments map each source's column names
     ''' onto the shared layout. Each call opens and closes its own connection.
@@ -279,6 +286,7 @@ Public Class FrmEntSalArt
     ''' stops the rest and keeps whatever rows were inserted up to that point.
     ''' </summary>
     Sub CrearRegs()
+        ErrorCrearRegs = False
         Try
             QryInsUpDel("truncate table DetalleEnt")
             QryInsUpDel("truncate table DetalleSal")
@@ -376,6 +384,7 @@ Public Class FrmEntSalArt
                 Ds.Dispose()
             End If
         Catch ex As Exception
+            ErrorCrearRegs = True
             MsgBox(ex.ToString, MsgBoxStyle.Information)
         End Try
     End Sub

@@ -159,35 +159,36 @@ Public Class FrmEtiquetasPack
         'Insertar los datos del grid en la tabla EtiEmbTempo
         For Each row As DataGridViewRow In DGVData.Rows
             ' An empty cell converts to 0, so rows without a label count are skipped.
-            If Convert.ToInt32(row.Cells("Etiquetas").Value) <> 0 Then
+            If CeldaEntero(row.Cells("Etiquetas").Value) <> 0 Then
                 ' One temporary row is written per label. For example, Etiquetas 3 and Piezas 12
                 ' give three rows, each with Qty 12.
-                For i As Integer = 1 To Convert.ToInt32(row.Cells("Etiquetas").Value)
+                For i As Integer = 1 To CeldaEntero(row.Cells("Etiquetas").Value)
                     Dim sqlInsert As String = "INSERT INTO EtiEmbTempo (Customer, NoParte, NoPack, NoPO, Fecha, Qty, Notas) VALUES (@Customer, @NoParte, @NoPack, @NoPO, @Fecha, @Qty, @Notas)"
-                    Dim dbConnection As New SqlConnection(cstring)
-                    Dim dbCommand As New SqlCommand(sqlInsert, dbConnection)
-                    dbConnection.Open()
+                    Using dbConnection As New SqlConnection(cstring)
+                        Dim dbCommand As New SqlCommand(sqlInsert, dbConnection)
+                        dbConnection.Open()
 
-                    dbCommand.Parameters.AddWithValue("@Customer", row.Cells("DatosClienteEnvio").Value)
-                    dbCommand.Parameters.AddWithValue("@NoParte", row.Cells("NoParte").Value)
-                    dbCommand.Parameters.AddWithValue("@NoPack", NoPack)
-                    dbCommand.Parameters.AddWithValue("@NoPO", row.Cells("NoPO").Value)
-                    dbCommand.Parameters.AddWithValue("@Fecha", row.Cells("Fecha").Value)
-                    ' If Piezas is empty, Qty is stored as 0.
-                    dbCommand.Parameters.AddWithValue("@Qty", Convert.ToInt32(row.Cells("Piezas").Value))
+                        dbCommand.Parameters.AddWithValue("@Customer", row.Cells("DatosClienteEnvio").Value)
+                        dbCommand.Parameters.AddWithValue("@NoParte", row.Cells("NoParte").Value)
+                        dbCommand.Parameters.AddWithValue("@NoPack", NoPack)
+                        dbCommand.Parameters.AddWithValue("@NoPO", row.Cells("NoPO").Value)
+                        dbCommand.Parameters.AddWithValue("@Fecha", row.Cells("Fecha").Value)
+                        ' If Piezas is empty, Qty is stored as 0.
+                        dbCommand.Parameters.AddWithValue("@Qty", CeldaEntero(row.Cells("Piezas").Value))
 
-                    Dim notaCell = row.Cells("Notas").Value
-                    ' A blank note is stored as NULL rather than an empty string.
-                    If notaCell Is Nothing OrElse Convert.IsDBNull(notaCell) Then
-                        dbCommand.Parameters.AddWithValue("@Notas", DBNull.Value)
-                    Else
-                        dbCommand.Parameters.AddWithValue("@Notas", notaCell.ToString())
-                    End If
+                        Dim notaCell = row.Cells("Notas").Value
+                        ' A blank note is stored as NULL rather than an empty string.
+                        If notaCell Is Nothing OrElse Convert.IsDBNull(notaCell) Then
+                            dbCommand.Parameters.AddWithValue("@Notas", DBNull.Value)
+                        Else
+                            dbCommand.Parameters.AddWithValue("@Notas", notaCell.ToString())
+                        End If
 
-                    dbCommand.ExecuteNonQuery()
+                        dbCommand.ExecuteNonQuery()
 
-                    dbCommand = Nothing
-                    dbConnection.Close()
+                        dbCommand = Nothing
+                        dbConnection.Close()
+                    End Using
                 Next
             End If
         Next
@@ -199,4 +200,9 @@ Public Class FrmEtiquetasPack
         rephMan.Text = "Reporte: Etiqueta de Empaque"
         rephMan.ShowDialog()
     End Sub
+
+    Private Function CeldaEntero(valor As Object) As Integer
+        If valor Is Nothing OrElse Convert.IsDBNull(valor) Then Return 0
+        Return Convert.ToInt32(valor)
+    End Function
 End Class

@@ -8,6 +8,7 @@ Public Class FrmEvalProveedor
     Private Declare Sub SendMessage Lib "user32.Dll" (ByVal hWnd As System.IntPtr, ByVal wMsg As Integer, ByVal wParam As Integer, ByVal lParam As Integer)
 
     Private Sub PanelBarraTitulo_MouseMove(sender As Object, e As MouseEventArgs) Handles PanelBarraTitulo.MouseMove
+        If e.Button <> MouseButtons.Left Then Exit Sub
         ReleaseCapture()
         ' 0x112 is WM_SYSCOMMAND and 0xF012 starts a window move. Since the form has no border,
         ' this lets the user drag it by the title panel. ReleaseCapture must run first so the
@@ -105,6 +106,8 @@ Public Class FrmEvalProveedor
             conn.Close()
         Catch ex As Exception
             MsgBox(ex.ToString, MsgBoxStyle.Critical)
+        Finally
+            conn.Close()
         End Try
     End Sub
 
@@ -180,15 +183,15 @@ Public Class FrmEvalProveedor
             conn.Close()
             'Ubicamos el ID generado en autonumerico
             If Id.Text = "" Then
-                ' The new Id is found by supplier name, so it only matches when that name has a
-                ' single evaluation row.
-                Id.Text = DLookup("Id", "EvalProveedor", "Proveedor=" & "'" & Replace(Proveedor.Text, "'", "''") & "'")
+                ' The new Id is found by supplier id, the same key that Load uses to find the
+                ' supplier's single evaluation.
+                Id.Text = DLookup("Id", "EvalProveedor", "IdProveedor=" & CInt(IdProveedor.Text))
             End If
 
             'Hacemos el update en la forma principal
             QryInsUpDel("UPDATE Proveedores SET FechaEval ='" & Fecha.Value & "' WHERE id=" & CInt(IdProveedor.Text) & "")
             ' Calificacion gets the same 0–1 fraction that is stored in EvalProveedor.CalFinal.
-            QryInsUpDel("UPDATE Proveedores SET Calificacion =" & CalculaCalificacionPGrabar() & " WHERE id=" & CInt(IdProveedor.Text) & "")
+            QryInsUpDel("UPDATE Proveedores SET Calificacion =" & CalculaCalificacionPGrabar().ToString(System.Globalization.CultureInfo.InvariantCulture) & " WHERE id=" & CInt(IdProveedor.Text) & "")
             ' Updates the default frmProveedores instance so its screen shows the new date and
             ' score without reloading.
             My.Forms.frmProveedores.FechaEval.Format = DateTimePickerFormat.Short
@@ -197,6 +200,8 @@ Public Class FrmEvalProveedor
             MsgBox("Atención, Datos Guardados Correctamente.", MsgBoxStyle.Information, "Mensaje del Sistema")
         Catch ex As Exception
             MsgBox(ex.ToString)
+        Finally
+            If conn IsNot Nothing Then conn.Close()
         End Try
     End Sub
 
@@ -340,9 +345,9 @@ Public Class FrmEvalProveedor
             PdfEnvio = "C:\GARVETOR-SFT\PDFs\Evaluación-" & Id.Text & ".pdf"
             BuzonPrincipal = DLookup("email1", "proveedores", "razonsoc = " & "'" & Replace(Proveedor.Text, "'", "''") & "'")
             BuzonSecund = DLookup("email2", "proveedores", "razonsoc = " & "'" & Replace(Proveedor.Text, "'", "''") & "'")
-            ' Either the primary address alone, or both addresses joined by a comma.
-            If BuzonPrincipal <> "" Then BuzonCompleto = BuzonPrincipal
-            If BuzonSecund <> "" Then BuzonCompleto = BuzonPrincipal & ", " & BuzonSecund
+            ' The available addresses, joined by a comma when both exist.
+            BuzonCompleto = BuzonPrincipal
+            If BuzonSecund <> "" Then BuzonCompleto = If(BuzonPrincipal <> "", BuzonPrincipal & ", " & BuzonSecund, BuzonSecund)
 
             ' Show followed by Hide loads the mail form before its fields are cleared and filled.
             ' ShowDialog then opens it modally.

@@ -8,10 +8,12 @@ Public Class FrmExistArt
     End Sub
     Private Sub lblEncabezado_MouseMove(sender As Object, e As MouseEventArgs) Handles lblEncabezado.MouseMove
         ' The mouse capture is released before the message is sent.
+        If e.Button <> MouseButtons.Left Then Return
         ReleaseCapture()
         SendMessage(Me.Handle, &H112, &HF012, 0)
     End Sub
     Private Sub PanelBarraTitulo_MouseMove(sender As Object, e As MouseEventArgs) Handles PanelBarraTitulo.MouseMove
+        If e.Button <> MouseButtons.Left Then Return
         ReleaseCapture()
         SendMessage(Me.Handle, &H112, &HF012, 0)
     End Sub
@@ -52,6 +54,7 @@ Public Class FrmExistArt
             conn.Close()
             cmd = Nothing
         Catch ex As Exception
+            conn.Close()
             MsgBox(ex.ToString, vbInformation)
         End Try
     End Sub
@@ -146,6 +149,7 @@ Public Class FrmExistArt
             conn.Close()
             cmd = Nothing
         Catch ex As Exception
+            conn.Close()
             MsgBox(ex.ToString, vbInformation)
         End Try
     End Sub

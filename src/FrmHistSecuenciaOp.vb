@@ -152,13 +152,15 @@ Public Class FrmHistSecuenciaOp
                 ' closing it; % and _ typed by the user still act as wildcards.
                 Dim filtro As String = Replace(bsFiltro.Text, "'", "''")
                 ' Matching is on the display text from LlenaBusqueda, not on Codigo. If no branch
-                ' matches, varCriterioConsulta keeps its earlier value.
+                ' matches, no search is run.
                 If bsCriterio.ComboBox.Text = "No Parte" Then
                     varCriterioConsulta = "NoParte like '%" & filtro & "%'"
                 ElseIf bsCriterio.ComboBox.Text = "Descripción" Then
                     varCriterioConsulta = "Descripcion like '%" & filtro & "%'"
                 ElseIf bsCriterio.ComboBox.Text = "Cliente" Then
                     varCriterioConsulta = "Cliente like '%" & filtro & "%'"
+                Else
+                    Exit Sub
                 End If
                 LlenaDatos()
                 varReporteConsulta = 1
@@ -198,6 +200,8 @@ Public Class FrmHistSecuenciaOp
             cm = Nothing
         Catch ex As Exception
             MsgBox(ex.ToString, MsgBoxStyle.Information)
+        Finally
+            cn.Close()
         End Try
 
     End Sub
@@ -257,6 +261,8 @@ Public Class FrmHistSecuenciaOp
     Dim PassReg As Boolean
 
     Sub CargaRegistro()
+
+        If DGV.CurrentRow Is Nothing Then Exit Sub
 
         If PassReg = False Then
             VarOpcion = "Edición Secuencia de Operaciones"

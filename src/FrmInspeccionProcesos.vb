@@ -185,6 +185,8 @@ Public Class FrmInspeccionProcesos
                 CargarDGV()
             Catch ex As Exception
                 MsgBox(ex.ToString, MsgBoxStyle.Critical)
+            Finally
+                CONN.Close()
             End Try
         End If
     End Sub
@@ -271,7 +273,7 @@ Public Class FrmInspeccionProcesos
             CMD.ExecuteNonQuery()
             CONN.Close()
         Catch ex As Exception
-            MsgBox(ex.ToString)
+            Throw
         End Try
     End Sub
 
@@ -405,6 +407,8 @@ Public Class FrmInspeccionProcesos
             CMD = Nothing
         Catch ex As Exception
             MsgBox(ex.ToString, MsgBoxStyle.Information)
+        Finally
+            CONN.Close()
         End Try
     End Sub
 
@@ -573,7 +577,7 @@ Public Class FrmInspeccionProcesos
     ''' px with a 17 px scroll bar gives 327.
     ''' </summary>
     Private Sub AjustaDropDownWidth(cbo As ComboBox)
-        Dim Sw As Integer = cbo.DropDownWidth
+        Dim Sw As Integer = 0
         For Each item In cbo.Items
             Dim S As Integer = TextRenderer.MeasureText(cbo.GetItemText(item), cbo.Font).Width
             If (S > Sw) Then
@@ -581,7 +585,7 @@ Public Class FrmInspeccionProcesos
             End If
         Next
         Sw = Sw + (SystemInformation.VerticalScrollBarWidth + 10)
-        cbo.DropDownWidth = Sw
+        cbo.DropDownWidth = Math.Max(cbo.DropDownWidth, Sw)
     End Sub
 
     Private Sub btnImprimir_Click(sender As Object, e As EventArgs) Handles btnImprimir.Click
@@ -603,13 +607,15 @@ Public Class FrmInspeccionProcesos
             ' Typed text may not have all five parts, so the Id is taken from the last piece
             ' instead of index 4.
             Dim Split As String() = Me.CboBusInspeccion.Text.Split("*")
-            Dim IdInspeccion As Integer = Split(Split.Length - 1)
-            CargaRegistro(IdInspeccion)
+            Dim IdInspeccion As Integer
+            If Integer.TryParse(Split(Split.Length - 1), IdInspeccion) Then
+                CargaRegistro(IdInspeccion)
+            End If
         End If
     End Sub
 
     Private Sub CboBusInspeccion_SelectionChangeCommitted(sender As Object, e As EventArgs) Handles CboBusInspeccion.SelectionChangeCommitted
-        Dim Split As String() = Me.CboBusInspeccion.Text.Split("*")
+        Dim Split As String() = Me.CboBusInspeccion.GetItemText(Me.CboBusInspeccion.SelectedItem).Split("*")
         ' The search text is NoParte*Operacion*Id, and the stored Operacion holds three parts of
         ' its own, so a full entry splits into five pieces with the Id at index 4. Example:
         ' "NP1*10*CORTE*ESP*25" gives 25.
@@ -652,6 +658,8 @@ Public Class FrmInspeccionProcesos
                 CargarDGV()
             Catch ex As Exception
                 MsgBox(ex.ToString, MsgBoxStyle.Critical)
+            Finally
+                CONN.Close()
             End Try
         End If
     End Sub

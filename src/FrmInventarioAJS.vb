@@ -96,6 +96,8 @@ Public Class FrmInventarioAJS
             ' Failures are only shown as a message. If the error comes before the rebind, the grid
             ' keeps its previous rows.
             MsgBox(ex.ToString, MsgBoxStyle.Information)
+        Finally
+            cn.Close()
         End Try
     End Sub
 
@@ -218,6 +220,10 @@ Public Class FrmInventarioAJS
                     varCriterioConsulta = " CodigoBar like '%" & varFiltro & "%'"
                 ElseIf bsCriterio.ComboBox.Text = "Descripción" Then
                     varCriterioConsulta = " Descripcion like '%" & varFiltro & "%'"
+                ElseIf bsCriterio.ComboBox.Text = "TODOS *.*" Then
+                    LlenaDatosTODOS()
+                    varReporteConsulta = 2
+                    Return
                 End If
 
                 LlenaDatos()
@@ -275,6 +281,8 @@ Public Class FrmInventarioAJS
 
         Catch ex As Exception
             MsgBox(ex.ToString, MsgBoxStyle.Information)
+        Finally
+            cn.Close()
         End Try
 
 
@@ -323,6 +331,8 @@ Public Class FrmInventarioAJS
 
         Catch ex As Exception
             MsgBox(ex.ToString, MsgBoxStyle.Information)
+        Finally
+            cn.Close()
         End Try
 
     End Sub
@@ -382,6 +392,7 @@ Public Class FrmInventarioAJS
 
             ' FrmAjustesProd receives the article only through VarCodigo, taken from the selected
             ' row's Codigo.
+            If DGVLista.CurrentRow Is Nothing Then Return
             VarCodigo = CStr(DGVLista.CurrentRow.Cells("Codigo").Value)
 
             If FrmAjustesProd.ShowDialog() = DialogResult.OK Then
@@ -413,6 +424,7 @@ Public Class FrmInventarioAJS
             VarOrigenAjuste = "Inventario"
             TipoAjuste = "PRODUCTOS-"
 
+            If DGVLista.CurrentRow Is Nothing Then Return
             VarCodigo = CStr(DGVLista.CurrentRow.Cells("Codigo").Value)
 
             If FrmAjustesProd.ShowDialog() = DialogResult.OK Then

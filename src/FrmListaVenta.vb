@@ -63,24 +63,25 @@ Public Class FrmListaVenta
             Pasa = "UPDATE ListaVenta SET Capturo=@Capturo, Tiempo=@Tiempo, Codigo=@Codigo, Descripcion=@Descripcion, PrecioV=@PrecioV WHERE id =@Id"
         End If
         Try
-            Dim SQLConn As New SqlConnection(GlobalVariables.cstring)
-            Dim SQLComm As New SqlCommand(Pasa, SQLConn)
-            SQLConn.Open()
-            'parametros de inserción
-            SQLComm.Parameters.AddWithValue("@Capturo", GlobalVariables.varUsuarioAcceso)
-            SQLComm.Parameters.AddWithValue("@Tiempo", Tiempo.Text)
-            SQLComm.Parameters.AddWithValue("@Codigo", Codigo.Text)
-            SQLComm.Parameters.AddWithValue("@Descripcion", Descripcion.Text)
+            Using SQLConn As New SqlConnection(GlobalVariables.cstring)
+                Dim SQLComm As New SqlCommand(Pasa, SQLConn)
+                SQLConn.Open()
+                'parametros de inserción
+                SQLComm.Parameters.AddWithValue("@Capturo", GlobalVariables.varUsuarioAcceso)
+                SQLComm.Parameters.AddWithValue("@Tiempo", Tiempo.Text)
+                SQLComm.Parameters.AddWithValue("@Codigo", Codigo.Text)
+                SQLComm.Parameters.AddWithValue("@Descripcion", Descripcion.Text)
 
-            ' An empty or non-numeric PrecioV makes CDbl throw here, before ExecuteNonQuery, so
-            ' nothing is written and the Catch shows the error.
-            SQLComm.Parameters.AddWithValue("@PrecioV", CDbl(PrecioV.Text))
-            ' Only the UPDATE text uses @Id.
-            If Id.Text <> "" Then
-                SQLComm.Parameters.AddWithValue("@Id", Id.Text)
-            End If
-            SQLComm.ExecuteNonQuery()
-            SQLConn.Close()
+                ' An empty or non-numeric PrecioV makes CDbl throw here, before ExecuteNonQuery, so
+                ' nothing is written and the Catch shows the error.
+                SQLComm.Parameters.AddWithValue("@PrecioV", CDbl(PrecioV.Text))
+                ' Only the UPDATE text uses @Id.
+                If Id.Text <> "" Then
+                    SQLComm.Parameters.AddWithValue("@Id", Id.Text)
+                End If
+                SQLComm.ExecuteNonQuery()
+                SQLConn.Close()
+            End Using
             ' A new row's Id is found again by Codigo, Descripcion and Tiempo, so these three
             ' values are expected to identify one row. Single quotes are doubled to keep the
             ' values inside the SQL literals.
@@ -132,7 +133,7 @@ Public Class FrmListaVenta
             Dim prmImage As New SqlParameter("@image", SqlDbType.Image)
             Dim memStream As New IO.MemoryStream
             b.Save(memStream, System.Drawing.Imaging.ImageFormat.Png)
-            prmImage.SqlValue = memStream.GetBuffer
+            prmImage.SqlValue = memStream.ToArray()
             SQLComm.Parameters.Add(prmImage)
             SQLComm.Parameters.AddWithValue("@Codigo", CodeProd)
             SQLConn.Open()
@@ -163,7 +164,7 @@ Public Class FrmListaVenta
             Dim prmImage As New SqlClient.SqlParameter("Logo", SqlDbType.Image)
             Dim memStream As New IO.MemoryStream
             Foto.Image.Save(memStream, System.Drawing.Imaging.ImageFormat.Jpeg)
-            prmImage.SqlValue = memStream.GetBuffer()
+            prmImage.SqlValue = memStream.ToArray()
             SQLComm.Parameters.Add(prmImage)
             SQLComm.Parameters.AddWithValue("@Id", Id.Text)
             SQLConn.Open()

@@ -54,9 +54,13 @@ Partial Public Class FrmOC
 
             Dim CritNP As String = "NoParte='" & NoParte.Text.Replace("'", "''") & "'"
 
-            Linea.Text = DMaxCriterio("Linea", "OCDet", "NoRegPO=" & NoReg.Text) + 1
+            If EditRegOC = False Then
+                Linea.Text = DMaxCriterio("Linea", "OCDet", "NoRegPO=" & NoReg.Text) + 1
+            End If
             Descripcion.Text = DLookup("Descripcion", "Productos", CritNP)
-            Cantidad.Text = 1
+            If EditRegOC = False Then
+                Cantidad.Text = 1
+            End If
             Precio.Text = FormatCurrency(DLookup("Costo", "Productos", CritNP), 2)
             UDM.Text = DLookup("UDM", "Productos", CritNP)
             Revision.Text = DLookup("Revision", "Productos", CritNP)
@@ -112,7 +116,7 @@ Partial Public Class FrmOC
             sql = "UPDATE OCDet SET NoRegPo=@NoRegPO, NoPO=@NoPO, FechaReq=@FechaReq, NoParte=@NoParte, Descripcion=@Descripcion, UDM=@UDM, NoRev=@NoRev, Cantidad=@Cantidad, Precio=@Precio, Total=@Total, Balance=@Balance WHERE Linea=@Linea AND NoRegPO=@NoRegPO"
         End If
 
-        Dim cn As SqlConnection
+        Dim cn As SqlConnection = Nothing
         Dim cmd As SqlCommand
 
         Try
@@ -142,12 +146,15 @@ Partial Public Class FrmOC
 
             CargarDGV()
             EditRegOC = False
+            VarNoOT = 0
             BtnSum.PerformClick()
             TotalizaPzasOrd()
             LimpiarDet()
             MsgBox("Atención! Partida agregada exitosamente.", MsgBoxStyle.Information, "Mensaje del Sistema")
 
         Catch ex As Exception : MsgBox(ex.ToString)
+        Finally
+            If cn IsNot Nothing Then cn.Close()
         End Try
 
     End Sub
@@ -161,7 +168,7 @@ Partial Public Class FrmOC
         Dim sql As String
         sql = "DELETE FROM OCDet WHERE NoRegPO=@NoRegPO AND Linea=@Linea"
 
-        Dim cn As SqlConnection
+        Dim cn As SqlConnection = Nothing
         Dim cmd As SqlCommand
 
         Try
@@ -185,6 +192,8 @@ Partial Public Class FrmOC
             EditRegOC = False
 
         Catch ex As Exception : MsgBox(ex.ToString)
+        Finally
+            If cn IsNot Nothing Then cn.Close()
         End Try
 
     End Sub

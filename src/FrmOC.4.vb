@@ -132,6 +132,8 @@ Partial Public Class FrmOC
 
             Catch ex As Exception
                 MsgBox(ex.ToString(), MsgBoxStyle.Critical)
+            Finally
+                cnn.Close()
             End Try
         Else
             MsgBox("Contraseña incorrecta o usuario no autorizado", MsgBoxStyle.Information, "Mensaje del Sistema")

@@ -194,11 +194,12 @@ Partial Public Class FrmOC
                 End If
 
             End If
-            Dr.Close()
-            Cmd.Dispose()
-            Cnx.Close()
         Catch ex As Exception
             MsgBox(ex.ToString, MsgBoxStyle.Critical)
+        Finally
+            If Dr IsNot Nothing Then Dr.Close()
+            If Cmd IsNot Nothing Then Cmd.Dispose()
+            Cnx.Close()
         End Try
 
     End Sub

@@ -67,6 +67,8 @@ Public Class FrmOCDet
             oCmd = Nothing
         Catch ex As Exception
             MsgBox(ex.ToString, MsgBoxStyle.Information + MsgBoxStyle.OkOnly)
+        Finally
+            conn.Dispose()
         End Try
     End Sub
     ''' <summary>
@@ -276,6 +278,8 @@ Public Class FrmOCDet
             oCmd = Nothing
         Catch ex As Exception
             MsgBox(ex.ToString, MsgBoxStyle.Information + MsgBoxStyle.OkOnly)
+        Finally
+            conn.Dispose()
         End Try
     End Sub
     Private Sub dtpHasta_ValueChanged(sender As Object, e As EventArgs) Handles dtpHasta.ValueChanged

@@ -13,26 +13,27 @@ Partial Public Class FrmOT
             ' Generar el código de barras utilizando BarcodeLib
             Dim barcode As New BarcodeLib.Barcode()
             ' Code 128 at 500x150 pixels on a transparent background. PNG keeps the transparency.
-            Dim codigoBarrasImg As Image = barcode.Encode(BarcodeLib.TYPE.CODE128, CodigoContent, Color.Black, Color.Transparent, 500, 150)
+            Using codigoBarrasImg As Image = barcode.Encode(BarcodeLib.TYPE.CODE128, CodigoContent, Color.Black, Color.Transparent, 500, 150)
 
-            ' Convertir la imagen a bytes usando MemoryStream y Save
-            Using ms As New MemoryStream()
-                codigoBarrasImg.Save(ms, System.Drawing.Imaging.ImageFormat.Png)
-                Dim imageBytes As Byte() = ms.ToArray()
+                ' Convertir la imagen a bytes usando MemoryStream y Save
+                Using ms As New MemoryStream()
+                    codigoBarrasImg.Save(ms, System.Drawing.Imaging.ImageFormat.Png)
+                    Dim imageBytes As Byte() = ms.ToArray()
 
-                ' Guardar la imagen en la base de datos
-                Using cn As New SqlConnection(GlobalVariables.cstring)
-                    ' Tabla and CampoImagen go into the SQL text rather than parameters, so they
-                    ' must be valid identifiers. The row must match both NoOT and Id.
-                    Dim strSQL As String = $"UPDATE {Tabla} SET {CampoImagen} = @image WHERE NoOT = @CodeId AND Id = @IdReg"
-                    Using cmd As New SqlCommand(strSQL, cn)
-                        cmd.Parameters.Add("@image", SqlDbType.Image).Value = imageBytes
-                        cmd.Parameters.Add("@CodeId", SqlDbType.VarChar).Value = CodeId
-                        cmd.Parameters.Add("@IdReg", SqlDbType.Int).Value = IdReg
-                        cn.Open()
-                        cmd.ExecuteNonQuery()
+                    ' Guardar la imagen en la base de datos
+                    Using cn As New SqlConnection(GlobalVariables.cstring)
+                        ' Tabla and CampoImagen go into the SQL text rather than parameters, so they
+                        ' must be valid identifiers. The row must match both NoOT and Id.
+                        Dim strSQL As String = $"UPDATE {Tabla} SET {CampoImagen} = @image WHERE NoOT = @CodeId AND Id = @IdReg"
+                        Using cmd As New SqlCommand(strSQL, cn)
+                            cmd.Parameters.Add("@image", SqlDbType.Image).Value = imageBytes
+                            cmd.Parameters.Add("@CodeId", SqlDbType.VarChar).Value = CodeId
+                            cmd.Parameters.Add("@IdReg", SqlDbType.Int).Value = IdReg
+                            cn.Open()
+                            cmd.ExecuteNonQuery()
+                        End Using
                     End Using
-                End Using
+            End Using
             End Using
         Catch ex As Exception
             ' Errors are shown, not rethrown, so the caller cannot tell whether the image was
@@ -88,10 +89,10 @@ Partial Public Class FrmOT
             Cantidad.Text = CInt(Cant)
         ElseIf CInt(Lotes.Text) > 1 Then
             NoLote.Text = "1/" & Lotes.Text
-            ' VB "/" divides as floating point and CInt rounds to the nearest integer, with halves
-            ' going to even. Cant=10 and Lotes=4 gives 2.5, so 2 per lot and a last lot of
-            ' 10-3*2=4. Cant=11 and Lotes=3 gives 3.67, so 4 per lot and a last lot of 3.
-            CantPerLote = CInt(Can / NoLot)
+            ' VB "\" divides as integers and drops the remainder. Cant=10 and Lotes=4 gives
+            ' 2 per lot and a last lot of 10-3*2=4. Cant=11 and Lotes=3 gives 3 per lot and a
+            ' last lot of 5.
+            CantPerLote = Can \ NoLot
             ' The last lot absorbs the rounding difference, so all lots always add up to Cant.
             CantUltLote = Can - ((NoLot - 1) * CantPerLote)
             Cantidad.Text = CantPerLote
@@ -185,9 +186,9 @@ Partial Public Class FrmOT
         Dim value1 = dgv.Rows(rowIndex).Cells(column1).Value
         Dim value2 = dgv.Rows(rowIndex).Cells(column2).Value
 
-        ' A cell holding Nothing makes ToString throw.
-        Return Not IsDBNull(value1) AndAlso Not String.IsNullOrWhiteSpace(value1.ToString()) AndAlso
-               Not IsDBNull(value2) AndAlso Not String.IsNullOrWhiteSpace(value2.ToString())
+        ' A cell holding Nothing counts as empty.
+        Return Not IsDBNull(value1) AndAlso Not String.IsNullOrWhiteSpace(Convert.ToString(value1)) AndAlso
+               Not IsDBNull(value2) AndAlso Not String.IsNullOrWhiteSpace(Convert.ToString(value2))
     End Function
 
 End Class

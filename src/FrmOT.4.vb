@@ -223,6 +223,7 @@ Partial Public Class FrmOT
                         ReEnumeraLineas()
                     Catch ex As Exception
                         MsgBox(ex.ToString)
+                        Exit Sub
                     End Try
                 Else
                     Exit Sub

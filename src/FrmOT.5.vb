@@ -116,7 +116,7 @@ Partial Public Class FrmOT
             QryInsUpDel("UPDATE OCDet SET Estatus=" & TextoSql(Estado) & " WHERE NoPO=" & TextoSql(NoPO.Text) & " AND Linea=" & CInt(Partida.Text) & "")
             Dim CP As String = DLookup("Estatus", "OC", "NoPO=" & TextoSql(NoPO.Text))
             ' The header is not moved back to an in-process status once it holds a finished one.
-            If CP = "TERMINADA PARCIAL" Or CP = "TERMINADA TOTAL" Then
+            If CP = "TERMINADA PARCIAL" Or CP = "TERMINADA TOTAL" Or CP = "DISP. P/PACKING" Then
             Else
                 QryInsUpDel("UPDATE OC SET Estatus=" & TextoSql(Estado) & " WHERE NoPO=" & TextoSql(NoPO.Text))
             End If
@@ -199,6 +199,7 @@ Partial Public Class FrmOT
             Dim fuente As Font = If(e.Index = 0, New Font("Consolas", 9, FontStyle.Bold), New Font("Consolas", 9))
             Dim brush As Brush = If(e.Index = 0, Brushes.DarkBlue, Brushes.Black)
             e.Graphics.DrawString(texto, fuente, brush, e.Bounds)
+            fuente.Dispose()
             e.DrawFocusRectangle()
         End If
     End Sub
@@ -268,6 +269,8 @@ Partial Public Class FrmOT
         End If
     End Sub
 
+    Private Shared ReadOnly fuenteHoras As New Font("Segoe UI", 7.5F)
+
     Private Sub DGV_CellFormatting(ByVal sender As Object,
                                    ByVal e As DataGridViewCellFormattingEventArgs) Handles DGV.CellFormatting
         Dim grilla As DataGridView = CType(sender, DataGridView)
@@ -278,7 +281,7 @@ Partial Public Class FrmOT
         Dim colIndexTerminoTM As Integer = grilla.Columns(COL_HORA_TERMINOTM).Index
         If e.ColumnIndex = colIndexInicio OrElse e.ColumnIndex = colIndexTermino _
             OrElse e.ColumnIndex = colIndexInicioTM OrElse e.ColumnIndex = colIndexTerminoTM Then
-            e.CellStyle.Font = New Font("Segoe UI", 7.5F)
+            e.CellStyle.Font = fuenteHoras
         End If
     End Sub
 
@@ -332,8 +335,11 @@ Partial Public Class FrmOT
 
     Private Sub CboBusOT_KeyDown(sender As Object, e As KeyEventArgs) Handles CboBusOT.KeyDown
         If e.KeyCode = Keys.Enter Then
-            Dim vBusEmp As Integer = CInt(Me.CboBusOT.Text.Split("-"c)(0))
-            CargaForm(vBusEmp)
+            Dim texto As String = Me.CboBusOT.Text.Split("-"c)(0)
+            If IsNumeric(texto) Then
+                Dim vBusEmp As Integer = CInt(texto)
+                CargaForm(vBusEmp)
+            End If
         End If
     End Sub
 

@@ -87,12 +87,18 @@ Partial Public Class FrmOT
                     BtnImprimir.Enabled = True
                 ElseIf Estatus.Text = "EMBARCADA" Then
                     ' A shipped order stays editable only while final plus scrap is below the
-                    ' ordered quantity: 90 + 5 < 100 unlocks it, and 95 + 5 leaves every control
-                    ' as it was. Non-numeric quantity text throws here and reaches the Catch.
+                    ' ordered quantity: 90 + 5 < 100 unlocks it, and 95 + 5 locks it like any
+                    ' closed order. Non-numeric quantity text throws here and reaches the Catch.
                     If CInt(CantFinal.Text) + CInt(Scrap.Text) < CInt(Cantidad.Text) Then
                         Bloquear(False)
                         BtnEliminar.Enabled = True
                         BtnGrabar.Enabled = True
+                        BtnImprimir.Enabled = True
+                    Else
+                        Bloquear(True)
+                        NoParte.Enabled = False
+                        BtnEliminar.Enabled = False
+                        BtnGrabar.Enabled = False
                         BtnImprimir.Enabled = True
                     End If
                 Else
@@ -114,6 +120,8 @@ Partial Public Class FrmOT
             ' Any failure, whether a missing column or a bad conversion, is shown in full in a
             ' critical message box instead of ending the program.
             MsgBox(ex.ToString, vbCritical)
+        Finally
+            conn.Close()
         End Try
 
     End Sub

@@ -212,6 +212,8 @@ Partial Public Class FrmOT
 
         Catch ex As Exception
             MsgBox(ex.ToString, MsgBoxStyle.Critical)
+        Finally
+            cnn.Close()
         End Try
     End Sub
     Sub Bloquear(Bloquear As Boolean)
@@ -258,6 +260,8 @@ Partial Public Class FrmOT
             cmd = Nothing
         Catch ex As Exception
             MsgBox(ex.ToString, MsgBoxStyle.Information)
+        Finally
+            cnOdbc.Close()
         End Try
     End Sub
 

@@ -73,6 +73,8 @@ Public Class FrmOTHisto
             cmd = Nothing
         Catch ex As Exception
             MsgBox(ex.ToString)
+        Finally
+            conn.Dispose()
         End Try
     End Sub
 
@@ -271,6 +273,8 @@ Public Class FrmOTHisto
             cmd = Nothing
         Catch ex As Exception
             MsgBox(ex.ToString)
+        Finally
+            conn.Dispose()
         End Try
     End Sub
 

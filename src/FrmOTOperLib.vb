@@ -9,6 +9,7 @@ Public Class FrmOTOperLib
     Private Declare Sub SendMessage Lib "user32.Dll" Alias "SendMessage" (ByVal hWnd As IntPtr, ByVal wMsg As Integer, ByVal wParam As Integer, ByVal lParam As Integer)
 
     Private Sub PanelBarraTitulo_MouseMove(sender As Object, e As MouseEventArgs) Handles PanelBarraTitulo.MouseMove
+        If e.Button <> MouseButtons.Left Then Exit Sub
         ReleaseCapture()
         ' WM_SYSCOMMAND with SC_MOVE plus caption hit-test lets the borderless form be dragged by
         ' this panel; capture is released first so the system move loop gets the mouse.

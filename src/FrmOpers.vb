@@ -135,6 +135,8 @@ Public Class FrmOpers
             comando = Nothing
         Catch ex As Exception
             MsgBox(ex.ToString, MsgBoxStyle.Information)
+        Finally
+            conectar.Dispose()
         End Try
     End Sub
     Private Sub btnVerTodos_Click(sender As Object, e As EventArgs) Handles btnVerTodos.Click

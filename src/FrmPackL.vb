@@ -147,6 +147,8 @@ Public Class FrmPackL
 
         Catch ex As Exception
             MsgBox(ex.ToString, vbCritical)
+        Finally
+            conectaBD.Close()
         End Try
 
     End Sub
@@ -232,6 +234,7 @@ Public Class FrmPackL
                 ancho = mTemp
             End If
         Next
+        g.Dispose()
         ' The drop-down widens to the longest item plus 80 pixels and is never narrower than the
         ' combo itself.
         NoPO.DropDownWidth = ancho + 80
@@ -253,7 +256,7 @@ Public Class FrmPackL
     End Sub
 
     Private Sub NoPO_Validated(sender As Object, e As EventArgs) Handles NoPO.Validated
-        If VarCargado = False Then
+        If VarCargado = False OrElse NoPO.Text <> VarNoPo Then
             Call CargaGrids()
         End If
     End Sub
@@ -697,9 +700,11 @@ Public Class FrmPackL
         ' only when a grid is loaded.
         HeaderCheckBox.Location = New Point(headerRectangle.Left + (headerRectangle.Width - HeaderCheckBox.Width) \ 2, headerRectangle.Top + 4)
         HeaderCheckBox.BackColor = Color.Transparent
-        ' If the header box was checked, setting it to False here raises CheckedChanged with the
-        ' guard flag down, which clears Marcado on every row of the grid just loaded.
+        ' The guard flag is raised while the box is reset, so CheckedChanged leaves Marcado on
+        ' the rows of the grid just loaded as they are.
+        HeaderCheckBoxClicked = True
         HeaderCheckBox.Checked = False
+        HeaderCheckBoxClicked = False
         DGVOTS.Controls.Add(HeaderCheckBox)
         HeaderCheckBox.BringToFront()
     End Sub
@@ -889,10 +894,10 @@ Public Class FrmPackL
                 Return
             End If
 
-            ' The PO status compares CantFinal with this packing's pieces only, not with what
-            ' earlier packings shipped. For example, CantFinal 500 with PzasEmb 200 gives EMB.
-            ' PARCIAL; PzasEmb of 500 or more gives EMB. TOTAL.
-            Dim cantFinal As Integer = DLookup("CantFinal", "OC", "NoPO='" & NoPO.Text.Replace("'", "''") & "'")
+            ' The PO status compares what is left of CantFinal after earlier packings with this
+            ' packing's pieces. For example, CantFinal 500 with 300 shipped before and PzasEmb 100
+            ' gives EMB. PARCIAL; PzasEmb of 200 or more gives EMB. TOTAL.
+            Dim cantFinal As Integer = DLookup("CantFinal", "OC", "NoPO='" & NoPO.Text.Replace("'", "''") & "'") - DLookup("Embarcado", "OC", "NoPO='" & NoPO.Text.Replace("'", "''") & "'")
 
             If cantFinal > CInt(PzasEmb.Text) Then
                 Estatus = "EMB. PARCIAL"

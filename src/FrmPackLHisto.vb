@@ -62,6 +62,8 @@ Public Class FrmPackLHisto
             da = Nothing
         Catch ex As Exception
             MsgBox(ex.ToString, MsgBoxStyle.Information)
+        Finally
+            cnx.Dispose()
         End Try
     End Sub
     ''' <summary>
@@ -216,6 +218,8 @@ Public Class FrmPackLHisto
             da = Nothing
         Catch ex As Exception
             MsgBox(ex.ToString, MsgBoxStyle.Information)
+        Finally
+            cnx.Dispose()
         End Try
     End Sub
     Private Sub dtpHasta_ValueChanged(sender As Object, e As EventArgs) Handles dtpHasta.ValueChanged
@@ -256,6 +260,7 @@ Public Class FrmPackLHisto
         AbrirFormDatos()
     End Sub
     Sub AbrirFormDatos()
+        If DGVDatos.CurrentRow Is Nothing Then Exit Sub
         ' Editing is refused while FrmPackL has a capture that is neither saved nor cancelled.
         If FrmPackL.save Then
             MsgBox("Atención! Hay un Packing List en proceso, Guarda o Cancela para continuar.", MsgBoxStyle.Information)

@@ -60,6 +60,8 @@ Public Class FrmPedidosHisto
             cmd = Nothing
         Catch ex As Exception
             MsgBox(ex.ToString())
+        Finally
+            cn.Close()
         End Try
     End Sub
     ''' <summary>
@@ -197,6 +199,8 @@ Public Class FrmPedidosHisto
             cmd = Nothing
         Catch ex As Exception
             MsgBox(ex.ToString())
+        Finally
+            cn.Close()
         End Try
     End Sub
 
@@ -249,6 +253,7 @@ Public Class FrmPedidosHisto
             MsgBox("Atención! Hay una Orden de Compra en proceso, Guarda o Cancela para continuar.", MsgBoxStyle.Information)
             Exit Sub
         End If
+        If DGVDatos.CurrentRow Is Nothing Then Exit Sub
         ' After one successful access check, later opens skip frmAcceso for as long as this form
         ' instance lives.
         If PassReg = False Then
@@ -265,7 +270,7 @@ Public Class FrmPedidosHisto
             If CheckForm(frmPedidos) = True Then
                 frmPedidos.Close()
                 OCPFromHist = True
-                ' With an empty grid CurrentRow is Nothing, and this line throws.
+                ' CurrentRow is checked at the start of this routine, so it is set here.
                 NoOCP = DGVDatos.CurrentRow.Cells("IdReg").Value
                 frmPedidos.Show()
                 FrmMain.BtnOCProv.BackColor = Color.FromArgb(171, 103, 54)

@@ -73,6 +73,8 @@ Public Class FrmProdsNega
         Catch ex As Exception
             MsgBox(ex.ToString, MsgBoxStyle.Information)
 
+        Finally
+            Conexion.Close()
         End Try
     End Sub
 
@@ -116,7 +118,7 @@ Public Class FrmProdsNega
             Exit Sub
         End If
 
-        Dim CodArt As String = CStr(DGVLista.CurrentRow.Cells("Codigo").Value())
+        Dim CodArt As String = Convert.ToString(DGVLista.CurrentRow.Cells("Codigo").Value())
         If CodArt Is Nothing Or IsDBNull(CodArt) Or CodArt = "" Then
             MsgBox("Atención!, Primero seleccione un articulo para ajustar.", vbCritical + vbOKOnly, "Mensaje del Sistema")
             Exit Sub

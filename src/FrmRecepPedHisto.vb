@@ -67,6 +67,7 @@ Public Class FrmRecepPedHisto
             varConn.Close()
             varCmd = Nothing
         Catch ex As Exception
+            varConn.Close()
             MsgBox(ex.ToString, MsgBoxStyle.Information)
         End Try
     End Sub
@@ -206,6 +207,7 @@ Public Class FrmRecepPedHisto
             varConn.Close()
             varCmd = Nothing
         Catch ex As Exception
+            varConn.Close()
             MsgBox(ex.ToString, MsgBoxStyle.Information)
         End Try
     End Sub
@@ -249,6 +251,7 @@ Public Class FrmRecepPedHisto
         AbrirFormDatos()
     End Sub
     Sub AbrirFormDatos()
+        If DGVDatos.CurrentRow Is Nothing Then Exit Sub
         ' Editing from history is refused while frmRecepPed holds an unsaved receipt.
         If frmRecepPed.save Then
             MsgBox("Atención! Hay una Recepción en proceso, Guarda o Cancela para continuar.", MsgBoxStyle.Information)

@@ -24,10 +24,12 @@ Public Class FrmRepUniHCom
 
     'Para mover la ventana
     Private Sub lblEncabezado_MouseMove(sender As Object, e As MouseEventArgs) Handles lblEncabezado.MouseMove
+        If e.Button <> MouseButtons.Left Then Exit Sub                              'Solo con el botón izquierdo presionado
         Call ReleaseCapture()                                                       'Liberar el control
         Call SendMessage(Me.Handle, &H112&, &HF012&, 0)                             'Mensaje a Windows para arrastra la ventana
     End Sub
     Private Sub PanelBarraTitulo_MouseMove(sender As Object, e As MouseEventArgs) Handles PanelBarraTitulo.MouseMove
+        If e.Button <> MouseButtons.Left Then Exit Sub                              'Solo con el botón izquierdo presionado
         Call ReleaseCapture()                                                       'Liberar el control
         Call SendMessage(Me.Handle, &H112&, &HF012&, 0)                             'Mensaje a Windows para arrastra la ventana
     End Sub
@@ -86,27 +88,30 @@ Public Class FrmRepUniHCom
 
             ' Abrir la conexión con la base de datos
             objbd.Open()
+            Try
 
-            ' Cargar el primer conjunto de datos
-            If Sqlcmd <> "" Then
-                Dim consulta As New SqlCommand(Sqlcmd, objbd)
-                Dim da As New SqlDataAdapter With {
-                    .SelectCommand = consulta
-                }
-                da.Fill(DsDatos)
-            End If
+                ' Cargar el primer conjunto de datos
+                If Sqlcmd <> "" Then
+                    Dim consulta As New SqlCommand(Sqlcmd, objbd)
+                    Dim da As New SqlDataAdapter With {
+                        .SelectCommand = consulta
+                    }
+                    da.Fill(DsDatos)
+                End If
 
-            ' Cargar el segundo conjunto de datos
-            If Sqlcmd2 <> "" Then
-                Dim consulta2 As New SqlCommand(Sqlcmd2, objbd)
-                Dim da2 As New SqlDataAdapter With {
-                    .SelectCommand = consulta2
-                }
-                da2.Fill(DsDatos2)
-            End If
+                ' Cargar el segundo conjunto de datos
+                If Sqlcmd2 <> "" Then
+                    Dim consulta2 As New SqlCommand(Sqlcmd2, objbd)
+                    Dim da2 As New SqlDataAdapter With {
+                        .SelectCommand = consulta2
+                    }
+                    da2.Fill(DsDatos2)
+                End If
 
-            ' Cerrar la conexión con la base de datos
-            objbd.Close()
+            Finally
+                ' Cerrar la conexión con la base de datos
+                objbd.Close()
+            End Try
 
             ' Configuración del visor de reportes
             Dim visor As LocalReport = RPVDatos.LocalReport

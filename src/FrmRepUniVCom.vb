@@ -126,7 +126,8 @@ Public Class FrmRepUniVCom
 
             'COMANDO PARA CADA QUERY
 
-            SQLConexion.Open()
+            Try
+                SQLConexion.Open()
 
 
             If SQLQuery <> "" Then
@@ -146,7 +147,9 @@ Public Class FrmRepUniVCom
             End If
 
 
-            SQLConexion.Close()
+            Finally
+                SQLConexion.Close()
+            End Try
 
             'Reporte 
             With RPVDatos.LocalReport

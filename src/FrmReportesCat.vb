@@ -26,13 +26,17 @@ Public Class FrmReportesCat
     End Sub
 
     Private Sub lblEncabezado_MouseMove(sender As Object, e As MouseEventArgs) Handles lblEncabezado.MouseMove
-        ReleaseCapture()
-        SendMessage(Handle, &H112, &HF012, 0)
+        If e.Button = MouseButtons.Left Then
+            ReleaseCapture()
+            SendMessage(Handle, &H112, &HF012, 0)
+        End If
     End Sub
 
     Private Sub PanelBarraTitulo_MouseMove(sender As Object, e As MouseEventArgs) Handles PanelBarraTitulo.MouseMove
-        ReleaseCapture()
-        SendMessage(Handle, &H112, &HF012, 0)
+        If e.Button = MouseButtons.Left Then
+            ReleaseCapture()
+            SendMessage(Handle, &H112, &HF012, 0)
+        End If
     End Sub
     Private Sub FrmReportesCat_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
@@ -84,19 +88,23 @@ Public Class FrmReportesCat
 
             End Select
             con.Open()
-            ' Ejecutar consulta 1
-            If Consulta <> "" Then
-                Dim cmd1 As New SqlCommand(Consulta, con)
-                Dim da1 As New SqlDataAdapter(cmd1)
-                da1.Fill(dsConsulta)
-            End If
-            ' Ejecutar la consulta 2 (si está definida)
-            If Consulta2 <> "" Then
-                Dim cmd2 As New SqlCommand(Consulta2, con)
-                Dim da2 As New SqlDataAdapter(cmd2)
-                da2.Fill(dsCatalogo)
-            End If
-            con.Close()
+            Try
+                ' Ejecutar consulta 1
+                If Consulta <> "" Then
+                    Dim cmd1 As New SqlCommand(Consulta, con)
+                    Dim da1 As New SqlDataAdapter(cmd1)
+                    da1.Fill(dsConsulta)
+                End If
+                ' Ejecutar la consulta 2 (si está definida)
+                If Consulta2 <> "" Then
+                    Dim cmd2 As New SqlCommand(Consulta2, con)
+                    Dim da2 As New SqlDataAdapter(cmd2)
+                    da2.Fill(dsCatalogo)
+                End If
+            Finally
+                    con.Close()
+                    con.Dispose()
+            End Try
 
             ' Llenar el reporte
             With RPVDatos.LocalReport

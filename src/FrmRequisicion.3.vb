@@ -46,44 +46,45 @@ Partial Public Class FrmRequisicion
             MotivoAut=@MotivoAut WHERE NoReq=@NoReq"
 
             Try
-                Dim conn As New SqlConnection(cstring)
-                Dim cmd As New SqlCommand(SqlUpdate, conn)
+                Using conn As New SqlConnection(cstring)
+                    Dim cmd As New SqlCommand(SqlUpdate, conn)
 
-                conn.Open()
+                    conn.Open()
 
-                cmd.Parameters.AddWithValue("@Capturo", varUsuarioAcceso)
-                ' CInt throws on non-numeric text. The Catch below reports it and nothing is
-                ' written.
-                cmd.Parameters.AddWithValue("@NoReq", CInt(NoReq.Text))
-                cmd.Parameters.AddWithValue("@Estatus", Estatus.Text)
-                cmd.Parameters.AddWithValue("@Fecha", Fecha.Value)
-                cmd.Parameters.AddWithValue("@Proveedor", Proveedor.Text)
-                cmd.Parameters.AddWithValue("@Solicitante", Solicitante.Text)
-                cmd.Parameters.AddWithValue("@Depto", Depto.Text)
-                cmd.Parameters.AddWithValue("@TipoReq", TipoReq.Text)
-                cmd.Parameters.AddWithValue("@CargoA", CargoA.Text)
-                cmd.Parameters.AddWithValue("@POCliente", POCliente.Text)
-                cmd.Parameters.AddWithValue("@Prioridad", Prioridad.Text)
-                cmd.Parameters.AddWithValue("@NoOC", NoOC.Text)
-                cmd.Parameters.AddWithValue("@FechaOC", FechaOC.Text)
-                cmd.Parameters.AddWithValue("@EstatusOC", EstatusOC.Text)
-                cmd.Parameters.AddWithValue("@NoRecep", NoRecep.Text)
-                cmd.Parameters.AddWithValue("@FechaRecep", FechaRecep.Text)
-                cmd.Parameters.AddWithValue("@DiasTrans", DiasTrans.Text)
-                cmd.Parameters.AddWithValue("@Moneda", Moneda.Text)
-                ' Total holds C2 text from TotalizaReq. CDbl reads it under the current culture,
-                ' e.g. "$1,234.50" becomes 1234.5.
-                cmd.Parameters.AddWithValue("@Total", CDbl(Total.Text))
-                cmd.Parameters.AddWithValue("@Notas", Notas.Text)
-                cmd.Parameters.AddWithValue("@NombrePre", NombrePre.Text)
-                cmd.Parameters.AddWithValue("@CboPre", CboPre.Text)
-                cmd.Parameters.AddWithValue("@MotivoPre", MotivoPre.Text)
-                cmd.Parameters.AddWithValue("@NombreAut", NombreAut.Text)
-                cmd.Parameters.AddWithValue("@CboAut", CboAut.Text)
-                cmd.Parameters.AddWithValue("@MotivoAut", MotivoAut.Text)
+                    cmd.Parameters.AddWithValue("@Capturo", varUsuarioAcceso)
+                    ' CInt throws on non-numeric text. The Catch below reports it and nothing is
+                    ' written.
+                    cmd.Parameters.AddWithValue("@NoReq", CInt(NoReq.Text))
+                    cmd.Parameters.AddWithValue("@Estatus", Estatus.Text)
+                    cmd.Parameters.AddWithValue("@Fecha", Fecha.Value)
+                    cmd.Parameters.AddWithValue("@Proveedor", Proveedor.Text)
+                    cmd.Parameters.AddWithValue("@Solicitante", Solicitante.Text)
+                    cmd.Parameters.AddWithValue("@Depto", Depto.Text)
+                    cmd.Parameters.AddWithValue("@TipoReq", TipoReq.Text)
+                    cmd.Parameters.AddWithValue("@CargoA", CargoA.Text)
+                    cmd.Parameters.AddWithValue("@POCliente", POCliente.Text)
+                    cmd.Parameters.AddWithValue("@Prioridad", Prioridad.Text)
+                    cmd.Parameters.AddWithValue("@NoOC", NoOC.Text)
+                    cmd.Parameters.AddWithValue("@FechaOC", FechaOC.Text)
+                    cmd.Parameters.AddWithValue("@EstatusOC", EstatusOC.Text)
+                    cmd.Parameters.AddWithValue("@NoRecep", NoRecep.Text)
+                    cmd.Parameters.AddWithValue("@FechaRecep", FechaRecep.Text)
+                    cmd.Parameters.AddWithValue("@DiasTrans", DiasTrans.Text)
+                    cmd.Parameters.AddWithValue("@Moneda", Moneda.Text)
+                    ' Total holds C2 text from TotalizaReq. CDbl reads it under the current culture,
+                    ' e.g. "$1,234.50" becomes 1234.5.
+                    cmd.Parameters.AddWithValue("@Total", CDbl(Total.Text))
+                    cmd.Parameters.AddWithValue("@Notas", Notas.Text)
+                    cmd.Parameters.AddWithValue("@NombrePre", NombrePre.Text)
+                    cmd.Parameters.AddWithValue("@CboPre", CboPre.Text)
+                    cmd.Parameters.AddWithValue("@MotivoPre", MotivoPre.Text)
+                    cmd.Parameters.AddWithValue("@NombreAut", NombreAut.Text)
+                    cmd.Parameters.AddWithValue("@CboAut", CboAut.Text)
+                    cmd.Parameters.AddWithValue("@MotivoAut", MotivoAut.Text)
 
-                cmd.ExecuteNonQuery()
-                conn.Close()
+                    cmd.ExecuteNonQuery()
+                    conn.Close()
+                End Using
                 save = False
 
                 btnImprimir.Enabled = True
@@ -134,6 +135,8 @@ Partial Public Class FrmRequisicion
             cmd = Nothing
         Catch ex As Exception
             MsgBox(ex.ToString, vbInformation)
+        Finally
+            cn.Close()
         End Try
     End Sub
     ''' <summary>
@@ -285,29 +288,30 @@ Partial Public Class FrmRequisicion
 
     Public Sub LLenarComboLocal(cb As ComboBox, tblname As String, Campo1 As String, campo2 As String, drop As Boolean)
         Dim selQuery As String
-        Dim cn As New SqlConnection(cstring)
-        cn.Open()
+        Using cn As New SqlConnection(cstring)
+            cn.Open()
 
-        ' The names are joined straight into the SQL, so callers must pass fixed table and column
-        ' names.
-        selQuery = "SELECT " & Campo1 & " as c1, " & campo2 & " as c2  FROM " & tblname
-        Dim cmd As New SqlCommand
-        cmd.CommandText = selQuery
-        cmd.CommandType = CommandType.Text
-        cmd.Connection = cn
+            ' The names are joined straight into the SQL, so callers must pass fixed table and column
+            ' names.
+            selQuery = "SELECT " & Campo1 & " as c1, " & campo2 & " as c2  FROM " & tblname
+            Dim cmd As New SqlCommand
+            cmd.CommandText = selQuery
+            cmd.CommandType = CommandType.Text
+            cmd.Connection = cn
 
-        Dim da As New SqlDataAdapter(cmd)
-        Dim ds As New DataSet()
-        da.Fill(ds)
-        cn.Close()
+            Dim da As New SqlDataAdapter(cmd)
+            Dim ds As New DataSet()
+            da.Fill(ds)
+            cn.Close()
 
-        cb.DataSource = ds.Tables(0)
-        cb.DisplayMember = "c2"
-        ' Both members use c2, so SelectedValue returns the campo2 text. SelectedIndex -1 clears
-        ' the first row that binding selects.
-        cb.ValueMember = "c2"
-        cb.SelectedIndex = -1
-        cb.DroppedDown = drop
+            cb.DataSource = ds.Tables(0)
+            cb.DisplayMember = "c2"
+            ' Both members use c2, so SelectedValue returns the campo2 text. SelectedIndex -1 clears
+            ' the first row that binding selects.
+            cb.ValueMember = "c2"
+            cb.SelectedIndex = -1
+            cb.DroppedDown = drop
+        End Using
     End Sub
 
     Private Sub Codigo_Validated(sender As Object, e As EventArgs) Handles Codigo.Validated
@@ -323,9 +327,9 @@ Partial Public Class FrmRequisicion
             Exit Sub
         End If
 
-        ' A new line number is the current highest Linea plus one. Every run overwrites the line
-        ' number, quantity and price with fresh values.
-        Linea.Text = DMaxCriterio("Linea", "ReqDet", CriterioNumerico("NoReq", NoReq.Text)) + 1
+        ' A new line number is the current highest Linea plus one; a line being edited keeps its
+        ' number. Every run overwrites quantity and price with fresh values.
+        If EditRegReq = False Then Linea.Text = DMaxCriterio("Linea", "ReqDet", CriterioNumerico("NoReq", NoReq.Text)) + 1
         ' Quotes are doubled so the code can sit inside a SQL string literal.
         Descripcion.Text = DLookup("Descripcion", "Articulos", "Codigo='" & Replace(Codigo.Text, "'", "''") & "'")
         ' With quantity 1, Importe starts equal to the catalog price.
@@ -356,7 +360,7 @@ Partial Public Class FrmRequisicion
         End If
 
         ' Same as CargarNP, but the article is found by its description.
-        Linea.Text = DMaxCriterio("Linea", "ReqDet", CriterioNumerico("NoReq", NoReq.Text)) + 1
+        If EditRegReq = False Then Linea.Text = DMaxCriterio("Linea", "ReqDet", CriterioNumerico("NoReq", NoReq.Text)) + 1
         Codigo.Text = DLookup("Codigo", "Articulos", "Descripcion='" & Replace(Descripcion.Text, "'", "''") & "'")
         Cantidad.Text = 1
         Precio.Text = FormatCurrency(DLookup("PrecioC", "Articulos", "Descripcion='" & Replace(Descripcion.Text, "'", "''") & "'"), 2)
@@ -476,24 +480,25 @@ Partial Public Class FrmRequisicion
         End If
 
         Try
-            Dim conn As New SqlConnection(cstring)
-            Dim cmd As New SqlCommand(sqlins, conn)
+            Using conn As New SqlConnection(cstring)
+                Dim cmd As New SqlCommand(sqlins, conn)
 
-            conn.Open()
-            cmd.Parameters.AddWithValue("@IdReq", Id.Text)
-            cmd.Parameters.AddWithValue("@NoReq", NoReq.Text)
-            cmd.Parameters.AddWithValue("@Linea", Linea.Text)
-            cmd.Parameters.AddWithValue("@Codigo", Codigo.Text)
-            cmd.Parameters.AddWithValue("@Descripcion", Descripcion.Text)
-            cmd.Parameters.AddWithValue("@UDM", Udm.Text)
-            cmd.Parameters.AddWithValue("@Cantidad", Cantidad.Text)
-            cmd.Parameters.AddWithValue("@Precio", CDbl(Precio.Text))
-            cmd.Parameters.AddWithValue("@Importe", CDbl(Importe.Text))
-            cmd.Parameters.AddWithValue("@Prioridad", PrioridadLin.Text)
-            cmd.Parameters.AddWithValue("@TipoMov", TipoMov.Text)
+                conn.Open()
+                cmd.Parameters.AddWithValue("@IdReq", Id.Text)
+                cmd.Parameters.AddWithValue("@NoReq", NoReq.Text)
+                cmd.Parameters.AddWithValue("@Linea", Linea.Text)
+                cmd.Parameters.AddWithValue("@Codigo", Codigo.Text)
+                cmd.Parameters.AddWithValue("@Descripcion", Descripcion.Text)
+                cmd.Parameters.AddWithValue("@UDM", Udm.Text)
+                cmd.Parameters.AddWithValue("@Cantidad", Cantidad.Text)
+                cmd.Parameters.AddWithValue("@Precio", CDbl(Precio.Text))
+                cmd.Parameters.AddWithValue("@Importe", CDbl(Importe.Text))
+                cmd.Parameters.AddWithValue("@Prioridad", PrioridadLin.Text)
+                cmd.Parameters.AddWithValue("@TipoMov", TipoMov.Text)
 
-            cmd.ExecuteNonQuery()
-            conn.Close()
+                cmd.ExecuteNonQuery()
+                conn.Close()
+            End Using
 
             ' The grid is reloaded before the total is computed, because TotalizaReq sums the grid
             ' rows.
@@ -545,14 +550,15 @@ Partial Public Class FrmRequisicion
             Dim sql As String = "DELETE FROM ReqDet WHERE NoReq=@NoReq AND Linea=@Linea"
 
             Try
-                Dim conn As New SqlConnection(cstring)
-                Dim cmd As New SqlCommand(sql, conn)
+                Using conn As New SqlConnection(cstring)
+                    Dim cmd As New SqlCommand(sql, conn)
 
-                conn.Open()
-                cmd.Parameters.AddWithValue("@NoReq", NoReq.Text)
-                cmd.Parameters.AddWithValue("@Linea", Linea.Text)
-                cmd.ExecuteNonQuery()
-                conn.Close()
+                    conn.Open()
+                    cmd.Parameters.AddWithValue("@NoReq", NoReq.Text)
+                    cmd.Parameters.AddWithValue("@Linea", Linea.Text)
+                    cmd.ExecuteNonQuery()
+                    conn.Close()
+                End Using
 
                 MsgBox("Atención! Partida eliminada exitosamente.", vbInformation, "Mensaje del Sistema")
 

@@ -131,7 +131,11 @@ Partial Public Class FrmRequisicion
             PassReg = True
 
             ' Capturar el valor de Id desde el TextBox
-            Dim OriginalId As Integer = CInt(Id.Text)
+            Dim OriginalId As Integer
+            If Not Integer.TryParse(Id.Text, OriginalId) Then
+                MessageBox.Show($"Atención, No se pudo duplicar la requisición.", "Mensaje del Sistema", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Exit Sub
+            End If
             Dim connStr As String = cstring
             Dim vNewReqID As Integer = 0
             Dim vNewNoReq As Integer = 0

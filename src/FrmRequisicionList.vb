@@ -65,6 +65,8 @@ Public Class FrmRequisicionList
             command = Nothing
         Catch ex As Exception
             MsgBox(ex.ToString, MsgBoxStyle.Information)
+        Finally
+            cnn.Dispose()
         End Try
     End Sub
     ''' <summary>
@@ -312,6 +314,8 @@ Public Class FrmRequisicionList
             command = Nothing
         Catch ex As Exception
             MsgBox(ex.ToString, MsgBoxStyle.Information)
+        Finally
+            cnn.Dispose()
         End Try
     End Sub
     Private Sub dtpHasta_ValueChanged(sender As Object, e As EventArgs) Handles dtpHasta.ValueChanged
@@ -343,6 +347,7 @@ Public Class FrmRequisicionList
         Frm.lblEncabezado.Text = "Reporte: Historial Requisiciones"
         Frm.Text = "Reporte: Historial Requisiciones"
         Frm.ShowDialog()
+        Frm.Dispose()
     End Sub
     ''' <summary>
     ''' Fires only on a cell's content, not on empty cell space.

@@ -84,20 +84,23 @@ Public Class FrmRptListaV
 
             ' Apertura de conexión
             cn.Open()
-            ' Llenado del DataSet con Articulos
-            If sqlQuery1 <> "" Then
-                Dim adp As New SqlDataAdapter(New SqlCommand(sqlQuery1, cn))
-                adp.Fill(ds)
-            End If
+            Try
+                ' Llenado del DataSet con Articulos
+                If sqlQuery1 <> "" Then
+                    Dim adp As New SqlDataAdapter(New SqlCommand(sqlQuery1, cn))
+                    adp.Fill(ds)
+                End If
 
-            ' Llenado del DataSet con Componentes
-            If sqlQuery2 <> "" Then
-                Dim adp2 As New SqlDataAdapter(New SqlCommand(sqlQuery2, cn))
-                adp2.Fill(ds2)
-            End If
+                ' Llenado del DataSet con Componentes
+                If sqlQuery2 <> "" Then
+                    Dim adp2 As New SqlDataAdapter(New SqlCommand(sqlQuery2, cn))
+                    adp2.Fill(ds2)
+                End If
 
-            ' Cierre de conexión
-            cn.Close()
+            Finally
+                ' Cierre de conexión
+                cn.Close()
+            End Try
             'Asignación del DataSource al ReportViewer
             With RPVDatos.LocalReport
                 .DataSources.Clear()
@@ -140,6 +143,7 @@ Public Class FrmRptListaV
             RPVDatos.SetDisplayMode(Microsoft.Reporting.WinForms.DisplayMode.PrintLayout)
             RPVDatos.RefreshReport()
         Catch ex As Exception
+            MessageBox.Show("Error al cargar el reporte: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
     'DoubleClic

@@ -123,6 +123,7 @@ Public Class FrmSalidas
 
         Catch ex As Exception
             MsgBox(ex.ToString, MsgBoxStyle.Critical)
+            ConnStr.Close()
         End Try
     End Sub
 
@@ -292,11 +293,13 @@ Public Class FrmSalidas
                 Me.btnImprimir.Enabled = False
                 Me.btnEliminar.Enabled = True
                 ' save becomes True only after the header row exists. If the insert fails, the
-                ' form is unlocked with a number shown but save stays False.
+                ' form is locked again with no number shown and save stays False.
                 save = True
 
             Catch ex As Exception
                 MsgBox(ex.ToString)
+                Me.NoSalida.Text = ""
+                Call BloquearSal(True)
             End Try
 
         Else
@@ -610,8 +613,8 @@ Public Class FrmSalidas
                     ' shows a message and the loop goes on to the next.
                     For Iteracion = 0 To Ds.Tables(0).Rows.Count - 1
                         Dim CodigoCombo As String = Convert.ToString(Ds.Tables(0).Rows(Iteracion)("Codigo")).Replace("'", "''")
+                        Dim Cn As New SqlConnection(cstring)
                         Try
-                            Dim Cn As New SqlConnection(cstring)
                             Dim Cmd As New SqlCommand(Qry, Cn)
                             Cn.Open()
                             Cmd.Parameters.AddWithValue("@IdSalida", Me.IdReg.Text)
@@ -634,6 +637,7 @@ Public Class FrmSalidas
                             Cn.Close()
                         Catch ex As Exception
                             MsgBox(ex.ToString)
+                            Cn.Close()
                         End Try
 
                     Next
@@ -772,9 +776,7 @@ Public Class FrmSalidas
             If VarClaveOK = True Then
                 PassReg = True
 
-                ' The status is set on screen before the UPDATE because the UPDATE reads Estatus
-                ' from this field.
-                Me.Estatus.Text = "OPER. TERMINADA"
+                ' The status is shown on screen only after the UPDATE has stored it.
 
                 Qry = "UPDATE Salidas SET Capturo=@Capturo, NoSalida=@NoSalida, Estatus=@Estatus, Fecha=@Fecha, " &
                       "POCliente=@POCliente, CargoA=@CargoA, Autorizo=@Autorizo, Solicitante=@Solicitante, Notas=@Notas, " &
@@ -785,7 +787,7 @@ Public Class FrmSalidas
                     Cn.Open()
                     Cmd.Parameters.AddWithValue("@Capturo", Me.Capturo.Text)
                     Cmd.Parameters.AddWithValue("@NoSalida", Me.NoSalida.Text)
-                    Cmd.Parameters.AddWithValue("@Estatus", Me.Estatus.Text)
+                    Cmd.Parameters.AddWithValue("@Estatus", "OPER. TERMINADA")
                     Cmd.Parameters.AddWithValue("@Fecha", Me.Fecha.Value)
                     Cmd.Parameters.AddWithValue("@POCliente", Me.POCliente.Text)
                     Cmd.Parameters.AddWithValue("@Solicitante", Me.Solicitante.Text)
@@ -800,6 +802,7 @@ Public Class FrmSalidas
 
                     Cmd.ExecuteNonQuery()
                     Cn.Close()
+                    Me.Estatus.Text = "OPER. TERMINADA"
 
                     ' save is cleared here so that closing the form no longer warns about an
                     ' unsaved issue.
@@ -854,7 +857,7 @@ Public Class FrmSalidas
                 ExVta = DLookup("ExistenciaVta", "Articulos", "Codigo='" & CodigoArt & "'")
                 ExVta = ExVta - CDbl(Ds.Tables(0).Rows(Iteracion)("CantSalida"))
                 '=========== USO DEL COMANDO DIRECTO PARA CARGAR VARIOS CAMPOS EN UN SOLO UPDATE==========================
-                QryInsUpDel("UPDATE Articulos SET Existencia =" & Existencia & ", ExistenciaVTA= " & ExVta & " WHERE Codigo='" & CodigoArt & "'")
+                QryInsUpDel("UPDATE Articulos SET Existencia = Existencia - " & SalidaU & ", ExistenciaVTA = ExistenciaVTA - " & CDbl(Ds.Tables(0).Rows(Iteracion)("CantSalida")) & " WHERE Codigo='" & CodigoArt & "'")
 
                 '========== MARCA LA LINEA COMO PROCESADA PARA NO DOBLE VALOR A BAJAS DE INVENTARIO
                 QryInsUpDel("UPDATE SalidasDet SET AI =" & "'true'" & " WHERE Linea=" & Ds.Tables(0).Rows(Iteracion)("Linea") & " and NoSalida=" & Me.NoSalida.Text & "")
@@ -1022,8 +1025,9 @@ Public Class FrmSalidas
         Dim NoSal As String
         If e.KeyCode = Keys.Enter Then
             ' The combo shows "NoSalida-CargoA", for example "58-NOMINAS", so the number is the
-            ' part before the first dash. Text that does not start with a number makes CInt throw
+            ' part before the first dash. Text that does not start with a number is ignored
             ' here.
+            If Not IsNumeric(CboBusSal.Text.Split("-"c)(0)) Then Exit Sub
             NoSal = CInt(CboBusSal.Text.Split("-"c)(0))
             CargaForm(CInt(NoSal))
         End If
@@ -1037,6 +1041,10 @@ Public Class FrmSalidas
 
     '========================================================= CARGA REGISTROS DESLIZADOR =============================================
     Sub CargaForm(ByVal VarNumeroSAL As Integer)
+        If save = True Then
+            MsgBox("Atención! Hay una Salida de Articulos en proceso, Guarda o Cancela para continuar.", vbInformation)
+            Exit Sub
+        End If
 
         If Not PassReg Then
             VarOpcion = "Salidas de Articulos"
@@ -1092,6 +1100,7 @@ Public Class FrmSalidas
 
             Catch ex As Exception
                 MsgBox(ex.ToString, MsgBoxStyle.Critical)
+                ConnStr.Close()
             End Try
         Else
             MsgBox("Contraseña incorrecta o usuario no autorizado", vbInformation, "Mensaje del Sistema")

@@ -83,6 +83,8 @@ Public Class FrmSalidasHisto
             cmd = Nothing
         Catch ex As Exception
             MsgBox(ex.ToString)
+        Finally
+            connection.Dispose()
         End Try
     End Sub
 
@@ -237,6 +239,8 @@ Public Class FrmSalidasHisto
             cmd = Nothing
         Catch ex As Exception
             MsgBox(ex.ToString)
+        Finally
+            connection.Dispose()
         End Try
     End Sub
 

@@ -4,6 +4,8 @@ Imports System.Runtime.InteropServices
 Public Class FrmSecuenciaOp
     Dim save As Boolean = False
     Dim PassReg As Boolean
+    Dim IdOpCopia As Object
+    Dim NoRegOpCopia As Object
     <DllImport("user32.Dll", EntryPoint:="ReleaseCapture")>
     Private Shared Sub ReleaseCapture()
     End Sub
@@ -81,19 +83,20 @@ Public Class FrmSecuenciaOp
 
                 Try
 
-                    Dim conn As New SqlConnection(cstring)
-                    Dim cmd As New SqlCommand(q, conn)
-                    conn.Open()
+                    Using conn As New SqlConnection(cstring)
+                        Dim cmd As New SqlCommand(q, conn)
+                        conn.Open()
 
-                    ' The record number is the highest existing NoReg plus one, computed just
-                    ' before the insert; with 41 as the highest, the new record gets 42.
-                    NoRegistro.Text = DMax("NoReg", "SecuenciaOpMaster") + 1
+                        ' The record number is the highest existing NoReg plus one, computed just
+                        ' before the insert; with 41 as the highest, the new record gets 42.
+                        NoRegistro.Text = DMax("NoReg", "SecuenciaOpMaster") + 1
 
-                    cmd.Parameters.AddWithValue("@NoReg", NoRegistro.Text)
-                    cmd.Parameters.AddWithValue("@Fecha", Fecha.Text)
-                    Id.Text = cmd.ExecuteScalar()
-                    conn.Close()
-                    cmd = Nothing
+                        cmd.Parameters.AddWithValue("@NoReg", NoRegistro.Text)
+                        cmd.Parameters.AddWithValue("@Fecha", Fecha.Text)
+                        Id.Text = cmd.ExecuteScalar()
+                        conn.Close()
+                        cmd = Nothing
+                    End Using
 
 
                     ' save stays True until Grabar or Eliminar clears it, and while it is set
@@ -327,6 +330,8 @@ Public Class FrmSecuenciaOp
 
         Catch ex As Exception
             MsgBox(ex.ToString, vbCritical)
+        Finally
+            conn.Close()
         End Try
 
     End Sub
@@ -415,6 +420,8 @@ Public Class FrmSecuenciaOp
             cmd = Nothing
         Catch ex As Exception
             MsgBox(ex.ToString, vbInformation)
+        Finally
+            conn.Close()
         End Try
     End Sub
     ''' <summary>
@@ -620,6 +627,8 @@ Public Class FrmSecuenciaOp
 
             Catch ex As Exception
                 MsgBox(ex.ToString, vbCritical)
+            Finally
+                conn.Close()
             End Try
 
             ' The material lookup runs even if the master query failed.
@@ -777,6 +786,8 @@ Public Class FrmSecuenciaOp
         Else
             NoRegOp = CInt(NoRegistro.Text)
             IdOp = CInt(Id.Text)
+            NoRegOpCopia = NoRegOp
+            IdOpCopia = IdOp
             MsgBox("Atención!, Secuencia de operaciones copiados al portapapeles con éxito.", vbInformation, "Mensaje del Sistema")
         End If
 
@@ -795,7 +806,9 @@ Public Class FrmSecuenciaOp
 
                         ' The destination's existing steps are removed first, so pasting replaces
                         ' the sequence rather than appending to it.
-                        QryInsUpDel("DELETE FROM SecuenciaOpDet where IdOp=" & CInt(Id.Text) & " and NoReg=" & CInt(NoRegistro.Text) & "")
+                        Using del As New SqlCommand("DELETE FROM SecuenciaOpDet where IdOp=" & CInt(Id.Text) & " and NoReg=" & CInt(NoRegistro.Text) & "", con, tx)
+                            del.ExecuteNonQuery()
+                        End Using
                         Dim IdOpDest As Integer = CInt(Id.Text)
                         Dim NoRegDest As Integer = CInt(NoRegistro.Text)
                         Dim NoParteDest As String = NoParte.Text
@@ -826,11 +839,9 @@ Public Class FrmSecuenciaOp
                             cmd.Parameters.Add("@IdOpDest", SqlDbType.Int).Value = IdOpDest
                             cmd.Parameters.Add("@NoRegDest", SqlDbType.Int).Value = NoRegDest
                             cmd.Parameters.Add("@NoParteDest", SqlDbType.VarChar, 100).Value = NoParteDest
-                            ' IdOp and NoRegOp are the form-level values set by BtnCopiar, and
-                            ' btnImprimir sets them too, so printing a record after copying makes
-                            ' that record the paste source.
-                            cmd.Parameters.Add("@IdOpScr", SqlDbType.Int).Value = IdOp
-                            cmd.Parameters.Add("@NoRegScr", SqlDbType.Int).Value = NoRegOp
+                            ' IdOpCopia and NoRegOpCopia are the values remembered by BtnCopiar.
+                            cmd.Parameters.Add("@IdOpScr", SqlDbType.Int).Value = IdOpCopia
+                            cmd.Parameters.Add("@NoRegScr", SqlDbType.Int).Value = NoRegOpCopia
                             cmd.ExecuteNonQuery()
                         End Using
 

@@ -17,17 +17,19 @@ Public Class FrmUniversalReportV
     End Sub
     'Mover formulario
     Private Sub lblEncabezado_MouseMove(sender As Object, e As MouseEventArgs) Handles lblEncabezado.MouseMove
+        If e.Button <> MouseButtons.Left Then Return
         ReleaseCapture()
         SendMessage(Me.Handle, &H112, &HF012, 0)
     End Sub
     'Mover formulario
     Private Sub PanelBarraTitulo_MouseMove(sender As Object, e As MouseEventArgs) Handles PanelBarraTitulo.MouseMove
+        If e.Button <> MouseButtons.Left Then Return
         ReleaseCapture()
         SendMessage(Me.Handle, &H112, &HF012, 0)
     End Sub
 
     Private Sub FrmUniversalReportV_Load(sender As Object, e As EventArgs) Handles Me.Load
-        Dim strCadenaSQL As SqlClient.SqlConnection
+        Dim strCadenaSQL As SqlClient.SqlConnection = Nothing
         Dim objSelectCommand As SqlClient.SqlCommand
         Dim objSqlAdapter As SqlClient.SqlDataAdapter
         Dim dsreporte As DataSet
@@ -174,6 +176,8 @@ Public Class FrmUniversalReportV
             RPVDatos.SetDisplayMode(DisplayMode.PrintLayout)
         Catch ex As Exception
             MessageBox.Show(ex.Message, My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            If strCadenaSQL IsNot Nothing Then strCadenaSQL.Dispose()
         End Try
         RPVDatos.RefreshReport()
 

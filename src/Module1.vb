@@ -72,7 +72,7 @@ Module Module1
         Return Nothing ' Si no está abierto, se devuelve `Nothing`
     End Function
     Public Sub IsValidEmail(Email As TextBox)
-        Static Regula As New Regex("^[_a-z0-9-]+(.[a-z0-9-]+)@[a-z0-9-]+(.[a-z0-9-]+)*(.[a-z]{2,4})$")
+        Static Regula As New Regex("^[_a-z0-9-]+(.[a-z0-9-]+)*@[a-z0-9-]+(.[a-z0-9-]+)*(.[a-z]{2,4})$", RegexOptions.IgnoreCase)
         If Regula.IsMatch(Email.Text) = False Then
             MsgBox("Atención! El correo electrónico ingresado no es válido.", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "Mensaje del Sistema")
             Email.Text = ""
@@ -298,7 +298,7 @@ Module Module1
             End If
             Using connection As New SqlConnection(GlobalVariables.cstring)
                 Dim command As SqlCommand = connection.CreateCommand()
-                command.CommandText = String.Format("SELECT " & Campo & " FROM " & Tabla & " order by " & Idcampo)
+                command.CommandText = String.Format("SELECT " & Campo & ", " & Idcampo & " FROM " & Tabla & " order by " & Idcampo)
                 Dim dataAdapter As New SqlDataAdapter(command)
                 Dim dataTable As New DataTable()
                 dataAdapter.Fill(dataTable)
@@ -584,6 +584,8 @@ Module Module1
             objConnection.Close()
         Catch ex As Exception
             MsgBox(ex.ToString, MsgBoxStyle.Critical)
+        Finally
+            objConnection.Close()
         End Try
         Return Acceso
     End Function
@@ -1159,6 +1161,8 @@ Module Module1
             Return True
         Catch ex As SmtpException
             Return False
+        Finally
+            myAttachment.Dispose()
         End Try
     End Function
     Public Sub EnviarCorreoUserPass(ByVal varTo As String, varMenssage As String, ByVal varPath As String, ByVal varSubject As String, Correo As String, Pass As String)
@@ -1237,7 +1241,7 @@ Module Module1
                 mail.From = New MailAddress("sftadmin@company.example", "DEPTO COMPRAS - GARVETOR")
                 mail.ReplyToList.Add(New MailAddress("compras1@company.example"))
                 mail.ReplyToList.Add(New MailAddress("compras2@company.example"))
-                mail.ReplyToList.Add(New MailAddress("ingenieria.@company.example"))
+                mail.ReplyToList.Add(New MailAddress("ingenieria@company.example"))
             End If
 
             'A DONDE SE VA A ENVIAR EL CORREO
@@ -1263,7 +1267,9 @@ Module Module1
             'AHORA SIMPLEMENTE ENVIAMOS EL CORREO USANDO EL METODO 'SEND'
 
 
-            smtp.Send(mail)
+            Using mail
+                smtp.Send(mail)
+            End Using
             MsgBox("Atención!, el correo fue enviado con éxito.", MsgBoxStyle.Information, "Mensaje del Sistema.")
             GlobalVariables.VarEmailEstatus = True
         Catch ex As Exception
@@ -1405,15 +1411,17 @@ Module Module1
         Try
             'PEQUEÑO OBJETO STREAM PARA HACER LA TRANSFERENCIA DEL CONTENIDO
             Dim _Stream As System.IO.Stream = _FtpWebRequest.GetRequestStream()
-            'LEE EL CONTENIDO DEL ARCHIVO FISICO EN BLOQUES DEL TAMAÑO $BufferSize
-            Dim contentLen = _FileStream.Read(_Buffer, 0, _BufferLength)
-            'CICLO QUE LEERA LOS BLOQUES Y LOS ESCRIBIRA AL STREAM
-            Do While contentLen <> 0
-                _Stream.Write(_Buffer, 0, contentLen)
-                contentLen = _FileStream.Read(_Buffer, 0, _BufferLength)
-            Loop
-            _Stream.Close()
-            _Stream.Dispose()
+            Using _Stream
+                'LEE EL CONTENIDO DEL ARCHIVO FISICO EN BLOQUES DEL TAMAÑO $BufferSize
+                Dim contentLen = _FileStream.Read(_Buffer, 0, _BufferLength)
+                'CICLO QUE LEERA LOS BLOQUES Y LOS ESCRIBIRA AL STREAM
+                Do While contentLen <> 0
+                    _Stream.Write(_Buffer, 0, contentLen)
+                    contentLen = _FileStream.Read(_Buffer, 0, _BufferLength)
+                Loop
+                _Stream.Close()
+                _Stream.Dispose()
+            End Using
             _FileStream.Close()
             _FileStream.Dispose()
             MsgBox("Atención! archivo subido con exito.")
@@ -1421,6 +1429,8 @@ Module Module1
         Catch _Exception As Exception
             MessageBox.Show(_Exception.Message, "Upload Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             GlobalVariables.VarUpload = False
+        Finally
+            _FileStream.Close()
         End Try
     End Sub
     Public Sub EdadExacta(ByVal DiaNac As Integer, ByVal MesNac As Integer, ByVal AnoNac As Integer)
@@ -1468,6 +1478,8 @@ Module Module1
             Return TempImage
         Catch ex As Exception
             Return My.Resources.sin_fotos
+        Finally
+            If cn IsNot Nothing Then cn.Close()
         End Try
 
     End Function

@@ -4,6 +4,7 @@ Public Class frmAsigFact
     Private Declare Sub SendMessage Lib "user32.Dll" (ByVal hWnd As IntPtr, ByVal wMsg As Int32, ByVal wParam As Int32, ByVal lParam As Int32)
 
     Private Sub PanelBarraTitulo_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PanelBarraTitulo.MouseMove
+        If e.Button <> Windows.Forms.MouseButtons.Left Then Exit Sub
         ReleaseCapture()
         ' WM_SYSCOMMAND (&H112) with SC_MOVE plus HTCAPTION (&HF012) starts a window drag. The
         ' form has no border or title bar, so this panel stands in for one.
@@ -11,6 +12,7 @@ Public Class frmAsigFact
     End Sub
 
     Private Sub lblEmpresa_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lblEmpresa.MouseMove
+        If e.Button <> Windows.Forms.MouseButtons.Left Then Exit Sub
         ReleaseCapture()
         SendMessage(Handle, &H112, &HF012, 0)
     End Sub
@@ -43,6 +45,8 @@ Public Class frmAsigFact
         QryInsUpDel("UPDATE RecepPed SET NoFactura ='" & NuevoNoFact.Text.Replace("'", "''") & "', FechaFac='" & vFecFac & "' WHERE NoRecep=" & Val(frmRecepPed.NoRecep.Text) & " and NoPedido=" & Val(frmRecepPed.NoPedido.Text) & "")
         frmRecepPed.NoFactura.Text = NuevoNoFact.Text
         frmRecepPed.FechaFac.Value = FechaFac.Value
+        frmRecepPed.FechaFac.Format = FechaFac.Format
+        frmRecepPed.FechaFac.CustomFormat = FechaFac.CustomFormat
 
         Me.Close()
     End Sub

@@ -48,6 +48,8 @@ Public Class frmCatUniversal
             connection.Close()
         Catch ex As Exception
             MsgBox(ex.ToString, MsgBoxStyle.Information)
+        Finally
+            connection.Close()
         End Try
     End Sub
     Sub GuardarDGV()

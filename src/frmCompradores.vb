@@ -10,6 +10,7 @@ Public Class frmCompradores
     Dim sql, table As String
     Private cbox As ComboBox
     Private tTitulo As String
+    Private guardado As Boolean
 
     Public Sub setTitulo(ByVal titulo As String)
         tTitulo = titulo
@@ -56,13 +57,15 @@ Public Class frmCompradores
             DataGridView1.Columns(7).Width = 70
             DataGridView1.Columns(8).Width = 90
 
-            connection.Close()
         Catch ex As Exception
             MsgBox(ex.ToString, MsgBoxStyle.Information)
+        Finally
+            connection.Close()
         End Try
     End Sub
 
     Public Sub GuardarDGV()
+        guardado = False
         Try
             ' The builder derives the insert, update and delete commands from the adapter's
             ' select, so CargarDGV1 must have run first; otherwise the error only shows in a
@@ -76,6 +79,7 @@ Public Class frmCompradores
                 adapter.Update(changes)
             End If
 
+            guardado = True
             MsgBox("Datos Guardados.", MsgBoxStyle.Information)
 
         Catch ex As Exception
@@ -85,6 +89,7 @@ Public Class frmCompradores
 
     Private Sub btnGrabar_Click(sender As Object, e As EventArgs) Handles btnGrabar.Click
         GuardarDGV()
+        If Not guardado Then Exit Sub
         LlenarDatosFormulario()
         Me.Close()
     End Sub

@@ -6,6 +6,7 @@ Public Class frmMail
 
     'Mover form
     Private Sub PanelBarraTitulo_MouseMove(sender As Object, e As MouseEventArgs) Handles PanelBarraTitulo.MouseMove
+        If e.Button <> MouseButtons.Left Then Exit Sub
         ReleaseCapture()
         ' The form has no border, so this replaces title-bar dragging. Releasing the mouse capture
         ' and sending WM_SYSCOMMAND with SC_MOVE plus HTCAPTION (&HF012) lets Windows move the
@@ -18,6 +19,7 @@ Public Class frmMail
 
     Private Sub frmMail_MouseMove(sender As Object, e As MouseEventArgs) Handles Me.MouseMove
         ' Same drag handling for presses on the form's own background.
+        If e.Button <> MouseButtons.Left Then Exit Sub
         ReleaseCapture()
         SendMessage(Me.Handle, &H112&, &HF012&, 0)
     End Sub

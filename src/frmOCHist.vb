@@ -8,6 +8,7 @@ Public Class FrmOCHist
     End Sub
     Dim PassReg As Boolean
     Private Sub PanelBarraTitulo_MouseMove(sender As Object, e As MouseEventArgs) Handles PanelBarraTitulo.MouseMove
+        If e.Button <> MouseButtons.Left Then Exit Sub
         ReleaseCapture()
         ' The form has no border, so dragging the title bar or its label sends the standard
         ' Windows system-move command (WM_SYSCOMMAND, SC_MOVE plus HTCAPTION). ReleaseCapture must
@@ -15,6 +16,7 @@ Public Class FrmOCHist
         SendMessage(Me.Handle, &H112&, &HF012&, 0)
     End Sub
     Private Sub lblEmpresa_MouseMove(sender As Object, e As MouseEventArgs) Handles lblEmpresa.MouseMove
+        If e.Button <> MouseButtons.Left Then Exit Sub
         ReleaseCapture()
         SendMessage(Me.Handle, &H112&, &HF012&, 0)
     End Sub
@@ -63,6 +65,8 @@ Public Class FrmOCHist
             com = Nothing
         Catch ex As Exception
             MsgBox(ex.ToString, MsgBoxStyle.Information)
+        Finally
+            sqlCon.Dispose()
         End Try
     End Sub
 
@@ -201,6 +205,8 @@ Public Class FrmOCHist
             com = Nothing
         Catch ex As Exception
             MsgBox(ex.ToString, MsgBoxStyle.Information)
+        Finally
+            sqlCon.Dispose()
         End Try
 
     End Sub

@@ -108,6 +108,8 @@ Public Class frmProveedores
             cmd = Nothing
         Catch ex As Exception
             MsgBox(ex.ToString, MsgBoxStyle.Information)
+        Finally
+            conn.Close()
         End Try
 
     End Sub
@@ -265,6 +267,8 @@ Public Class frmProveedores
             cmd = Nothing
         Catch ex As Exception
             MsgBox(ex.ToString, MsgBoxStyle.Information)
+        Finally
+            conn.Close()
         End Try
 
     End Sub
@@ -436,8 +440,8 @@ Public Class frmProveedores
                 "Ext2=@Ext2, Notas=@Notas, Credito=@Credito, LimiteCred=@LimiteCred, Plazo=@Plazo WHERE id =@Id"
         End If
 
+        Dim conn As SqlConnection = New SqlConnection(cstring)
         Try
-            Dim conn As SqlConnection = New SqlConnection(cstring)
             Dim comm As SqlCommand = New SqlCommand(sTSQL, conn)
             conn.Open()
             '-----------------------------------------------------------------------
@@ -496,6 +500,8 @@ Public Class frmProveedores
 
             MsgBox(ex.ToString, MsgBoxStyle.OkOnly)
 
+        Finally
+            conn.Close()
         End Try
 
     End Sub
@@ -680,7 +686,7 @@ Public Class frmProveedores
 
                 ' An empty FechaEval gets the blank custom format. Otherwise Short is restored,
                 ' because Nuevo may have left the custom one set.
-                If DGVProve.CurrentRow.Cells("FechaEval").Value = "" Then
+                If IsDBNull(DGVProve.CurrentRow.Cells("FechaEval").Value) OrElse DGVProve.CurrentRow.Cells("FechaEval").Value.ToString() = "" Then
 
                     FechaEval.Format = DateTimePickerFormat.Custom
                     FechaEval.CustomFormat = " "
@@ -721,6 +727,8 @@ Public Class frmProveedores
         '-----------------------------------------------------------------------
         ' Resgistro Nuevo (No Guardado)
         '-----------------------------------------------------------------------
+        If Id.Text = "" And save = False Then Exit Sub
+
         If Id.Text Is Nothing Or IsDBNull(Id.Text) = True Or Id.Text = "" And save = True Then
 
             If MsgBox("Atención! El registro no ha sido guardado, seguro de eliminar la captura actual?", MsgBoxStyle.YesNo, "Mensaje del Sistema") = 6 Then
@@ -813,8 +821,8 @@ Public Class frmProveedores
 
         If OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
 
-            ' Image.FromFile keeps the file open for as long as the image is in use.
-            Foto.Image = Image.FromFile(OpenFileDialog1.FileName)
+            ' The file is read into memory, so it is not kept open while the image is in use.
+            Foto.Image = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
             Foto.SizeMode = PictureBoxSizeMode.Zoom
 
         End If
@@ -839,7 +847,7 @@ Public Class frmProveedores
             Dim ms As New MemoryStream
             Dim bytImage As Byte()
             Me.Foto.Image.Save(ms, Me.Foto.Image.RawFormat)
-            bytImage = ms.GetBuffer()
+            bytImage = ms.ToArray()
             ' Guarda la imagen en la tabla SQL
 
             Dim Conn As New SqlConnection()
@@ -852,13 +860,16 @@ Public Class frmProveedores
             Dim ms2 As New MemoryStream
             ' The logo is always stored as JPEG, whatever format the chosen file had.
             Me.Foto.Image.Save(ms2, ImageFormat.Jpeg)
-            Parametro.SqlValue = ms2.GetBuffer()
+            Parametro.SqlValue = ms2.ToArray()
             cmd.Parameters.Add(Parametro)
             cmd.Parameters.AddWithValue("@Id", Id.Text)
 
             Conn.Open()
-            cmd.ExecuteNonQuery()
-            Conn.Close()
+            Try
+                cmd.ExecuteNonQuery()
+            Finally
+                Conn.Close()
+            End Try
             MsgBox("Logo proveedor registrado con éxito.", vbInformation)
 
         Catch ex As Exception

@@ -138,6 +138,9 @@ Partial Public Class frmRecepPed
             CnReg.Close()
         Catch ex As Exception
             MsgBox(ex.ToString, MsgBoxStyle.Critical)
+        Finally
+            cm.Dispose()
+            CnReg.Close()
         End Try
     End Sub
     Public Sub BloquearRecep(Bloquear As Boolean)
@@ -241,6 +244,8 @@ Partial Public Class frmRecepPed
 
         Catch ex As Exception
             MsgBox(ex.ToString, MsgBoxStyle.Information)
+        Finally
+            Con.Close()
         End Try
 
     End Sub
@@ -330,9 +335,11 @@ Partial Public Class frmRecepPed
             ' the IdReg of this header row. The row exists from this point on, so line items can
             ' be tied to IdReg before anything is saved.
             Dim Cadena1 As String = "INSERT INTO RecepPed (Capturo, NoRecep) VALUES(@Capturo, @NoRecep) SELECT SCOPE_IDENTITY()"
+            Dim Cnxion1 As SqlConnection = Nothing
+            Dim Comando As SqlCommand = Nothing
             Try
-                Dim Cnxion1 As New SqlConnection(cstring)
-                Dim Comando As New SqlCommand(Cadena1, Cnxion1)
+                Cnxion1 = New SqlConnection(cstring)
+                Comando = New SqlCommand(Cadena1, Cnxion1)
                 Cnxion1.Open()
                 With Comando
                     .Parameters.AddWithValue("@Capturo", varUsuarioAcceso)
@@ -352,6 +359,9 @@ Partial Public Class frmRecepPed
                 save = True
             Catch ex As Exception
                 MsgBox(ex.ToString)
+            Finally
+                If Comando IsNot Nothing Then Comando.Dispose()
+                If Cnxion1 IsNot Nothing Then Cnxion1.Close()
             End Try
         Else
             MsgBox("Contraseña incorrecta o usuario no autorizado", MsgBoxStyle.Information, "Mensaje del Sistema")

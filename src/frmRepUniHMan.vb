@@ -20,8 +20,10 @@ Public Class frmRepUniHMan
     End Sub
 
     Private Sub PanelBarraTitulo_MouseMove(sender As Object, e As MouseEventArgs) Handles PanelBarraTitulo.MouseMove
-        ReleaseCapture()
-        SendMessage(Handle, &H112, 61458, 0)
+        If e.Button = MouseButtons.Left Then
+            ReleaseCapture()
+            SendMessage(Handle, &H112, 61458, 0)
+        End If
     End Sub
 
     Private Sub frmRepUniHMan_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -96,21 +98,24 @@ Public Class frmRepUniHMan
 
             ' Abre la conexión a la base de datos 
             conn.Open()
+            Try
 
-            ' Llena el DataSet con los datos de la tabla
-            If strQry = "" Then
-            Else
-                Dim adapter As New SqlDataAdapter(New SqlCommand(strQry, conn))
-                adapter.Fill(dts)
-            End If
+                ' Llena el DataSet con los datos de la tabla
+                If strQry = "" Then
+                Else
+                    Dim adapter As New SqlDataAdapter(New SqlCommand(strQry, conn))
+                    adapter.Fill(dts)
+                End If
 
-            If strQryDet = "" Then
-            Else
-                Dim adapterDet As New SqlDataAdapter(New SqlCommand(strQryDet, conn))
-                adapterDet.Fill(dtsDet)
-            End If
+                If strQryDet = "" Then
+                Else
+                    Dim adapterDet As New SqlDataAdapter(New SqlCommand(strQryDet, conn))
+                    adapterDet.Fill(dtsDet)
+                End If
 
-            conn.Close()
+            Finally
+                    conn.Close()
+            End Try
 
             With RPVDatos.LocalReport
                 .DataSources.Clear()

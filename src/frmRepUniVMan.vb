@@ -32,8 +32,9 @@ Public Class frmRepUniVMan
     End Sub
 
     Private Sub frmRepUniVMan_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Dim Clp As SqlConnection = Nothing
         Try
-            Dim Clp As SqlConnection = New SqlConnection(cstring) ' Cadena de conexión
+            Clp = New SqlConnection(cstring) ' Cadena de conexión
             Dim Ds, Ds1, Ds2 As New DataSet ' Datasets donde se cargan las tablas 
             Dim SQMst As String ' Consulta a la tabla master 
             Dim SQDet As String ' Consulta a la tabla detalle
@@ -179,6 +180,8 @@ Public Class frmRepUniVMan
 
         Catch ex As Exception
             MessageBox.Show(ex.Message, My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Error) ' Manejo de errores, si algo sale mal, mostrará un MsgBox con el error
+        Finally
+            If Clp IsNot Nothing Then Clp.Dispose()
         End Try
 
     End Sub

@@ -12,8 +12,10 @@ Public Class frmUsuarios
     End Sub
 
     Private Sub PanelBarraTitulo_MouseMove(sender As Object, e As MouseEventArgs) Handles PanelBarraTitulo.MouseMove
-        ReleaseCapture()
-        SendMessage(Handle, &H112&, &HF012&, 0)
+        If e.Button = MouseButtons.Left Then
+            ReleaseCapture()
+            SendMessage(Handle, &H112&, &HF012&, 0)
+        End If
     End Sub
 
     Private Sub lblEmpresa_MouseMove(sender As Object, e As MouseEventArgs) Handles lblEmpresa.MouseMove
@@ -73,6 +75,8 @@ Public Class frmUsuarios
             cmd = Nothing
         Catch ex As Exception
             MsgBox(ex.ToString)
+        Finally
+            cn.Dispose()
         End Try
     End Sub
 
@@ -185,8 +189,8 @@ Public Class frmUsuarios
                   "WHERE id =@Id"
         End If
 
+        Dim cn As SqlConnection = New SqlConnection(cstring)
         Try
-            Dim cn As SqlConnection = New SqlConnection(cstring)
             Dim cmd As SqlCommand = New SqlCommand(Sql, cn)
             cn.Open()
             cmd.Parameters.AddWithValue("@FechaA", Fecha.Value)
@@ -210,6 +214,8 @@ Public Class frmUsuarios
             MsgBox("Atención, Datos Guardados Correctamente.", vbInformation, "Mensaje del Sistema")
         Catch ex As Exception
             MsgBox(ex.ToString)
+        Finally
+            cn.Dispose()
         End Try
 
     End Sub
@@ -245,8 +251,8 @@ Public Class frmUsuarios
     End Sub
 
     Public Function CargarImagen(ByVal id As Integer) As Image
+        Dim conn As New SqlConnection
         Try
-            Dim conn As New SqlConnection
             conn.ConnectionString = cstring
             Dim sql = "select logo from Usuarios where id = " & id
             Dim cmd As SqlCommand = New SqlCommand(sql, conn)
@@ -258,6 +264,8 @@ Public Class frmUsuarios
             Return System.Drawing.Image.FromStream(New System.IO.MemoryStream(buffer))
         Catch ex As Exception
             Return My.Resources.xfoto
+        Finally
+            conn.Dispose()
         End Try
     End Function
 
@@ -318,7 +326,7 @@ Public Class frmUsuarios
 
             Dim ms1 As New MemoryStream
             Foto.Image.Save(ms1, System.Drawing.Imaging.ImageFormat.Jpeg)
-            pLogo.SqlValue = ms1.GetBuffer()
+            pLogo.SqlValue = ms1.ToArray()
             cmd.Parameters.Add(pLogo)
             cmd.Parameters.AddWithValue("@Id", Id.Text)
 

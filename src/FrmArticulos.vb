@@ -23,12 +23,14 @@ Public Class FrmArticulos
     Private Declare Sub SendMessage Lib "user32.Dll" (ByVal hWnd As IntPtr, ByVal wMsg As Integer, ByVal wParam As Integer, ByVal lParam As Integer)
 
     Private Sub lblEncabezado_MouseMove(sender As Object, e As MouseEventArgs) Handles lblEncabezado.MouseMove
+        If e.Button <> MouseButtons.Left Then Exit Sub
         ' The form has no border. Releasing capture and sending this system move command lets the
         ' title bar drag the window.
         ReleaseCapture() : SendMessage(Handle, &H112&, &HF012&, 0)
     End Sub
 
     Private Sub PanelBarraTitulo_MouseMove(sender As Object, e As MouseEventArgs) Handles PanelBarraTitulo.MouseMove
+        If e.Button <> MouseButtons.Left Then Exit Sub
         ReleaseCapture() : SendMessage(Handle, &H112&, &HF012&, 0)
     End Sub
 

@@ -16,6 +16,7 @@ Public Class FrmClientes
     Private Shared Sub SendMessage(ByVal hWnd As IntPtr, ByVal wMsg As Integer, ByVal wParam As Integer, ByVal lParam As Integer)
     End Sub
     Private Sub PanelBarraTitulo_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PanelBarraTitulo.MouseMove
+        If e.Button <> MouseButtons.Left Then Exit Sub
         ReleaseCapture()
         ' &H112 is WM_SYSCOMMAND and 61458 is SC_MOVE (&HF010) plus 2 (HTCAPTION), so Windows runs
         ' its own caption-drag loop on this borderless form; ReleaseCapture must come first so the
@@ -23,10 +24,12 @@ Public Class FrmClientes
         SendMessage(Me.Handle, &H112, 61458, 0)
     End Sub
     Private Sub lblEmpresa_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lblEmpresa.MouseMove
+        If e.Button <> MouseButtons.Left Then Exit Sub
         ReleaseCapture()
         SendMessage(Me.Handle, &H112, 61458, 0)
     End Sub
     Private Sub PanelCampos_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PanelCampos.MouseMove
+        If e.Button <> MouseButtons.Left Then Exit Sub
         ReleaseCapture()
         SendMessage(Me.Handle, &H112, 61458, 0)
     End Sub

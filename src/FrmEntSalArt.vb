@@ -16,6 +16,7 @@ Public Class FrmEntSalArt
     Private Shared Sub SendMessage(ByVal hWnd As IntPtr, ByVal wMsg As Integer, ByVal wParam As Integer, ByVal lParam As Integer)
     End Sub
     Private Sub PanelBarraTitulo_MouseMove(sender As Object, e As MouseEventArgs) Handles PanelBarraTitulo.MouseMove
+        If e.Button <> MouseButtons.Left Then Exit Sub
         ReleaseCapture()
         ' The form has no border, so this hands the drag to Windows as a title-bar move. The
         ' message is WM_SYSCOMMAND with SC_MOVE plus HTCAPTION. ReleaseCapture must come first, or
@@ -23,6 +24,7 @@ Public Class FrmEntSalArt
         SendMessage(Handle, &H112, &HF012, 0)
     End Sub
     Private Sub lblEmpresa_MouseMove(sender As Object, e As MouseEventArgs) Handles lblEmpresa.MouseMove
+        If e.Button <> MouseButtons.Left Then Exit Sub
         ReleaseCapture()
         SendMessage(Handle, &H112, &HF012, 0)
     End Sub

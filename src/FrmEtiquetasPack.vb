@@ -6,6 +6,7 @@ Public Class FrmEtiquetasPack
 
     'EVENTOS PARA MOVER EL FORMULARIO A TRAVES DEL MOUSE
     Private Sub PanelBarraTitulo_MouseMove(sender As Object, e As MouseEventArgs) Handles PanelBarraTitulo.MouseMove
+        If e.Button <> MouseButtons.Left Then Exit Sub
         ReleaseCapture()
         ' The form has no border, so releasing mouse capture and sending WM_SYSCOMMAND (&H112)
         ' with SC_MOVE plus HTCAPTION (&HF012) lets Windows drag the form as if this panel were
@@ -13,6 +14,7 @@ Public Class FrmEtiquetasPack
         SendMessage(Me.Handle, &H112, &HF012, 0)
     End Sub
     Private Sub lblEmpresa_MouseMove(sender As Object, e As MouseEventArgs) Handles lblEmpresa.MouseMove
+        If e.Button <> MouseButtons.Left Then Exit Sub
         ReleaseCapture()
         ' Same drag as the panel, so grabbing the label text also moves the form.
         SendMessage(Me.Handle, &H112, &HF012, 0)

@@ -17,6 +17,7 @@ Public Class FrmEvalProveedor
     End Sub
 
     Private Sub lblEmpresa_MouseMove(sender As Object, e As MouseEventArgs) Handles lblEncabezado.MouseMove
+        If e.Button <> MouseButtons.Left Then Exit Sub
         ReleaseCapture()
         SendMessage(Handle, &H112&, &HF012&, 0)
     End Sub

@@ -12,6 +12,7 @@ Public Class FrmHistSecuenciaOp
     End Sub
 
     Private Sub PanelBarraTitulo_MouseMove(sender As Object, e As MouseEventArgs) Handles PanelBarraTitulo.MouseMove
+        If e.Button <> MouseButtons.Left Then Exit Sub
         ReleaseCapture()
         ' WM_SYSCOMMAND with the move command lets the borderless form be dragged by its title
         ' bar; ReleaseCapture comes first because the control holds the mouse capture, which would
@@ -20,6 +21,7 @@ Public Class FrmHistSecuenciaOp
     End Sub
 
     Private Sub lblEmpresa_MouseMove(sender As Object, e As MouseEventArgs) Handles lblEmpresa.MouseMove
+        If e.Button <> MouseButtons.Left Then Exit Sub
         ReleaseCapture()
         SendMessage(Handle, &H112&, &HF012&, 0)
     End Sub

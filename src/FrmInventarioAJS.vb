@@ -26,6 +26,7 @@ Public Class FrmInventarioAJS
     End Sub
 
     Private Sub PanelBarraTitulo_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PanelBarraTitulo.MouseMove
+        If e.Button <> MouseButtons.Left Then Exit Sub
         ReleaseCapture()
         ' With no border on the form, this starts a window drag from the custom title bar.
         ' WM_SYSCOMMAND (&H112) with SC_MOVE plus HTCAPTION (&HF012) moves the form as if its
@@ -34,6 +35,7 @@ Public Class FrmInventarioAJS
     End Sub
 
     Private Sub lblEmpresa_MouseMove(sender As Object, e As MouseEventArgs) Handles lblEmpresa.MouseMove
+        If e.Button <> MouseButtons.Left Then Exit Sub
         ReleaseCapture()
         SendMessage(Me.Handle, &H112&, &HF012&, 0)
     End Sub

@@ -17,6 +17,7 @@ Public Class FrmListaVenta
     End Sub
     'Mover ventana
     Private Sub lblEncabezado_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lblEncabezado.MouseMove
+        If e.Button <> MouseButtons.Left Then Exit Sub
         ' The form has no border, so the title panel and header label serve as drag handles.
         ' Capture is released first so Windows can take over the mouse for the move.
         ReleaseCapture()
@@ -24,6 +25,7 @@ Public Class FrmListaVenta
     End Sub
     'Mover ventana
     Private Sub PanelBarraTitulo_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PanelBarraTitulo.MouseMove
+        If e.Button <> MouseButtons.Left Then Exit Sub
         ReleaseCapture()
         SendMessage(Me.Handle, &H112&, &HF012&, 0)
     End Sub

@@ -6,6 +6,7 @@ Partial Public Class FrmMain
     ' ============================
 #Region "Movimiento y Drag del Form"
     Private Sub PanelBarraTitulo_MouseMove(sender As Object, e As MouseEventArgs) Handles PanelBarraTitulo.MouseMove
+        If e.Button <> MouseButtons.Left Then Exit Sub
         ReleaseCapture()
         ' Capture is released before the message so the drag passes from this control to the
         ' window. The same call with the same values appears in all four handlers, so keep them in
@@ -13,14 +14,17 @@ Partial Public Class FrmMain
         SendMessage(Handle, 274, 61458, 0)
     End Sub
     Private Sub lblEmpresa_MouseMove(sender As Object, e As MouseEventArgs) Handles lblEmpresa.MouseMove
+        If e.Button <> MouseButtons.Left Then Exit Sub
         ReleaseCapture()
         SendMessage(Handle, 274, 61458, 0)
     End Sub
     Private Sub PictureBox2_MouseMove_1(sender As Object, e As MouseEventArgs) Handles PictureBox2.MouseMove
+        If e.Button <> MouseButtons.Left Then Exit Sub
         ReleaseCapture()
         SendMessage(Handle, 274, 61458, 0)
     End Sub
     Private Sub PanelLogo_MouseMove(sender As Object, e As MouseEventArgs) Handles PanelLogo.MouseMove
+        If e.Button <> MouseButtons.Left Then Exit Sub
         ReleaseCapture()
         SendMessage(Handle, 274, 61458, 0)
     End Sub

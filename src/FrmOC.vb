@@ -23,6 +23,7 @@ Partial Public Class FrmOC
     End Sub
 
     Private Sub PanelBarraTitulo_MouseMove(sender As Object, e As MouseEventArgs) Handles PanelBarraTitulo.MouseMove
+        If e.Button <> MouseButtons.Left Then Exit Sub
 
         ReleaseCapture()
         ' WM_SYSCOMMAND (&H112) with SC_MOVE plus HTCAPTION (&HF012) lets the borderless form be
@@ -33,6 +34,7 @@ Partial Public Class FrmOC
     End Sub
 
     Private Sub lblEmpresa_MouseMove(sender As Object, e As MouseEventArgs) Handles lblEmpresa.MouseMove
+        If e.Button <> MouseButtons.Left Then Exit Sub
 
         ReleaseCapture()
         ' Same drag handling as the title bar, so grabbing the company label also moves the form.

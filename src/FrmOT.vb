@@ -36,6 +36,7 @@ Partial Public Class FrmOT
     End Sub
 
     Private Sub PanelBarraTitulo_MouseMove(sender As Object, e As MouseEventArgs) Handles PanelBarraTitulo.MouseMove
+        If e.Button <> MouseButtons.Left Then Exit Sub
         ReleaseCapture()
         ' WM_SYSCOMMAND (&H112) with SC_MOVE plus HTCAPTION (&HF012) makes Windows drag the
         ' borderless form as if its title bar were grabbed. ReleaseCapture must run first, because
@@ -44,6 +45,7 @@ Partial Public Class FrmOT
     End Sub
 
     Private Sub lblEmpresa_MouseMove(sender As Object, e As MouseEventArgs) Handles lblEmpresa.MouseMove
+        If e.Button <> MouseButtons.Left Then Exit Sub
         ReleaseCapture()
         ' Same drag as the title panel, so grabbing the company label also moves the window.
         SendMessage(Me.Handle, &H112&, &HF012&, 0)

@@ -8,6 +8,7 @@ Public Class FrmOTQTYLib
     Private VarHInicio As Date
     Private VarHFin As Date
     Private Sub PanelBarraTitulo_MouseMove(sender As Object, e As MouseEventArgs) Handles PanelBarraTitulo.MouseMove
+        If e.Button <> MouseButtons.Left Then Exit Sub
         ReleaseCapture()
         SendMessage(Handle, 274, 61458, 0)
     End Sub

@@ -12,6 +12,7 @@ Public Class FrmOpers
         Close()
     End Sub
     Private Sub PanelBarraTitulo_MouseMove(sender As Object, e As MouseEventArgs) Handles PanelBarraTitulo.MouseMove
+        If e.Button <> MouseButtons.Left Then Exit Sub
         ReleaseCapture()
         ' The form has no border, so releasing the mouse capture and sending this system command
         ' lets Windows drag the window as if its title bar were grabbed.
@@ -19,6 +20,7 @@ Public Class FrmOpers
     End Sub
 
     Private Sub lblEmpresa_MouseMove(sender As Object, e As MouseEventArgs) Handles lblEmpresa.MouseMove
+        If e.Button <> MouseButtons.Left Then Exit Sub
         ReleaseCapture()
         SendMessage(Handle, &H112&, &HF012&, 0)
     End Sub

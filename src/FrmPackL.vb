@@ -31,12 +31,14 @@ Public Class FrmPackL
 
     '-------------------------------------------
     Private Sub PanelBarraTitulo_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PanelBarraTitulo.MouseMove
+        If e.Button <> MouseButtons.Left Then Exit Sub
         ' Releasing the mouse capture first and then sending the message hands the move to
         ' Windows, which lets the borderless form be dragged by its title panel and label.
         ReleaseCapture() : SendMessage(Me.Handle, &H112, 61458, 0)
     End Sub
 
     Private Sub lblEmpresa_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lblEmpresa.MouseMove
+        If e.Button <> MouseButtons.Left Then Exit Sub
         ReleaseCapture() : SendMessage(Me.Handle, &H112, 61458, 0)
     End Sub
     '----------------------------------------------------------------------------------

@@ -10,12 +10,14 @@ Public Class FrmPackLHisto
     End Sub
 
     Private Sub PanelBarraTitulo_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PanelBarraTitulo.MouseMove
+        If e.Button <> MouseButtons.Left Then Exit Sub
         Call ReleaseCapture()
         ' WM_SYSCOMMAND with &HF012 starts a window drag, which is how this borderless form is
         ' moved.
         Call SendMessage(Me.Handle, &H112&, &HF012&, 0)
     End Sub
     Private Sub lblEmpresa_MouseMove(sender As Object, e As MouseEventArgs) Handles lblEmpresa.MouseMove
+        If e.Button <> MouseButtons.Left Then Exit Sub
         Call ReleaseCapture()
         Call SendMessage(Me.Handle, &H112&, &HF012&, 0)
     End Sub

@@ -9,12 +9,14 @@ Public Class FrmPedidosHisto
     End Sub
     '*******************ACCIONES DE LA PANTALLA
     Private Sub PanelBarraTitulo_MouseMove(sender As Object, e As MouseEventArgs) Handles PanelBarraTitulo.MouseMove
+        If e.Button <> MouseButtons.Left Then Exit Sub
         ReleaseCapture()
         ' WM_SYSCOMMAND with SC_MOVE plus HTCAPTION lets the borderless form be dragged by its
         ' custom title bar. ReleaseCapture must come first so the panel gives up the mouse.
         SendMessage(Me.Handle, &H112&, &HF012&, 0)
     End Sub
     Private Sub lblEmpresa_MouseMove(sender As Object, e As MouseEventArgs) Handles lblEmpresa.MouseMove
+        If e.Button <> MouseButtons.Left Then Exit Sub
         ReleaseCapture()
         SendMessage(Me.Handle, &H112&, &HF012&, 0)
     End Sub

@@ -21,6 +21,7 @@ Public Class FrmPersonalOP
     Private Shared Sub SendMessage(ByVal hWnd As IntPtr, ByVal wMsg As Integer, ByVal wParam As Integer, ByVal lParam As Integer)
     End Sub
     Private Sub PanelBarraTitulo_MouseMove(sender As Object, e As MouseEventArgs) Handles PanelBarraTitulo.MouseMove
+        If e.Button <> MouseButtons.Left Then Exit Sub
         ReleaseCapture()
         ' The form has no border, so dragging the title bar, its label or the field panel is what
         ' moves the window. Mouse capture is released first so the window itself can take over the
@@ -28,11 +29,13 @@ Public Class FrmPersonalOP
         SendMessage(Me.Handle, &H112&, &HF012&, 0)
     End Sub
     Private Sub lblEmpresa_MouseMove(sender As Object, e As MouseEventArgs) Handles lblEmpresa.MouseMove
+        If e.Button <> MouseButtons.Left Then Exit Sub
         ReleaseCapture()
         SendMessage(Me.Handle, &H112&, &HF012&, 0)
     End Sub
 
     Private Sub PanelCampos_MouseMove(sender As Object, e As MouseEventArgs) Handles PanelCampos.MouseMove
+        If e.Button <> MouseButtons.Left Then Exit Sub
         ReleaseCapture()
         SendMessage(Me.Handle, &H112&, &HF012&, 0)
     End Sub

@@ -4,6 +4,7 @@ Public Class FrmProdsNega
     Private PassRegAjuste As Boolean
 
     Private Sub lblEncabezado_MouseMove(sender As Object, e As MouseEventArgs) Handles lblEncabezado.MouseMove
+        If e.Button <> MouseButtons.Left Then Exit Sub
         ' The label or panel holds the mouse capture; it must be released before the system move
         ' can take the mouse.
         ReleaseCapture()
@@ -14,6 +15,7 @@ Public Class FrmProdsNega
     End Sub
 
     Private Sub PanelBarraTitulo_MouseMove(sender As Object, e As MouseEventArgs) Handles PanelBarraTitulo.MouseMove
+        If e.Button <> MouseButtons.Left Then Exit Sub
         ReleaseCapture()
         SendMessage(Me.Handle, &H112, &HF012, 0)
 

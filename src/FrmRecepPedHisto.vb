@@ -12,6 +12,7 @@ Public Class FrmRecepPedHisto
 
     End Sub
     Private Sub PanelBarraTitulo_MouseMove(sender As Object, e As MouseEventArgs) Handles PanelBarraTitulo.MouseMove
+        If e.Button <> MouseButtons.Left Then Exit Sub
         ReleaseCapture()
         ' The form has no border, so releasing mouse capture and sending this system message lets
         ' the user drag the window by its title panel; the label gets the same handler so dragging
@@ -20,6 +21,7 @@ Public Class FrmRecepPedHisto
     End Sub
 
     Private Sub lblEmpresa_MouseMove(sender As Object, e As MouseEventArgs) Handles lblEmpresa.MouseMove
+        If e.Button <> MouseButtons.Left Then Exit Sub
         ReleaseCapture()
         SendMessage(MyBase.Handle, &H112&, &HF012&, 0)
     End Sub

@@ -13,6 +13,7 @@ Public Class FrmReqsAutorizadas
     End Sub
 
     Private Sub lblEncabezado_MouseMove(sender As Object, e As MouseEventArgs) Handles lblEncabezado.MouseMove
+        If e.Button <> MouseButtons.Left Then Exit Sub
         ReleaseCapture()
 
         ' The form has no border, so this asks Windows to start a window drag as if the title bar
@@ -21,6 +22,7 @@ Public Class FrmReqsAutorizadas
     End Sub
 
     Private Sub PanelBarraTitulo_MouseMove(sender As Object, e As MouseEventArgs) Handles PanelBarraTitulo.MouseMove
+        If e.Button <> MouseButtons.Left Then Exit Sub
         ReleaseCapture()
 
         SendMessage(Me.Handle, &H112, &HF012, 0)

@@ -3,6 +3,7 @@ Partial Public Class FrmRequisicion
     Inherits System.Windows.Forms.Form
 
     Private Sub PanelBarraTitulo_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PanelBarraTitulo.MouseMove
+        If e.Button <> MouseButtons.Left Then Exit Sub
         ReleaseCapture()
         ' WM_SYSCOMMAND with SC_MOVE plus the caption hit-test starts a window drag, so the
         ' borderless form moves as if its title bar were dragged. ReleaseCapture must come first
@@ -11,6 +12,7 @@ Partial Public Class FrmRequisicion
     End Sub
 
     Private Sub lblEmpresa_MouseMove(sender As Object, e As MouseEventArgs) Handles lblEmpresa.MouseMove
+        If e.Button <> MouseButtons.Left Then Exit Sub
         ReleaseCapture()
         SendMessage(Me.Handle, &H112&, &HF012&, 0&)
     End Sub

@@ -3,6 +3,7 @@ Public Class FrmRequisicionList
     Private Declare Sub ReleaseCapture Lib "user32.Dll" ()
     Private Declare Sub SendMessage Lib "user32.Dll" (ByVal hWnd As IntPtr, ByVal wMsg As Int32, ByVal wParam As Int32, ByVal lParam As Int32)
     Private Sub PanelBarraTitulo_MouseMove(sender As Object, e As MouseEventArgs) Handles PanelBarraTitulo.MouseMove
+        If e.Button <> MouseButtons.Left Then Exit Sub
         ReleaseCapture()
         ' 0x112 is WM_SYSCOMMAND. With 0xF012, it starts a window move as if the caption were
         ' dragged, since the form has no border. Mouse capture is released first so the system can
@@ -10,6 +11,7 @@ Public Class FrmRequisicionList
         SendMessage(Handle, &H112&, &HF012&, 0)
     End Sub
     Private Sub lblEmpresa_MouseMove(sender As Object, e As MouseEventArgs) Handles lblEmpresa.MouseMove
+        If e.Button <> MouseButtons.Left Then Exit Sub
         ReleaseCapture()
         SendMessage(Handle, &H112&, &HF012&, 0)
     End Sub

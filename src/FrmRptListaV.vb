@@ -14,10 +14,12 @@ Public Class FrmRptListaV
         Me.Close()
     End Sub
     Private Sub lblEncabezado_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lblEncabezado.MouseMove
+        If e.Button <> MouseButtons.Left Then Exit Sub
         Call ReleaseCapture()
         SendMessage(Me.Handle, &H112&, &HF012&, 0&)
     End Sub
     Private Sub PanelBarraTitulo_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PanelBarraTitulo.MouseMove
+        If e.Button <> MouseButtons.Left Then Exit Sub
         Call ReleaseCapture()
         SendMessage(Me.Handle, &H112&, &HF012&, 0&)
     End Sub

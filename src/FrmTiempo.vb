@@ -17,6 +17,7 @@ Public Class FrmTiempo
     End Sub
 
     Private Sub PanelBarraTitulo_MouseMove(sender As Object, e As MouseEventArgs) Handles PanelBarraTitulo.MouseMove
+        If e.Button <> MouseButtons.Left Then Exit Sub
         ReleaseCapture()
         ' Releases the mouse and sends WM_SYSCOMMAND so Windows drags this borderless form as if
         ' its title bar were held.

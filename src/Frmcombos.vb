@@ -19,6 +19,7 @@ Public Class Frmcombos
     End Sub
 
     Private Sub lblEncabezado_MouseMove(sender As Object, e As MouseEventArgs) Handles lblEncabezado.MouseMove
+        If e.Button <> MouseButtons.Left Then Exit Sub
         ReleaseCapture()
         ' WM_SYSCOMMAND (&H112) with SC_MOVE + HTCAPTION (&HF012) hands the drag to Windows as if
         ' the caption were grabbed. ReleaseCapture must come first or the label keeps the mouse.
@@ -26,6 +27,7 @@ Public Class Frmcombos
         SendMessage(Handle, &H112&, &HF012&, 0)
     End Sub
     Private Sub PanelBarraTitulo_MouseMove(sender As Object, e As MouseEventArgs) Handles PanelBarraTitulo.MouseMove
+        If e.Button <> MouseButtons.Left Then Exit Sub
         ReleaseCapture()
         SendMessage(Handle, &H112&, &HF012&, 0)
     End Sub

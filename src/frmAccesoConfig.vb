@@ -12,6 +12,7 @@ Public Class frmAccesoConfig
                  ByVal lParam As Integer)
     End Sub
     Private Sub PanelBarraTitulo_MouseMove(sender As Object, e As MouseEventArgs) Handles PanelBarraTitulo.MouseMove
+        If e.Button <> MouseButtons.Left Then Exit Sub
         ' Mouse capture must be released first, or the system move loop never receives the mouse.
         ReleaseCapture()
         ' Sends WM_SYSCOMMAND (&H112) with SC_MOVE plus HTCAPTION (&HF012), so Windows drags the
@@ -20,6 +21,7 @@ Public Class frmAccesoConfig
     End Sub
 
     Private Sub frmAcceso_MouseMove(sender As Object, e As MouseEventArgs) Handles MyBase.MouseMove
+        If e.Button <> MouseButtons.Left Then Exit Sub
         ReleaseCapture()
         SendMessage(Me.Handle, &H112, &HF012, 0)
     End Sub

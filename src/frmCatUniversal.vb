@@ -15,6 +15,7 @@ Public Class frmCatUniversal
     Dim cbox As ComboBox
     Dim tTitulo As String
     Private Sub PanelBarraTitulo_MouseMove(sender As Object, e As MouseEventArgs) Handles PanelBarraTitulo.MouseMove
+        If e.Button <> MouseButtons.Left Then Exit Sub
         ReleaseCapture()
         ' Hands the mouse drag to the system so the borderless form moves as if dragged by a title
         ' bar.

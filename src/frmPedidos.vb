@@ -9,10 +9,12 @@ Public Class frmPedidos
     Private Declare Sub SendMessage Lib "user32.Dll" (ByVal hWnd As IntPtr, ByVal wMsg As Integer, ByVal wParam As Integer, ByVal lParam As Integer)
 
     Private Sub PanelBarraTitulo_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PanelBarraTitulo.MouseMove
+        If e.Button <> MouseButtons.Left Then Exit Sub
         Call ReleaseCapture()
         Call SendMessage(Me.Handle, &H112, &HF012, 0)
     End Sub
     Private Sub lblEmpresa_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lblEmpresa.MouseMove
+        If e.Button <> MouseButtons.Left Then Exit Sub
         Call ReleaseCapture()
         Call SendMessage(Me.Handle, &H112, &HF012, 0)
     End Sub

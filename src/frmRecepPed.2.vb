@@ -3,6 +3,7 @@ Partial Public Class frmRecepPed
     Inherits System.Windows.Forms.Form
 
     Private Sub PanelBarraTitulo_MouseMove(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles PanelBarraTitulo.MouseMove
+        If e.Button <> MouseButtons.Left Then Exit Sub
         ' Mover ventana al arrastrarla con el mouse presionado
         ReleaseCapture()
         ' &H112 is WM_SYSCOMMAND and &HF012 is SC_MOVE plus the caption hit-test, so Windows runs
@@ -12,6 +13,7 @@ Partial Public Class frmRecepPed
     End Sub
 
     Private Sub lblEmpresa_MouseMove(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles lblEmpresa.MouseMove
+        If e.Button <> MouseButtons.Left Then Exit Sub
         ' Mover ventana al arrastrarla con el mouse presionado
         ReleaseCapture()
         SendMessage(Handle, &H112&, &HF012&, 0)

@@ -560,7 +560,7 @@ Public Class FrmArticulos
             Dim param1 As New SqlParameter("@image", SqlDbType.Image)
             Dim fs As New IO.MemoryStream()
             newImage.Save(fs, Imaging.ImageFormat.Png)
-            param1.SqlValue = fs.GetBuffer()
+            param1.SqlValue = fs.ToArray()
             cmd1.Parameters.Add(param1)
             cmd1.Parameters.AddWithValue("@codigo", CodeProd)
             cnn1.Open()
@@ -767,7 +767,7 @@ Public Class FrmArticulos
 
             ' The photo is always stored as JPEG, whatever format the chosen file had.
             Foto.Image.Save(fs, Imaging.ImageFormat.Jpeg)
-            param.SqlValue = fs.GetBuffer()
+            param.SqlValue = fs.ToArray()
 
             cmd.Parameters.Add(param)
             cnn.Open()

@@ -641,7 +641,7 @@ Public Class FrmClientes
             Dim memoria As New MemoryStream()
             ' The picture is stored as JPEG whatever the format of the source file.
             Foto.Image.Save(memoria, Imaging.ImageFormat.Jpeg)
-            imgPictureBox = memoria.GetBuffer
+            imgPictureBox = memoria.ToArray()
             parameter.SqlValue = imgPictureBox
 
             sqlComando.Parameters.Add(parameter)

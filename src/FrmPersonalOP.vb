@@ -371,7 +371,7 @@ Public Class FrmPersonalOP
             Dim ms1 As New MemoryStream()
             ' The photo is stored re-encoded as JPEG, whatever format the source file had.
             Foto.Image.Save(ms1, System.Drawing.Imaging.ImageFormat.Jpeg)
-            parameter.SqlValue = ms1.GetBuffer()
+            parameter.SqlValue = ms1.ToArray()
 
             comando.Parameters.Add(parameter)
             comando.Parameters.AddWithValue("@Id", Id.Text)

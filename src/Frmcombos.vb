@@ -146,7 +146,7 @@ Public Class Frmcombos
 
             Dim memoryStream As MemoryStream = New MemoryStream()
             Img.Save(memoryStream, ImageFormat.Png)
-            p.SqlValue = memoryStream.GetBuffer
+            p.SqlValue = memoryStream.ToArray()
             cm.Parameters.Add(p)
             cm.Parameters.AddWithValue("@Codigo", CodeProd)
             cm.Parameters.AddWithValue("@Id", IdReg)
@@ -183,7 +183,7 @@ Public Class Frmcombos
             ' Stored as JPEG whatever the source format. If Foto holds no image, Save throws, the
             ' catch shows the error, and the row keeps no photo.
             Foto.Image.Save(oImageStream, Imaging.ImageFormat.Jpeg)
-            p.SqlValue = oImageStream.GetBuffer
+            p.SqlValue = oImageStream.ToArray()
             cm.Parameters.Add(p)
             cm.Parameters.AddWithValue("@Id", Id.Text)
             cn.Open()

@@ -739,7 +739,7 @@ Public Class FrmArticulos
 
     Private Sub btnBuscImg_Click(sender As Object, e As EventArgs) Handles btnBuscImg.Click
         If OpenFileDialog1.ShowDialog = DialogResult.OK Then
-            Foto.Image = Image.FromFile(OpenFileDialog1.FileName)
+            Foto.Image = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
             Foto.SizeMode = PictureBoxSizeMode.Zoom
         End If
     End Sub

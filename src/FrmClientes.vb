@@ -616,8 +616,8 @@ Public Class FrmClientes
 
     Private Sub btnBuscImg_Click(sender As Object, e As EventArgs) Handles btnBuscImg.Click
         If OpenFileDialog1.ShowDialog = DialogResult.OK Then
-            ' Image.FromFile keeps the chosen file locked for as long as this image is shown.
-            Foto.Image = Image.FromFile(OpenFileDialog1.FileName)
+            ' The file is read into memory, so it is not kept locked while this image is shown.
+            Foto.Image = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
             Foto.SizeMode = PictureBoxSizeMode.Zoom
         End If
     End Sub

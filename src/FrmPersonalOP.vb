@@ -348,8 +348,8 @@ Public Class FrmPersonalOP
     End Sub
     Private Sub btnBuscImg_Click(sender As Object, e As EventArgs) Handles btnBuscImg.Click
         If OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
-            ' Image.FromFile keeps the file open for as long as the image is in use.
-            Foto.Image = Image.FromFile(OpenFileDialog1.FileName)
+            ' The file is read into memory, so it is not kept open while the image is in use.
+            Foto.Image = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
         End If
     End Sub
     Private Sub btnGuardarImg_Click(sender As Object, e As EventArgs) Handles btnGuardarImg.Click

@@ -303,7 +303,7 @@ Public Class frmUsuarios
 
     Private Sub btnBuscImg_Click(sender As Object, e As EventArgs) Handles btnBuscImg.Click
         If OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
-            Foto.Image = Bitmap.FromFile(OpenFileDialog1.FileName)
+            Foto.Image = Bitmap.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
         End If
     End Sub
 

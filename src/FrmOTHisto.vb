@@ -337,6 +337,7 @@ Public Class FrmOTHisto
     End Sub
 
     Sub AbrirFormDatos()
+        If DGV.CurrentRow Is Nothing Then Exit Sub
         ' An order being edited in FrmOT blocks opening another one until it is saved or
         ' cancelled.
         If FrmOT.save = True Then

@@ -361,6 +361,7 @@ Public Class FrmRequisicionList
         AbrirFormDatos()
     End Sub
     Sub AbrirFormDatos()
+        If DGVDatos.CurrentRow Is Nothing Then Exit Sub
         ' While the requisition form reports unsaved work, no other requisition can be opened from
         ' here.
         If Not FrmRequisicion.save Then

@@ -246,6 +246,7 @@ Public Class FrmOCHist
     End Sub
 
     Sub AbrirFormDatos()
+        If DGVDatos.CurrentRow Is Nothing Then Exit Sub
 
         ' An unsaved order in FrmOC blocks opening another one, so work in progress is not
         ' replaced.

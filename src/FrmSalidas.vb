@@ -355,7 +355,7 @@ Public Class FrmSalidas
             ' Quotes are doubled because the code is written into the criterion as a SQL literal.
             Dim Existencia As Integer = DCount("id", "Articulos", "Codigo='" & Me.Codigo.Text.Replace("'", "''") & "'") 'OBTENER VALOR DE EXISTENCIA DEL CODIGO
             If Existencia > 0 Then
-                Linea.Text = DMaxCriterio("Linea", "SalidasDet", "IdSalida='" & Me.IdReg.Text & "'") + 1
+                If EditRegSal = False Then Linea.Text = DMaxCriterio("Linea", "SalidasDet", "IdSalida='" & Me.IdReg.Text & "'") + 1
                 Descripcion.Text = DLookup("Descripcion", "Articulos", "Codigo='" & Me.Codigo.Text.Replace("'", "''") & "'")
                 UdmVta.Text = DLookup("UdmVta", "Articulos", "Codigo='" & Me.Codigo.Text.Replace("'", "''") & "'")
                 ExistenciaVta.Text = DLookup("ExistenciaVta", "Articulos", "Codigo='" & Me.Codigo.Text.Replace("'", "''") & "'")
@@ -384,7 +384,7 @@ Public Class FrmSalidas
         Else
             Dim Existencia As Integer = DCount("ID", "Articulos", "CodigoBar='" & Me.CodigoScan.Text.Replace("'", "''") & "'") 'OBTENER VALOR DE EXISTENCIA DEL CODIGO
             If Existencia > 0 Then
-                Linea.Text = DMaxCriterio("Linea", "SalidasDet", "IdSalida='" & Me.IdReg.Text & "'") + 1
+                If EditRegSal = False Then Linea.Text = DMaxCriterio("Linea", "SalidasDet", "IdSalida='" & Me.IdReg.Text & "'") + 1
                 Codigo.Text = DLookup("Codigo", "Articulos", "CodigoBar='" & Me.CodigoScan.Text.Replace("'", "''") & "'")
                 Descripcion.Text = DLookup("Descripcion", "Articulos", "CodigoBar='" & Me.CodigoScan.Text.Replace("'", "''") & "'")
                 UdmVta.Text = DLookup("UdmVta", "Articulos", "CodigoBar='" & Me.CodigoScan.Text.Replace("'", "''") & "'")
@@ -433,7 +433,7 @@ Public Class FrmSalidas
         Else
             Dim Existencia As Integer = DCount("id", "Articulos", "Descripcion='" & Me.Descripcion.Text.Replace("'", "''") & "'") 'OBTENER VALOR DE EXISTENCIA DEL CODIGO
             If Existencia > 0 Then
-                Linea.Text = DMaxCriterio("Linea", "SalidasDet", "IdSalida='" & Me.IdReg.Text & "'") + 1
+                If EditRegSal = False Then Linea.Text = DMaxCriterio("Linea", "SalidasDet", "IdSalida='" & Me.IdReg.Text & "'") + 1
                 Codigo.Text = DLookup("Codigo", "Articulos", "Descripcion='" & Me.Descripcion.Text.Replace("'", "''") & "'")
                 UdmVta.Text = DLookup("UdmVta", "Articulos", "Descripcion='" & Me.Descripcion.Text.Replace("'", "''") & "'")
                 ExistenciaVta.Text = DLookup("ExistenciaVta", "Articulos", "Descripcion='" & Me.Descripcion.Text.Replace("'", "''") & "'")

@@ -514,7 +514,7 @@ Public Class frmPedidos
                 MsgBox("Atención!, No Existe NO. DE ORDEN DE COMPRA, imposible continuar", MsgBoxStyle.Critical, "Mensaje del Sistema")
                 Exit Sub
             End If
-            Linea.Text = DMaxCriterio("Linea", "PedidosDet", "IdPedido='" & IdReg.Text & "'") + 1
+            If EditRegOCP = False Then Linea.Text = DMaxCriterio("Linea", "PedidosDet", "IdPedido='" & IdReg.Text & "'") + 1
             Descripcion.Text = BuscarCampo("Descripcion", "Articulos", "Codigo", Codigo.Text)
             Cantidad.Text = 1
             Udm.Text = BuscarCampo("Udm", "Articulos", "Codigo", Codigo.Text)
@@ -540,7 +540,7 @@ Public Class frmPedidos
             Exit Sub
         End If
         If Not IsDBNull(Descripcion.Text) And Descripcion.Text <> "" Then
-            Linea.Text = DMaxCriterio("Linea", "PedidosDet", "IdPedido='" & IdReg.Text & "'") + 1
+            If EditRegOCP = False Then Linea.Text = DMaxCriterio("Linea", "PedidosDet", "IdPedido='" & IdReg.Text & "'") + 1
             Codigo.Text = BuscarCampo("Codigo", "Articulos", "Descripcion", Descripcion.Text)
             Cantidad.Text = 1
             Udm.Text = BuscarCampo("Udm", "Articulos", "Descripcion", Descripcion.Text)

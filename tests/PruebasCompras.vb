@@ -61,6 +61,18 @@ Public Module PruebasArticulos
             ajuste.Item1.PerformClick()
         Next
         Igual("4|4", String.Join("|", Sql("SELECT Existencia, ExistenciaVTA FROM Articulos WHERE Codigo='MAT-0001'").Rows(0).ItemArray.Select(Function(v) CDbl(v))), "existencia tras +10 y -6")
+        Sql("UPDATE Articulos SET PiezasXuni=0 WHERE Codigo='MAT-0002'")
+        DobleClic(a.DGVProds, a.DGVProds.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("Codigo").Value = "MAT-0002").Index)
+        Cuando(Of FrmAjustesProd)(Sub(f)
+                                      f.ExDeseada.Text = "5" : Tecla(f.ExDeseada, Keys.Enter)
+                                      f.Motivo.Text = "Conteo físico"
+                                      f.btnGrabar.PerformClick()
+                                      f.Close()
+                                  End Sub)
+        Dialogos.Claves.Enqueue("Aj-1")
+        a.BtnAjustePos.PerformClick()
+        Cierto(Dialogos.Mensajes.Any(Function(x) x.Contains("Piezas por Unidad")), "ajuste sin piezas por unidad rechazado")
+        Igual(0.0, CDbl(Sql("SELECT ExistenciaVTA FROM Articulos WHERE Codigo='MAT-0002'").Rows(0)(0)), "existencia sin cambio")
         Igual("AJUSTE POSITIVO:10,AJUSTE NEGATIVO:6", String.Join(",", Sql("SELECT TipoReg, Cantidad FROM AjustesInv ORDER BY Id").Rows.Cast(Of DataRow).Select(Function(r) r(0) & ":" & CDbl(r(1)))), "ajustes registrados")
         Igual("4", a.Existencia.Text, "la pantalla muestra la existencia")
         a.btnEliminar.PerformClick()

@@ -242,6 +242,7 @@ Public Module PruebasSecuenciasHistorial
         s.BtnCopiar.PerformClick()
         abre("BR-200")
         Igual("BR-200", s.NoParte.Text, "secuencia abierta desde el historial")
+        Igual(1, Impreso(Of frmRepUniVMan)(Sub() s.btnImprimir.PerformClick(), 1), "impresión del destino antes de pegar")
         s.BtnPegar.PerformClick()
         Igual("1:10,2:20", String.Join(",", Sql("SELECT d.Secuencia, d.Operacion FROM SecuenciaOpDet d WHERE d.NoParte='BR-200' ORDER BY d.Secuencia").Rows.Cast(Of DataRow).Select(Function(r) r(0) & ":" & r(1))), "secuencia copiada a otra parte")
         Dim lista = -1
@@ -411,6 +412,7 @@ Public Module PruebasOC
         Tecla(o, Keys.F6)
         Cierto(o.BtnGrabar.Enabled, "F6 desbloquea la OC guardada")
         DobleClic(o.DGV, 0)
+        Tecla(o.NoParte, Keys.Enter)
         o.Cantidad.Text = "12" : Tecla(o.Cantidad, Keys.Enter)
         o.btnAdd.Focus() : o.btnAdd.PerformClick()
         DobleClic(o.DGV, 1)
@@ -569,6 +571,16 @@ Public Module PruebasPacking
         Igual(1, Impreso(Of frmRepUniHMan)(Sub() h.btnPrint.PerformClick()), "impresión del historial")
         DobleClic(h.DGVDatos, 0)
         Igual(noPack, Abierta(Of FrmPackL)().NoPack.Text, "packing abierto desde el historial")
-        h.Dispose() : Abierta(Of FrmPackL)().Dispose()
+        Dim p2 = Abierta(Of FrmPackL)()
+        Dialogos.Claves.Enqueue("Pk-1")
+        p2.BtnNuevo.PerformClick()
+        p2.NoPO.SelectedIndex = 0 : Tecla(p2.NoPO, Keys.Enter)
+        p2.DGVOTS.Rows(0).Cells("Marcado").Value = True
+        Dialogos.Respuesta = DialogResult.Yes
+        p2.BtnProcOTS.PerformClick()
+        Dialogos.Respuesta = DialogResult.OK
+        p2.BtnGrabar.PerformClick()
+        Igual("0|10|EMB. TOTAL", String.Join("|", Sql("SELECT Disponible, Embarcado, Estatus FROM OC").Rows(0).ItemArray), "segundo packing embarca el resto de la OC")
+        h.Dispose() : p2.Dispose()
     End Sub
 End Module

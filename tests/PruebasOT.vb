@@ -64,6 +64,8 @@ Public Module PruebasOT
         Dim o = NuevaOT()
         Igual("PO-600|Aceros del Norte SA|2", o.NoPO.Text & "|" & o.Cliente.Text & "|" & o.DGV.Rows.Count, "línea de la OC y su ruta")
         o.Medidas.Text = "1 in"
+        o.Lotes.Text = "6" : Tecla(o.Lotes, Keys.Enter)
+        Igual("1", o.Cantidad.Text, "10 en 6 lotes: 1 por lote y 5 en el último, no uno vacío")
         o.Lotes.Text = "2" : Tecla(o.Lotes, Keys.Enter)
         Igual("5", o.Cantidad.Text, "cantidad por lote")
         o.BtnGrabar.PerformClick()

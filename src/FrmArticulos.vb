@@ -235,9 +235,8 @@ Public Class FrmArticulos
                 ' Doubling single quotes keeps the typed text inside the quoted LIKE literal. For
                 ' example, "ab" under Código Prod. gives " Codigo like '%ab%'".
                 Dim filtro As String = bsFiltro.Text.Replace("'", "''")
-                ' If the selected text matches none of these branches, varCriterioConsulta keeps
-                ' its previous value and LlenaDatos reruns the last filter. An empty filter
-                ' becomes like '%%', which matches every non-null value in that column.
+                ' If the selected text matches none of these branches, no search is run. An empty
+                ' filter becomes like '%%', which matches every non-null value in that column.
                 If bsCriterio.ComboBox.Text = "Tipo de Articulo" Then
                     varCriterioConsulta = " Tipo like '%" & filtro & "%'"
 
@@ -256,6 +255,8 @@ Public Class FrmArticulos
                 ElseIf bsCriterio.ComboBox.Text = "Proveedor 2" Then
                     varCriterioConsulta = " Proveedor2 like '%" & filtro & "%'"
 
+                Else
+                    Exit Sub
                 End If
                 LlenaDatos()
                 varReporteConsulta = 1

@@ -112,14 +112,16 @@ Public Class FrmExistArt
                 ' act as LIKE wildcards.
                 Dim filtro As String = bsFiltro.Text.Replace("'", "''")
                 ' These branches compare the displayed text, not ValueMember, so they must match
-                ' the Descripcion strings in LlenaBusqueda exactly. If none matches, the criterion
-                ' stored by an earlier search is used again.
+                ' the Descripcion strings in LlenaBusqueda exactly. If none matches, no search is
+                ' run.
                 If (bsCriterio.ComboBox.Text = "Tipo de Articulo") Then
                     GlobalVariables.varCriterioConsulta = " Tipo like '%" + filtro + "%'" 'SE AGREGAN PORCENTAJES PARA CONSULTAR LOS PARECIDOS
                 ElseIf (bsCriterio.ComboBox.Text = "Código Prod.") Then
                     GlobalVariables.varCriterioConsulta = " Codigo like '%" + filtro + "%'"
                 ElseIf (bsCriterio.ComboBox.Text = "Descripción") Then
                     GlobalVariables.varCriterioConsulta = " Descripcion like '%" + filtro + "%'"
+                Else
+                    Exit Sub
                 End If
                 LlenaDatos()
                 ' The flag records where the list came from: 0 for the reload, 1 for a filtered

@@ -528,8 +528,7 @@ TipoProducto=@TipoProducto, Dibujo=@Dibujo, Revision=@Revision, Costo=@Costo, Mo
             If e.KeyCode = Keys.Enter Then
                 ' Each branch builds a LIKE fragment with % on both ends, so it is a contains
                 ' match. Single quotes are doubled to keep the typed text inside the literal. If
-                ' no label matches, varCriterioConsulta keeps its previous value and that old
-                ' search runs again.
+                ' no label matches, no search is run.
                 If bsCriterio.ComboBox.Text = "No Parte" Then
                     varCriterioConsulta = "NoParte like '%" & Replace(bsFiltro.Text, "'", "''") & "%'"
                 ElseIf bsCriterio.ComboBox.Text = "Descripción" Then
@@ -544,6 +543,8 @@ TipoProducto=@TipoProducto, Dibujo=@Dibujo, Revision=@Revision, Costo=@Costo, Mo
                     varCriterioConsulta = "DescripcionMP like '%" & Replace(bsFiltro.Text, "'", "''") & "%'"
                 ElseIf bsCriterio.ComboBox.Text = "Tipo Material" Then
                     varCriterioConsulta = "TipoMaterial like '%" & Replace(bsFiltro.Text, "'", "''") & "%'"
+                Else
+                    Exit Sub
                 End If
                 e.Handled = True
                 LlenaDatos()

@@ -252,7 +252,7 @@ Public Class FrmInspeccionProcesos
 
     ''' <summary>
     ''' Writes this inspection's Id into the SecuenciaOpDet row that matches the part's NoReg and Id
-    ''' and the selected operation.
+    ''' and the selected operation. An error reaches btnGrabar's Catch, so the save is not reported.
     ''' </summary>
     Public Sub UpdateSecuenciaOps()
         Dim No As Integer = DLookup("NoReg", "SecuenciaOpMaster", "NoParte='" & Replace(Me.NoParte.Text, "'", "''") & "'")
@@ -263,20 +263,16 @@ Public Class FrmInspeccionProcesos
         Dim Operacion As Integer = Split(0)
         Dim Especificaciones As String = Split(2)
         Dim query As String = "UPDATE SecuenciaOpDet SET NoInspeccion=@NoInspeccion WHERE NoReg=@NoReg and IdOp=@IdOp AND Operacion=@Operacion AND Especificaciones=@Especificaciones"
-        Try
-            Dim CONN As New SqlConnection(cstring)
-            Dim CMD As New SqlCommand(query, CONN)
-            CONN.Open()
-            CMD.Parameters.AddWithValue("@NoReg", No)
-            CMD.Parameters.AddWithValue("@IdOp", IdOp)
-            CMD.Parameters.AddWithValue("@Operacion", Operacion)
-            CMD.Parameters.AddWithValue("@Especificaciones", Especificaciones)
-            CMD.Parameters.AddWithValue("@NoInspeccion", Me.Id.Text)
-            CMD.ExecuteNonQuery()
-            CONN.Close()
-        Catch ex As Exception
-            Throw
-        End Try
+        Dim CONN As New SqlConnection(cstring)
+        Dim CMD As New SqlCommand(query, CONN)
+        CONN.Open()
+        CMD.Parameters.AddWithValue("@NoReg", No)
+        CMD.Parameters.AddWithValue("@IdOp", IdOp)
+        CMD.Parameters.AddWithValue("@Operacion", Operacion)
+        CMD.Parameters.AddWithValue("@Especificaciones", Especificaciones)
+        CMD.Parameters.AddWithValue("@NoInspeccion", Me.Id.Text)
+        CMD.ExecuteNonQuery()
+        CONN.Close()
     End Sub
 
     Private Sub btnEliminar_Click(sender As Object, e As EventArgs) Handles btnEliminar.Click

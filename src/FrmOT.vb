@@ -229,18 +229,18 @@ Partial Public Class FrmOT
     Sub CargarDGV()
         ' Rows come grouped by operation and, within each, by sequence.
         Dim query As String = "SELECT * FROM OTDet WHERE NoOT=@NoOT ORDER BY Operacion ASC, Sec ASC"
-        Dim cnOdbc As New SqlConnection(GlobalVariables.cstring)
+        Dim cn As New SqlConnection(GlobalVariables.cstring)
         Dim cmd As SqlCommand
         Dim da As SqlDataAdapter
         Dim ds As DataSet
 
         Try
-            cnOdbc.Open()
+            cn.Open()
             cmd = New SqlCommand()
             cmd.CommandText = query
             cmd.Parameters.AddWithValue("@NoOT", NoOT.Text)
             cmd.CommandType = CommandType.Text
-            cmd.Connection = cnOdbc
+            cmd.Connection = cn
 
             da = New SqlDataAdapter(cmd)
             ds = New DataSet
@@ -258,12 +258,12 @@ Partial Public Class FrmOT
             If DGV.Columns.Count < ds.Tables(0).Columns.Count Then DGV.Columns.Add(New DataGridViewImageColumn With {.DataPropertyName = "CBOPeracion", .Name = "CBOPeracion"})
             ' Formatting runs after binding because the grid rows exist only then.
             FormatoFilas()
-            cnOdbc.Close()
+            cn.Close()
             cmd = Nothing
         Catch ex As Exception
             MsgBox(ex.ToString, MsgBoxStyle.Information)
         Finally
-            cnOdbc.Close()
+            cn.Close()
         End Try
     End Sub
 

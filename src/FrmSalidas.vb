@@ -78,13 +78,13 @@ Public Class FrmSalidas
         ' The value passed in is matched against the Idreg column, not NoSalida. If no row
         ' matches, the header fields keep their previous values.
         Me.IdReg.Text = NoSal
-        Dim ConnStr As New SqlConnection(cstring)
+        Dim Conn As New SqlConnection(cstring)
         Dim MiCmd As String
         MiCmd = "SELECT * FROM Salidas WHERE Idreg=" & NoSal
 
         Try
-            Dim cmd As New SqlCommand(MiCmd, ConnStr)
-            ConnStr.Open()
+            Dim cmd As New SqlCommand(MiCmd, Conn)
+            Conn.Open()
 
             Dim reader As SqlClient.SqlDataReader = cmd.ExecuteReader()
             If reader.HasRows Then
@@ -121,11 +121,11 @@ Public Class FrmSalidas
             End If
             reader.Close()
             cmd.Dispose()
-            ConnStr.Close()
+            Conn.Close()
 
         Catch ex As Exception
             MsgBox(ex.ToString, MsgBoxStyle.Critical)
-            ConnStr.Close()
+            Conn.Close()
         End Try
     End Sub
 
@@ -1058,13 +1058,13 @@ Public Class FrmSalidas
         If VarClaveOK = True Then
             PassReg = True
 
-            Dim ConnStr As New SqlConnection(cstring)
+            Dim Conn As New SqlConnection(cstring)
             Dim MiCmd As String
             MiCmd = "SELECT * FROM Salidas WHERE NoSalida=" & VarNumeroSAL
 
             Try
-                Dim cmd As New SqlCommand(MiCmd, ConnStr)
-                ConnStr.Open()
+                Dim cmd As New SqlCommand(MiCmd, Conn)
+                Conn.Open()
 
                 Dim reader As SqlClient.SqlDataReader = cmd.ExecuteReader()
                 If reader.HasRows Then
@@ -1098,11 +1098,11 @@ Public Class FrmSalidas
                 End If
                 reader.Close()
                 cmd.Dispose()
-                ConnStr.Close()
+                Conn.Close()
 
             Catch ex As Exception
                 MsgBox(ex.ToString, MsgBoxStyle.Critical)
-                ConnStr.Close()
+                Conn.Close()
             End Try
         Else
             MsgBox("Contraseña incorrecta o usuario no autorizado", vbInformation, "Mensaje del Sistema")

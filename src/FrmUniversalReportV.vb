@@ -29,7 +29,7 @@ Public Class FrmUniversalReportV
     End Sub
 
     Private Sub FrmUniversalReportV_Load(sender As Object, e As EventArgs) Handles Me.Load
-        Dim strCadenaSQL As SqlClient.SqlConnection = Nothing
+        Dim cn As SqlClient.SqlConnection = Nothing
         Dim objSelectCommand As SqlClient.SqlCommand
         Dim objSqlAdapter As SqlClient.SqlDataAdapter
         Dim dsreporte As DataSet
@@ -83,10 +83,10 @@ Public Class FrmUniversalReportV
                 End If
             End If
 
-            strCadenaSQL = New System.Data.SqlClient.SqlConnection(cstring)
+            cn = New System.Data.SqlClient.SqlConnection(cstring)
 
-            objSelectCommand = New SqlClient.SqlCommand(Sentencia, strCadenaSQL)
-            strCadenaSQL.Open()
+            objSelectCommand = New SqlClient.SqlCommand(Sentencia, cn)
+            cn.Open()
             objSqlAdapter = New SqlClient.SqlDataAdapter(objSelectCommand)
             dsreporte = New DataSet
             objSqlAdapter.Fill(dsreporte)
@@ -177,7 +177,7 @@ Public Class FrmUniversalReportV
         Catch ex As Exception
             MessageBox.Show(ex.Message, My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
-            If strCadenaSQL IsNot Nothing Then strCadenaSQL.Dispose()
+            If cn IsNot Nothing Then cn.Dispose()
         End Try
         RPVDatos.RefreshReport()
 

@@ -34,9 +34,9 @@ Public Class frmRepUniVMan
     End Sub
 
     Private Sub frmRepUniVMan_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Dim Clp As SqlConnection = Nothing
+        Dim cn As SqlConnection = Nothing
         Try
-            Clp = New SqlConnection(cstring) ' Cadena de conexión
+            cn = New SqlConnection(cstring) ' Conexión
             Dim Ds, Ds1, Ds2 As New DataSet ' Datasets donde se cargan las tablas 
             Dim SQMst As String ' Consulta a la tabla master 
             Dim SQDet As String ' Consulta a la tabla detalle
@@ -103,30 +103,30 @@ Public Class frmRepUniVMan
                     Return
             End Select
 
-            Clp.Open() ' Abre conexión
+            cn.Open() ' Abre conexión
 
             If SQMst <> "" Then ' Si hay consulta, entra 
-                Dim CmdMst As New SqlCommand(SQMst, Clp)
+                Dim CmdMst As New SqlCommand(SQMst, cn)
                 AgregaParametros(CmdMst, Prms)
                 Dim DtAd As New SqlDataAdapter(CmdMst)
                 DtAd.Fill(Ds)
             End If
 
             If SQDet <> "" Then ' Si hay consulta, entra 
-                Dim CmdDet As New SqlCommand(SQDet, Clp)
+                Dim CmdDet As New SqlCommand(SQDet, cn)
                 AgregaParametros(CmdDet, Prms)
                 Dim DtAd1 As New SqlDataAdapter(CmdDet)
                 DtAd1.Fill(Ds1)
             End If
 
             If SQNpMP <> "" Then ' Si hay consulta, entra 
-                Dim CmdNpMP As New SqlCommand(SQNpMP, Clp)
+                Dim CmdNpMP As New SqlCommand(SQNpMP, cn)
                 CmdNpMP.Parameters.AddWithValue("@NoParte", If(NoParteOp, ""))
                 Dim DtAd2 As New SqlDataAdapter(CmdNpMP)
                 DtAd2.Fill(Ds2)
             End If
 
-            Clp.Close() ' Cierra conexión
+            cn.Close() ' Cierra conexión
 
             With RPVDatos.LocalReport
                 .DataSources.Clear()
@@ -183,7 +183,7 @@ Public Class frmRepUniVMan
         Catch ex As Exception
             MessageBox.Show(ex.Message, My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Error) ' Manejo de errores, si algo sale mal, mostrará un MsgBox con el error
         Finally
-            If Clp IsNot Nothing Then Clp.Dispose()
+            If cn IsNot Nothing Then cn.Dispose()
         End Try
 
     End Sub

@@ -190,6 +190,11 @@ Public Module PruebasOT
         Dialogos.Claves.Enqueue("Ot-1")
         o.BtnCerrarPO.PerformClick()
         Igual("TERMINADA TOTAL|TERMINADA TOTAL|DISP. P/PACKING", Sql("SELECT Estatus FROM OT").Rows(0)(0) & "|" & Sql("SELECT Estatus FROM OCDet").Rows(0)(0) & "|" & Sql("SELECT Estatus FROM OC").Rows(0)(0), "OC cerrada a mano")
+        For Each estatus In {"EN PROCESO", "EMBARCADA"}
+            Sql("UPDATE OT SET Estatus=@p0, CantFinal=Cantidad, Scrap=0", estatus)
+            o.CargaForm(lotes(0))
+        Next
+        Cierto(Not o.BtnEliminar.Enabled AndAlso Not o.BtnGrabar.Enabled, "OT embarcada completa cargada tras una abierta queda bloqueada")
         h.Dispose() : o.save = False : o.Dispose()
     End Sub
 

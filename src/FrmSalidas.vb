@@ -763,6 +763,10 @@ Public Class FrmSalidas
             MsgBox("Atención! Capture Partidas en esta Requisición para poder guardar.", vbInformation, "Mensaje del Sistema")
             Exit Sub
         End If
+        If QryConsultaTabla("SELECT Id FROM Articulos WHERE PiezasXUni=0 AND Codigo IN (SELECT Codigo FROM SalidasDet WHERE NoSalida=@NoSalida)", New Dictionary(Of String, Object) From {{"@NoSalida", NoSalida.Text}}).Rows.Count > 0 Then
+            MsgBox("Atención!, el articulo no tiene Piezas por Unidad definidas.", MsgBoxStyle.Critical, "Mensaje del Sistema")
+            Exit Sub
+        End If
 
         ' Only an issue still EN PROCESO is posted. That status check is what keeps stock from
         ' being deducted twice for the same issue.
@@ -852,8 +856,7 @@ Public Class FrmSalidas
                 Dim CodigoArt As String = Convert.ToString(Ds.Tables(0).Rows(Iteracion)("Codigo")).Replace("'", "''")
                 Existencia = DLookup("Existencia", "Articulos", "Codigo='" & CodigoArt & "'")
                 PiezasU = DLookup("PiezasXUni", "Articulos", "Codigo='" & CodigoArt & "'")
-                ' A PiezasXUni of 0 makes this Double division give infinity rather than raise an
-                ' error.
+                ' btnGrabar refuses an issue with an article whose PiezasXUni is 0.
                 Dim SalidaU As Double = CDbl(Ds.Tables(0).Rows(Iteracion)("CantSalida")) / PiezasU
                 Existencia = Existencia - SalidaU
                 ExVta = DLookup("ExistenciaVta", "Articulos", "Codigo='" & CodigoArt & "'")

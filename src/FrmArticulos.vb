@@ -484,9 +484,7 @@ Public Class FrmArticulos
         If Id.Text = "" Then
             sql4 = "INSERT INTO Articulos (Capturo, Fecha, Tipo, Codigo, CodigoBar, Descripcion, Categoria, UDM, PrecioC, PiezasXuni, Maximo, Minimo, UDMVta, PrecioV, Proveedor1, Proveedor2, CatABC, Consecutivo) VALUES (@Capturo, @Fecha, @Tipo, @Codigo, @CodigoBar, @Descripcion, @Categoria, @UDM, @PrecioC, @PiezasXuni, @Maximo, @Minimo, @UDMVta, @PrecioV, @Proveedor1, @Proveedor2, @CatABC, @Consecutivo)"
         Else
-            ' The UPDATE leaves Consecutivo as it was inserted, even when CatABC and Codigo
-            ' change.
-            sql4 = "UPDATE Articulos SET Capturo=@Capturo, Fecha=@Fecha, Tipo=@Tipo, Codigo=@Codigo, CodigoBar=@CodigoBar, Descripcion=@Descripcion, Categoria=@Categoria, UDM=@UDM, PrecioC=@PrecioC, PiezasXuni=@PiezasXuni, Maximo=@Maximo, Minimo=@Minimo, UDMVta=@UDMVta, PrecioV=@PrecioV, Proveedor1=@Proveedor1, Proveedor2=@Proveedor2, CatABC=@CatABC WHERE id =" & Id.Text
+            sql4 = "UPDATE Articulos SET Capturo=@Capturo, Fecha=@Fecha, Tipo=@Tipo, Codigo=@Codigo, CodigoBar=@CodigoBar, Descripcion=@Descripcion, Categoria=@Categoria, UDM=@UDM, PrecioC=@PrecioC, PiezasXuni=@PiezasXuni, Maximo=@Maximo, Minimo=@Minimo, UDMVta=@UDMVta, PrecioV=@PrecioV, Proveedor1=@Proveedor1, Proveedor2=@Proveedor2, CatABC=@CatABC, Consecutivo=@Consecutivo WHERE id =" & Id.Text
         End If
         Try
             Dim cnn2 As New SqlConnection(cstring)
@@ -520,9 +518,9 @@ Public Class FrmArticulos
 
             CargarDGV()
             If Id.Text = "" Then
-                ' The INSERT does not return the new key, so the Id is read back using the code
-                ' and description just written.
-                Id.Text = DLookup("Id", "Articulos", "Codigo='" & Codigo.Text.Replace("'", "''") & "' and Descripcion='" & Descripcion.Text.Replace("'", "''") & "'")
+                ' The INSERT does not return the new key, so the Id is read back as the newest row
+                ' with the code and description just written.
+                Id.Text = DMaxCriterio("Id", "Articulos", "Codigo='" & Codigo.Text.Replace("'", "''") & "' and Descripcion='" & Descripcion.Text.Replace("'", "''") & "'")
             End If
             save = False
             GuardaCBImagen(Trim(Codigo.Text), CInt(Id.Text), Codigo.Text, "Articulos")
@@ -687,7 +685,7 @@ Public Class FrmArticulos
                 Me.btnEliminar.Enabled = True
                 save = False
             End If
-        Else
+        ElseIf Id.Text <> "" Then
             ' Only the purchase stock is checked; any positive Existencia blocks deletion.
             If CDbl(Existencia.Text) > 0 Then
                 MsgBox("Atención!, este Articulo cuenta con EXISTENCIA. Imposible eliminar.", vbInformation, "Mensaje del Sistema")
@@ -717,6 +715,7 @@ Public Class FrmArticulos
                             CreaBitacora(varUsuarioAcceso, "Catálogo de Articulos", "Eliminar Articulo", varbitacora)
                             Capturo.Text = ""
                             LimpiarCampos(PanelCampos)
+                            Id.Text = ""
                             Me.btnEliminar.Enabled = True
                             save = False
                             CargarDGV()

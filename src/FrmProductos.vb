@@ -223,9 +223,9 @@ TipoProducto=@TipoProducto, Dibujo=@Dibujo, Revision=@Revision, Costo=@Costo, Mo
             cnx.Close()
             CargarDGV()
             If Id.Text = "" Then
-                ' The INSERT does not return the new key, so it is read back by part number and
-                ' description. Quotes are doubled to fit inside the literal.
-                Id.Text = DLookup("Id", "Productos", "NoParte='" & Replace(NoParte.Text, "'", "''") & "' and Descripcion='" & Replace(Descripcion.Text, "'", "''") & "'")
+                ' The INSERT does not return the new key, so it is read back as the newest row with
+                ' this part number and description. Quotes are doubled to fit inside the literal.
+                Id.Text = DMaxCriterio("Id", "Productos", "NoParte='" & Replace(NoParte.Text, "'", "''") & "' and Descripcion='" & Replace(Descripcion.Text, "'", "''") & "'")
             End If
             ' This is reached only after a successful write. On failure the capture stays open and
             ' can be retried.
@@ -241,8 +241,7 @@ TipoProducto=@TipoProducto, Dibujo=@Dibujo, Revision=@Revision, Costo=@Costo, Mo
         Dim detalles As String = "No. de Reg.: " & Id.Text & " No. Parte: " & NoParte.Text & " Descripcion " & Descripcion.Text & " Fecha eliminación: " & Date.Today.ToString("dd/MM/yyyy") & " Cliente: " & Cliente.Text
 
         ' And binds tighter than Or, so the save test applies only to the empty-Id case. An empty
-        ' Id while save is False falls to the Else branch, which asks for the password and runs
-        ' the DELETE.
+        ' Id while save is False has no record to delete and does nothing.
         If (Id.Text Is Nothing) Or IsDBNull(Id.Text) Or (Id.Text = "") And save = True Then
             If MsgBox("Atención! El registro no ha sido guardado, seguro de eliminar la captura actual?", MsgBoxStyle.YesNo, "Mensaje del Sistema") = MsgBoxResult.Yes Then
                 Capturo.Text = ""
@@ -250,7 +249,7 @@ TipoProducto=@TipoProducto, Dibujo=@Dibujo, Revision=@Revision, Costo=@Costo, Mo
                 btnEliminar.Enabled = True
                 save = False
             End If
-        Else
+        ElseIf Id.Text <> "" Then
             If PassReg = False Then
                 VarOpcion = "Catálogo Productos de Fab."
                 frmAcceso.ShowDialog()

@@ -575,6 +575,7 @@ Public Class FrmClientes
             End If
             Exit Sub   ' sale del Msgbox
         End If
+        If Id.Text = "" Then Exit Sub
         If PassReg = False Then
             VarOpcion = "Catálogo de Clientes"
             frmAcceso.ShowDialog() 'VALIDA PERMISOS DE USUARIO PARA MODIFICAR***********

@@ -293,7 +293,7 @@ Public Class FrmInspeccionProcesos
                 Exit Sub
             End If
 
-        Else
+        ElseIf Me.Id.Text <> "" Then
 
             If Me.PassReg = False Then
                 VarOpcion = "Inspección de Procesos"

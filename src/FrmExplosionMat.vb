@@ -254,8 +254,7 @@ Public Class FrmExplosionMat
 
 
         ' And binds tighter than Or, so save is only tested together with the empty-Id case. An
-        ' empty Id with save False falls into the Else branch and goes on to the access check and
-        ' the delete.
+        ' empty Id with save False has no record to delete and does nothing.
         If Id.Text Is Nothing Or IsDBNull(Id.Text) Or Id.Text = "" And save = True Then
             ' Answering No leaves the capture untouched and nothing else in this branch runs.
             If MsgBox("Atención! El registro no ha sido guardado, seguro de eliminar la captura actual?", vbYesNo, "Mensaje del Sistema") = vbYes Then
@@ -265,7 +264,7 @@ Public Class FrmExplosionMat
                 save = False
                 Exit Sub
             End If
-        Else
+        ElseIf Id.Text <> "" Then
             ' Control de acceso  
             If Not PassReg Then
                 VarOpcion = "Explosión de Materiales"
@@ -626,8 +625,7 @@ Public Class FrmExplosionMat
         CargarMP()
     End Sub
     Private Sub NoParte_KeyDown(sender As Object, e As KeyEventArgs) Handles NoParte.KeyDown
-        ' Runs the full lookup on every key, not only on Enter as NoParteMP does.
-        CargarMP()
+        If e.KeyCode = Keys.Enter Then CargarMP()
     End Sub
 
     Sub CargarMP()
@@ -805,6 +803,7 @@ Public Class FrmExplosionMat
     End Sub
 
     Sub CargarExplosion()
+        If DGVHist.CurrentRow Is Nothing Then Exit Sub
         'Modo captura
         If save = True Then
             MsgBox("Atención! Hay una captura en proceso. Graba o Elimina para continuar.", vbInformation, "Mensaje del Sistema")
@@ -942,7 +941,7 @@ Public Class FrmExplosionMat
     End Sub
 
     Private Sub Cantidad_KeyDown(sender As Object, e As KeyEventArgs) Handles Cantidad.KeyDown
-        If e.KeyCode = Keys.Enter Then
+        If e.KeyCode = Keys.Enter And Costo.Text <> "" Then
             Dim CostoTotal As Double
             ' Costo holds currency text already rounded to two decimals by CargarNpMp or CargarMP,
             ' and both strings are converted implicitly. So a unit cost of 15.333 shows as 15.33,
@@ -956,7 +955,7 @@ Public Class FrmExplosionMat
     Private Sub Cantidad_Validated(sender As Object, e As EventArgs) Handles Cantidad.Validated
         ' Leaving the quantity field recomputes Total the same way as Enter, so either path fills
         ' it before btnAdd.
-        If Not (Cantidad.Text Is Nothing Or IsDBNull(Cantidad.Text) Or Cantidad.Text = "") Then
+        If Not (Cantidad.Text Is Nothing Or IsDBNull(Cantidad.Text) Or Cantidad.Text = "" Or Costo.Text = "") Then
             Dim CostoTotal As Double
             CostoTotal = Costo.Text * Cantidad.Text
             Total.Text = CostoTotal.ToString("C2")

@@ -80,11 +80,11 @@ Public Class Frmcombos
             SqlCon.Close()
 
             If Id.Text = "" Then
-                ' The INSERT returns no key, so the new Id is found by Combo, Codigo and
-                ' Descripcion. Quotes are doubled so the text stays inside the SQL literal, e.g.
+                ' The INSERT returns no key, so the new Id is the newest row with this Combo,
+                ' Codigo and Descripcion. Quotes are doubled so the text stays inside the SQL literal, e.g.
                 ' O'Neil becomes O''Neil. Id.Text must be set here because the barcode and photo
                 ' saves both key on it.
-                Id.Text = DLookup("Id", "Combos", "Codigo='" & Replace(Codigo.Text, "'", "''") & "' and Descripcion='" & Replace(Descripcion.Text, "'", "''") & "' and Combo='" & Replace(Combo.Text, "'", "''") & "'")
+                Id.Text = DMaxCriterio("Id", "Combos", "Codigo='" & Replace(Codigo.Text, "'", "''") & "' and Descripcion='" & Replace(Descripcion.Text, "'", "''") & "' and Combo='" & Replace(Combo.Text, "'", "''") & "'")
             End If
 
             '********** GUARDAR CODIGO DE BARRAS EN UNA IMAGEN. OJO EL PARAMETRO DE CAMPOS ID Y COD DEBEN DE OBTENERSE EN EL FORMULARIO LLMADOR
@@ -367,6 +367,7 @@ Public Class Frmcombos
                 LimpiarCampos(Me)
                 Codigo.SelectedIndex = -1
                 Descripcion.SelectedIndex = -1
+                Combo.Text = FrmArticulos.Codigo.Text
 
                 Foto.Image = Nothing
                 Foto.SizeMode = PictureBoxSizeMode.CenterImage

@@ -84,11 +84,10 @@ Public Class FrmListaVenta
                 SQLComm.ExecuteNonQuery()
                 SQLConn.Close()
             End Using
-            ' A new row's Id is found again by Codigo, Descripcion and Tiempo, so these three
-            ' values are expected to identify one row. Single quotes are doubled to keep the
-            ' values inside the SQL literals.
+            ' A new row's Id is the newest one with its Codigo, Descripcion and Tiempo. Single
+            ' quotes are doubled to keep the values inside the SQL literals.
             If Id.Text = "" Then
-                Id.Text = DLookup("Id", "ListaVenta", "Codigo='" & Replace(Codigo.Text, "'", "''") & "' and Descripcion='" & Replace(Descripcion.Text, "'", "''") & "' and Tiempo='" & Replace(Tiempo.Text, "'", "''") & "'")
+                Id.Text = DMaxCriterio("Id", "ListaVenta", "Codigo='" & Replace(Codigo.Text, "'", "''") & "' and Descripcion='" & Replace(Descripcion.Text, "'", "''") & "' and Tiempo='" & Replace(Tiempo.Text, "'", "''") & "'")
             End If
             'Código de Barras generado externamente con librerias de BarcodeLib
             GuardaCBImagen(Trim(Codigo.Text), Id.Text, Codigo.Text, "ListaVenta")

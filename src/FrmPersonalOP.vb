@@ -193,9 +193,8 @@ Public Class FrmPersonalOP
             cmd.ExecuteNonQuery()
             cnn.Close()
             If Id.Text = "" Then
-                ' The new row is found again by name and clock number. The Id shown depends on
-                ' that pair picking out only this row.
-                Id.Text = DLookup("Id", "PersonalOP", "Nombre='" & Nombre.Text.Replace("'", "''") & "' and NoReloj='" & NoReloj.Text.Replace("'", "''") & "'")
+                ' The new row is found again as the newest one with this name and clock number.
+                Id.Text = DMaxCriterio("Id", "PersonalOP", "Nombre='" & Nombre.Text.Replace("'", "''") & "' and NoReloj='" & NoReloj.Text.Replace("'", "''") & "'")
             End If
             CargarDGV()
             ' Clearing the flag after a successful save lets the form close and Nuevo start again.

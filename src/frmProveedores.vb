@@ -486,10 +486,9 @@ Public Class frmProveedores
             CargarDGV()
 
             If Id.Text = "" Then
-                ' The new Id is found by RazonSoc plus NombreCom only. If two suppliers share both
-                ' names, the Id shown may belong to the other row. Filling Id makes later saves
-                ' UPDATEs and unlocks the logo and evaluation buttons.
-                Id.Text = DLookup("Id", "Proveedores", "RazonSoc='" & RazonSoc.Text.Replace("'", "''") & "' and NombreCom='" & NombreCom.Text.Replace("'", "''") & "'")
+                ' The new Id is the newest row with this RazonSoc and NombreCom. Filling Id makes
+                ' later saves UPDATEs and unlocks the logo and evaluation buttons.
+                Id.Text = DMaxCriterio("Id", "Proveedores", "RazonSoc='" & RazonSoc.Text.Replace("'", "''") & "' and NombreCom='" & NombreCom.Text.Replace("'", "''") & "'")
             End If
 
             ' Reached only when the statement succeeded. After an exception save stays True and

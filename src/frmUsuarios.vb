@@ -209,7 +209,7 @@ Public Class frmUsuarios
             cn.Close()
 
             If Id.Text = "" Then
-                Id.Text = DLookup("Id", "Usuarios", "Nombre='" & Nombre.Text.Replace("'", "''") & "' and Usuario='" & Usuario.Text.Replace("'", "''") & "'")
+                Id.Text = DMaxCriterio("Id", "Usuarios", "Nombre='" & Nombre.Text.Replace("'", "''") & "' and Usuario='" & Usuario.Text.Replace("'", "''") & "'")
             End If
 
             Call CargarDGV()

@@ -493,14 +493,15 @@ Partial Public Class FrmOC
     ''' </summary>
     Public Sub CalcularIVA()
         TotalizaOT()
-        If PrcIva.Text = 0 Then
+        If Val(PrcIva.Text) = 0 Then
             IVA.Text = FormatCurrency(0, 2)
         Else
             IVA.Text = FormatCurrency(SubTotal.Text * (PrcIva.Text / 100), 2)
         End If
 
         ' CDbl reads the currency-formatted text back as a number. Gastos is reformatted only
-        ' after it has been added into Total.
+        ' after it has been added into Total; left empty, it counts as 0, as BtnSum sets it.
+        If Gastos.Text = "" Then Gastos.Text = 0
         Total.Text = FormatCurrency(CDbl(SubTotal.Text) + CDbl(IVA.Text) + CDbl(Gastos.Text), 2)
         Gastos.Text = FormatCurrency(CDbl(Gastos.Text), 2)
     End Sub

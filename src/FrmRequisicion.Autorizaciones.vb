@@ -24,6 +24,7 @@ Partial Public Class FrmRequisicion
         If e.KeyCode = 13 Then
             Dim ReqBuscar As Integer
             Dim valCbo As String
+            If Not IsNumeric(CboBusReq.Text.Split("-")(0)) Then Exit Sub
             valCbo = CInt(CboBusReq.Text.Split("-")(0))
             ReqBuscar = CInt(valCbo)
             CargaForm(ReqBuscar)
@@ -298,12 +299,13 @@ Partial Public Class FrmRequisicion
             emailProv1 = DLookup("email1", "proveedores", "razonsoc = '" & Replace(Proveedor.Text, "'", "''") & "'")
             emailProv2 = DLookup("email2", "proveedores", "razonsoc = '" & Replace(Proveedor.Text, "'", "''") & "'")
 
+            BuzonCompleto = ""
             If Not emailProv1 = "" Then
                 BuzonCompleto = emailProv1
             End If
 
             If Not emailProv2 = "" Then
-                BuzonCompleto = emailProv1 + ", " + emailProv2
+                BuzonCompleto = If(emailProv1 = "", emailProv2, emailProv1 + ", " + emailProv2)
             End If
 
             frmMail.Show()

@@ -857,11 +857,12 @@ Public Class frmPedidos
         Dim Buzon1 As String = BuscarCampo("email1", "proveedores", "razonsoc", Proveedor.Text)
         Dim Buzon2 As String = BuscarCampo("email2", "proveedores", "razonsoc", Proveedor.Text)
 
+        BuzonCompleto = ""
         If Buzon1 <> "" Then
             BuzonCompleto = Buzon1
         End If
         If Buzon2 <> "" Then
-            BuzonCompleto = Buzon1 + ", " + Buzon2
+            BuzonCompleto = If(Buzon1 = "", Buzon2, Buzon1 + ", " + Buzon2)
         End If
 
         frmMail.Show()
@@ -901,6 +902,7 @@ Public Class frmPedidos
 
     Private Sub CboBusOC_KeyDown(sender As Object, e As KeyEventArgs) Handles CboBusOC.KeyDown
         If e.KeyCode = Keys.Enter Then
+            If Not IsNumeric(CboBusOC.Text.Split("-"c)(0)) Then Exit Sub
             Dim myArray As String() = CboBusOC.Text.Split("-"c)
             Dim VarNumReq As String = CInt(myArray(0))
             CargaForm(VarNumReq)

@@ -1074,6 +1074,7 @@ Public Class FrmPackL
         If e.KeyCode = Keys.Enter Then
             Dim NomSel As String = CboBusPKL.Text
             Dim parts As String() = NomSel.Split("-"c) ' Separar por guion
+            If Not IsNumeric(parts(0)) Then Exit Sub
             Dim NoPack As Integer = CInt(parts(0)) ' Obtener el No. de Packing
 
             Call CargaForm(NoPack)

@@ -284,6 +284,7 @@ Partial Public Class frmRecepPed
     Private Sub CboBusRecep_KeyDown(sender As Object, e As KeyEventArgs) Handles CboBusRecep.KeyDown
         If e.KeyCode = Keys.Enter Then
             Dim VarNumCliente As String
+            If Not IsNumeric(CboBusRecep.Text.Split("-")(0)) Then Exit Sub
             VarNumCliente = CInt(CboBusRecep.Text.Split("-")(0))
             CargaForm(VarNumCliente)
         End If

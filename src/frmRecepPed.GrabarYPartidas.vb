@@ -79,6 +79,8 @@ Partial Public Class frmRecepPed
                                       " WHERE IdReg=" & CLng(IdReg.Text) & "")
                 Catch ex As Exception
                     MsgBox(ex.ToString)
+                    Estatus.Text = "EN PROCESO"
+                    Exit Sub
                 End Try
 
                 save = False

@@ -1267,8 +1267,11 @@ Module Module1
             'AHORA SIMPLEMENTE ENVIAMOS EL CORREO USANDO EL METODO 'SEND'
 
 
+            ' Mono's MailMessage.Dispose leaves the attached files open, so the attachments are disposed too.
             Using mail
-                smtp.Send(mail)
+                Using mail.Attachments
+                    smtp.Send(mail)
+                End Using
             End Using
             MsgBox("Atención!, el correo fue enviado con éxito.", MsgBoxStyle.Information, "Mensaje del Sistema.")
             GlobalVariables.VarEmailEstatus = True

@@ -104,6 +104,24 @@ Public Module PruebasArticulos
         DobleClic(a.DGVProds, a.DGVProds.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("Codigo").Value = "MAT-0002").Index)
         a.btnEliminar.PerformClick()
         Igual("0|1", Sql("SELECT * FROM Articulos WHERE Codigo='MAT-0002'").Rows.Count & "|" & Sql("SELECT * FROM BitacoraRegs").Rows.Count, "artículo sin existencia eliminado y en la bitácora")
+        a.btnEliminar.PerformClick()
+        Igual(1, Sql("SELECT * FROM BitacoraRegs").Rows.Count, "baja sin artículo cargado no hace nada")
+
+        Cuando(Of Frmcombos)(Sub(c)
+                                 c.Codigo.Text = "MAT-0001" : Valida(c.Codigo) : c.btnGrabar.PerformClick()
+                                 DobleClic(c.DGVLista, 0)
+                                 c.btnEliminar.PerformClick()
+                                 c.Codigo.Text = "MAT-0001" : Valida(c.Codigo) : c.btnGrabar.PerformClick()
+                                 c.Close()
+                             End Sub)
+        DobleClic(a.DGVProds, a.DGVProds.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("Codigo").Value = "COM-0001").Index)
+        a.btnGrabar.PerformClick()
+        Igual("MAT-0001:True,MAT-0002:True,MAT-0001:True", String.Join(",", Sql("SELECT Codigo, CB FROM Combos WHERE Combo='COM-0001' ORDER BY Id").Rows.Cast(Of DataRow).Select(Function(r) r(0) & ":" & Not IsDBNull(r(1)))), "artículo repetido en el combo con su código, y alta tras una baja")
+
+        DobleClic(a.DGVProds, a.DGVProds.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("Codigo").Value = "MAT-0001").Index)
+        Valida(a.Tipo) : a.btnGrabar.PerformClick()
+        Articulo(a, "MATERIAL", "Arandela 1/4", "1")
+        Igual("MAT-0002,MAT-0003", String.Join(",", Sql("SELECT Codigo FROM Articulos WHERE Tipo='MATERIAL' ORDER BY Id").Rows.Cast(Of DataRow).Select(Function(r) r(0))), "código regenerado al editar no se repite")
         a.Dispose()
     End Sub
 
@@ -342,6 +360,14 @@ Public Module PruebasRequisicionesRechazo
         Dim cotizacion = PruebasPacking.Correos(inicio).Single()
         Cierto(cotizacion.Contains("ventas@ferrenorte.example") AndAlso cotizacion.Contains("application/pdf"), "solicitud de cotización al proveedor con su PDF")
         Igual("COTIZADA", Sql("SELECT Estatus FROM Req WHERE NoReq=@p0", noReq).Rows(0)(0), "estatus de la requisición")
+        Sql("UPDATE Proveedores SET email1=NULL, email2='cotiza@ferrenorte.example'")
+        Dim para = ""
+        Cuando(Of frmMail)(Sub(f)
+                               para = f.Para.Text
+                               f.Close()
+                           End Sub)
+        r.btnProcesar.PerformClick()
+        Igual("cotiza@ferrenorte.example", para, "proveedor con solo el segundo correo")
         r.BtnEliminar.PerformClick()
         Cierto(Dialogos.Mensajes.Any(Function(x) x.Contains("no puede ser eliminada")) OrElse Sql("SELECT * FROM Req WHERE NoReq=@p0", noReq).Rows.Count = 1, "requisición cotizada no se elimina")
 
@@ -349,6 +375,7 @@ Public Module PruebasRequisicionesRechazo
         Dim nueva = CInt(r.NoReq.Text)
         r.BtnEliminar.PerformClick()
         Igual(0, Sql("SELECT * FROM Req WHERE NoReq=@p0", nueva).Rows.Count, "requisición pendiente eliminada")
+        r.CboBusReq.Text = "Luis" : Tecla(r.CboBusReq, Keys.Enter)
         r.CboBusReq.SelectedIndex = Enumerable.Range(0, r.CboBusReq.Items.Count).First(Function(i) r.CboBusReq.GetItemText(r.CboBusReq.Items(i)).StartsWith(noReq & "-"))
         PruebasRequisiciones.Elige(r.CboBusReq, r.CboBusReq.Text)
         Igual(CStr(noReq) & "|COTIZADA", r.NoReq.Text & "|" & r.Estatus.Text, "requisición abierta por número")
@@ -447,6 +474,14 @@ Public Module PruebasPedidos
         p.btnMail.PerformClick()
         Igual("ENVIADO MAIL", Sql("SELECT Estatus FROM Pedidos").Rows(0)(0), "orden enviada al proveedor")
         Cierto(PruebasPacking.Correos(inicio).Single().Contains("ventas@ferrenorte.example"), "correo al proveedor")
+        Sql("UPDATE Proveedores SET email1=NULL, email2='compras@ferrenorte.example'")
+        Dim para = ""
+        Cuando(Of frmMail)(Sub(f)
+                               para = f.Para.Text
+                               f.Close()
+                           End Sub)
+        p.btnMail.PerformClick()
+        Igual("compras@ferrenorte.example", para, "proveedor con solo el segundo correo")
         inicio = Date.Now
         Cuando(Of FrmMailAviso)(Sub(f)
                                     f.btnEnviar.PerformClick()
@@ -473,6 +508,7 @@ Public Module PruebasPedidosHistorial
                        p.CboBusOC.SelectedIndex = Enumerable.Range(0, p.CboBusOC.Items.Count).First(Function(i) p.CboBusOC.GetItemText(p.CboBusOC.Items(i)).StartsWith(n & "-"))
                        PruebasRequisiciones.Elige(p.CboBusOC, p.CboBusOC.Text)
                    End Sub
+        p.CboBusOC.Text = "Ferretería" : Tecla(p.CboBusOC, Keys.Enter)
         Dialogos.Claves.Enqueue("Oc-1")
         abre(2)
         Igual("2|RECEPCIONADA PARCIAL|False", p.NoPedido.Text & "|" & p.Estatus.Text & "|" & p.btnGrabar.Enabled, "orden abierta por número, bloqueada por su estatus")
@@ -737,6 +773,7 @@ Public Module PruebasRecepcionesHistorial
         PruebasRecepciones.Recibe(r, 0, "10")
         PruebasRecepciones.Factura(r, "COMPLETA")
         Igual("OPER. TERMINADA|RECEPCIONADA", Sql("SELECT Estatus FROM RecepPed").Rows(0)(0) & "|" & Sql("SELECT Estatus FROM Pedidos").Rows(0)(0), "recepción grabada")
+        r.CboBusRecep.Text = "Ferretería" : Tecla(r.CboBusRecep, Keys.Enter)
 
         Dim hojas = -1
         Cuando(Of FrmRepUniVCom)(Sub(x)

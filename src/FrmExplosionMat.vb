@@ -165,6 +165,7 @@ Public Class FrmExplosionMat
                 Capturo.Text = varUsuarioAcceso
                 BloquearDetalle(False)
                 LimpiaDetalle()
+                CargarDGV()
                 Descripcion.Text = ""
                 Dibujo.Text = ""
                 Cliente.Text = ""
@@ -941,7 +942,7 @@ Public Class FrmExplosionMat
     End Sub
 
     Private Sub Cantidad_KeyDown(sender As Object, e As KeyEventArgs) Handles Cantidad.KeyDown
-        If e.KeyCode = Keys.Enter And Costo.Text <> "" Then
+        If e.KeyCode = Keys.Enter And Costo.Text <> "" And Cantidad.Text <> "" Then
             Dim CostoTotal As Double
             ' Costo holds currency text already rounded to two decimals by CargarNpMp or CargarMP,
             ' and both strings are converted implicitly. So a unit cost of 15.333 shows as 15.33,
@@ -968,8 +969,8 @@ Public Class FrmExplosionMat
             If Not (CostoPP.Text Is Nothing Or IsDBNull(CostoPP.Text) Or CostoPP.Text = "") Then
                 Dim CostoCoest As Double
                 ' The batch estimate is cost per piece times pieces, e.g. 19.50 × 100 = 1,950.00.
-                ' Both operands are text converted implicitly.
-                CostoCoest = CostoPP.Text * TextBox1.Text
+                ' The cost is text converted implicitly; empty pieces count as 0.
+                CostoCoest = CostoPP.Text * Val(TextBox1.Text)
                 LblTotal.Text = "Total: " & CostoCoest.ToString("C2")
             End If
         End If

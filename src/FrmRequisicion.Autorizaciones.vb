@@ -169,7 +169,7 @@ Partial Public Class FrmRequisicion
 
                 vecCad = Solicitante.Text.Split("-")
 
-                Depto.Text = vecCad(1)
+                If vecCad.Length > 1 Then Depto.Text = vecCad(1)
             End If
         End If
     End Sub
@@ -180,7 +180,7 @@ Partial Public Class FrmRequisicion
 
             vecCad = Solicitante.Text.Split("-")
 
-            Depto.Text = vecCad(1)
+            If vecCad.Length > 1 Then Depto.Text = vecCad(1)
         End If
     End Sub
 

@@ -695,8 +695,8 @@ Public Class frmPedidos
 
     Private Sub btnSubTotal_Click(sender As Object, e As EventArgs) Handles btnSubTotal.Click
         TotalizaPedido()
-        Iva.Text = 0
-        Total.Text = SubTotal.Text
+        Iva.Text = (CDbl(SubTotal.Text) * Val(PrcIva.Text)).ToString("c2")
+        Total.Text = (CDbl(SubTotal.Text) + CDbl(Iva.Text)).ToString("c2")
     End Sub
 
     Private Sub btnIva0_Click(sender As Object, e As EventArgs) Handles btnIva0.Click

@@ -333,6 +333,8 @@ Public Module PruebasRequisicionesRechazo
         AgregaEnCatalogo(Nothing, "Sin presupuesto")
         Clic(r.BtnCatMotivos)
         Igual(1, r.MotivoPre.Items.Count, "motivo agregado al catálogo y al combo")
+        r.Solicitante.Text = "Luis Mora" : Tecla(r.Solicitante, Keys.Enter) : Valida(r.Solicitante)
+        Igual("Compras", r.Depto.Text, "solicitante sin guion conserva el depto.")
         r.Solicitante.Text = "Luis Mora-Compras"
 
         Clave("Admin. Compras", "Adm-1") : Clave("Pre-Autorizar Requisiciones", "Pre-1")
@@ -460,6 +462,12 @@ Public Module PruebasPedidos
             totales.Add(CDbl(p.Total.Text).ToString("0.00"))
         Next
         Igual("34.00,36.72,39.44", String.Join(",", totales), "totales con IVA 0, 8 y 16%")
+        p.Codigo.Text = "MAT-0001" : Tecla(p.Codigo, Keys.Enter)
+        p.Cantidad.Text = "5" : Tecla(p.Cantidad, Keys.Enter)
+        p.btnAddReg.Focus() : p.btnAddReg.PerformClick()
+        Igual(51.04, CDbl(p.Total.Text), "partida agregada con IVA 16% elegido")
+        DobleClic(p.DGVArticulos, 2)
+        p.btnDelReg.PerformClick()
         p.btnGrabar.PerformClick()
         Dim ped = Sql("SELECT NoPedido, Total, Estatus FROM Pedidos").Rows(0)
         Igual("39.44|ABIERTA", CDbl(ped(1)) & "|" & ped(2), "orden guardada con IVA 16%")

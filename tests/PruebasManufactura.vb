@@ -287,6 +287,7 @@ Public Module PruebasExplosion
         Igual("", x.NoParteMP.Text, "la parte se busca al dar Enter, no en cada tecla")
         Tecla(x.NoParte, Keys.Enter)
         Igual("AC-1018", x.NoParteMP.Text, "materia prima primaria precargada")
+        Tecla(x.Cantidad, Keys.Enter)
         x.Cantidad.Text = "1" : Tecla(x.Cantidad, Keys.Enter)
         x.btnAdd.PerformClick()
         x.NoParteMP.Text = "TP-5" : Tecla(x.NoParteMP, Keys.Enter)
@@ -302,6 +303,8 @@ Public Module PruebasExplosion
         x.NoParteMP.Text = "BR-100" : Tecla(x.NoParteMP, Keys.Enter)
         x.btnGrabar.PerformClick()
         Igual(24.0, CDbl(Sql("SELECT CostoPP FROM ExplosionMat").Rows(0)(0)), "costo por pieza guardado")
+        x.TextBox1.Text = "" : Tecla(x.TextBox1, Keys.Enter)
+        Igual("Total: $0.00", x.LblTotal.Text, "coestimado sin piezas")
         Igual("Pieza BR-100", Sql("SELECT Descripcion FROM ExplosionMat").Rows(0)(0), "la parte propia como componente no borra la descripción")
         Dialogos.Respuesta = DialogResult.Yes
         DobleClic(x.DGV, 0)
@@ -309,6 +312,8 @@ Public Module PruebasExplosion
         Igual("1:TP-5", String.Join(",", Sql("SELECT Linea, NoParte FROM ExplosionMatD").Rows.Cast(Of DataRow).Select(Function(r) r(0) & ":" & r(1))), "línea eliminada y renumerada")
         Dialogos.Respuesta = DialogResult.OK
         Igual(1, Impreso(Of frmRepUniVMan)(Sub() x.btnImprimir.PerformClick(), 1), "impresión del BOM con la línea que quedó")
+        x.btnNuevo.PerformClick()
+        Igual(0, x.DGV.Rows.Count, "Nuevo sin las líneas del registro anterior")
         x.Dispose()
     End Sub
 End Module
